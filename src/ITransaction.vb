@@ -1,0 +1,12 @@
+''' <summary>
+''' Mirrors IMaster member for member, so one form can serve both contracts.
+''' </summary>
+Public Interface ITransaction
+    Sub wp_Add()
+    Sub wp_Edit()
+    Sub wp_Delete()
+    Sub wp_Fill()
+    Sub wp_Retrieve()
+    Sub wp_Clear()
+    Function wf_Isvalid() As Boolean
+End Interface

@@ -1,0 +1,67 @@
+Partial Class frmAdhocTimesheet
+    Inherits System.Windows.Forms.Form
+    Implements ITransaction
+
+    Friend WithEvents TlStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tvAdhocTimesheet As System.Windows.Forms.TreeView
+    Friend WithEvents udmAdhocTimesheet As Infragistics.Win.UltraWinDock.UltraDockManager
+    Friend WithEvents _frmAdhocTimesheetAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+    Friend WithEvents _frmAdhocTimesheetUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmAdhocTimesheetUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmAdhocTimesheetUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmAdhocTimesheetUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents uebMyTimesheet As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+    Friend WithEvents uebccGeneral As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents lblNotes As System.Windows.Forms.Label
+    Friend WithEvents lblimgExpense As System.Windows.Forms.Label
+    Friend WithEvents lblAtt As System.Windows.Forms.Label
+    Friend WithEvents umvmMonth As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti
+    Friend WithEvents lblLeave As System.Windows.Forms.Label
+    Friend WithEvents llOtHrs As System.Windows.Forms.LinkLabel
+    Friend WithEvents uteNotes As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnNotes As System.Windows.Forms.Button
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+    Friend WithEvents uebccAttachment As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents btnAddAtt As System.Windows.Forms.Button
+    Friend WithEvents grdAttachment As DataGridView
+    Friend WithEvents btnViewAtt As System.Windows.Forms.Button
+    Friend WithEvents btnDelAtt As System.Windows.Forms.Button
+    Friend WithEvents uebccSummary As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents lblTaskSummary As System.Windows.Forms.Label
+    Friend WithEvents lblProjectSummary As System.Windows.Forms.Label
+    Friend WithEvents grdProjectSummary As System.Windows.Forms.DataGridView
+    Friend WithEvents grdTaskSummary As DataGridView
+    Friend WithEvents uebccExpense As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents grdExpense As DataGridView
+    Friend WithEvents lblExpStatus As System.Windows.Forms.Label
+    Friend WithEvents uebccOTReason As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents btnDeleteOTRsn As System.Windows.Forms.Button
+    Friend WithEvents grdOTReason As DataGridView
+    Friend WithEvents btnEditOTRsn As  System.Windows.Forms.Button
+    Friend WithEvents uebccFTP As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents btnAddFTP As System.Windows.Forms.Button
+    Friend WithEvents grdFTP As DataGridView
+    Friend WithEvents btnViewFTP As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteFTP As System.Windows.Forms.Button
+    Friend WithEvents uebccLink As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents btnAddLink As System.Windows.Forms.Button
+    Friend WithEvents grdLink As DataGridView
+    Friend WithEvents btnDeleteLink As System.Windows.Forms.Button
+    Friend WithEvents btnView As System.Windows.Forms.Button
+    Friend WithEvents UltraCalendarLook1 As Infragistics.Win.UltraWinSchedule.UltraCalendarLook
+    Friend WithEvents lblLeaveDisplay As System.Windows.Forms.Label
+    Friend WithEvents UltraCalendarInfo1 As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo
+    Friend WithEvents chkShowProject As System.Windows.Forms.CheckBox
+    Friend WithEvents lblOvertimeReason As System.Windows.Forms.Label
+    Friend WithEvents udvDay As Infragistics.Win.UltraWinSchedule.UltraDayView
+    Friend WithEvents lblHoliday As System.Windows.Forms.Label
+    Friend WithEvents ugbDetails As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblMonth As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblTime As System.Windows.Forms.Label
+    Friend WithEvents lblSubHeading As System.Windows.Forms.Label
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents lblStatusRejected As System.Windows.Forms.Label
+End Class

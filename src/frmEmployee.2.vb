@@ -1,0 +1,361 @@
+Imports System.Data
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinGrid
+Partial Public Class frmEmployee
+    Inherits System.Windows.Forms.Form
+    Implements ITransaction
+
+#Region "Property"
+    Public Property LoadEmployee() As Long
+        Get
+            Return wl_ModID
+        End Get
+        Set(value As Long)
+            wl_ModID = value
+        End Set
+    End Property
+#End Region
+
+#Region "IEntry"
+
+#Region "Function"
+    Private Function wf_Isvalid() As Boolean Implements ITransaction.wf_Isvalid
+        Try
+            wf_Isvalid = True
+
+            If Trim(txtLogin.Text) = "" Then
+                wf_Isvalid = False
+                epEmployee.SetError(txtLogin, "Please enter the Login ID")
+                utcEmployee.Tabs("Login Details").Selected = True
+                txtLogin.Focus()
+            Else
+                epEmployee.SetError(txtLogin, "")
+            End If
+
+            If Trim(txtPassword.Text) = "" Then
+                wf_Isvalid = False
+                epEmployee.SetError(txtPassword, "Please enter the Password")
+                utcEmployee.Tabs("Login Details").Selected = True
+                txtPassword.Focus()
+            Else
+                epEmployee.SetError(txtPassword, "")
+            End If
+
+            If IsNothing(cboProfile.SelectedValue) Then
+                wf_Isvalid = False
+                epEmployee.SetError(cboProfile, "Please select the Profile")
+                utcEmployee.Tabs("Login Details").Selected = True
+                cboProfile.Focus()
+            Else
+                epEmployee.SetError(cboProfile, "")
+            End If
+
+            If dtpLeaveDate.Checked Then
+                If dtpLeaveDate.Value < dtpJoinDate.Value Then
+                    wf_Isvalid = False
+                    epEmployee.SetError(dtpLeaveDate, "Please enter Leaving Date greater than Joining Date")
+                    dtpLeaveDate.Focus()
+                    utcEmployee.Tabs("General").Selected = True
+                Else
+                    epEmployee.SetError(dtpLeaveDate, "")
+                End If
+            End If
+
+            If Trim(txtEmpName.Text) = "" Then
+                wf_Isvalid = False
+                epEmployee.SetError(txtEmpName, "Please enter the Name")
+                utcEmployee.Tabs("General").Selected = True
+                txtEmpName.Focus()
+            Else
+                epEmployee.SetError(txtEmpName, "")
+            End If
+
+            If wf_Isvalid = False Then
+                wf_Isvalid = False
+                Exit Function
+            End If
+
+            wf_Isvalid = True
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        End Try
+
+    End Function
+#End Region
+
+#Region "SubProcedures"
+    Private Sub wp_Add() Implements ITransaction.wp_Add
+
+        Dim lt_DataAccess As New clsDataStore.Access.Transaction
+        Dim ls_empName As String
+        Dim ls_empAddress As String
+        Dim ls_empTelNo As String
+        Dim ls_empMobileNo As String
+        Dim ls_empEmail As String
+        Dim ll_empDesig As Long
+        Dim ls_empJoinDate As String
+        Dim ls_empEffectiveDate As String
+        Dim ls_empLeaveDate As String
+        Dim ll_empLeaveReason As Long
+        Dim ls_empNotes As String
+        Dim ls_empLoginID As String
+        Dim ls_empPhoto As String
+        Dim ls_empPassword As String
+        Dim ll_profID As Long
+        Dim ll_empReportingMngr As Long
+        Dim ll_hlID As Long
+        Dim ls_LOB As String
+        Dim ls_LOC As String
+        Dim ls_CC As String
+        Dim ldbl_empBaseHrs As Double
+        Dim ll_empBackdtEntyDays As Long
+        Dim ldbl_empCostPerHr As Double
+        Dim ldbl_empOTCostPerHr As Double
+        Dim lr_Row As DataRow
+        Dim li_Project As Integer = 0
+        Dim li_Certificate As Integer = 0
+
+        Try
+            If Trim(txtEmpName.Text) = "" Then
+                ls_empName = ""
+            Else
+                ls_empName = Trim(txtEmpName.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtEmpAddress.Text) = "" Then
+                ls_empAddress = ""
+            Else
+                ls_empAddress = Trim(txtEmpAddress.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtEmpTelephoneNo.Text) = "" Then
+                ls_empTelNo = ""
+            Else
+                ls_empTelNo = Trim(txtEmpTelephoneNo.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtEmpMobileNo.Text) = "" Then
+                ls_empMobileNo = ""
+            Else
+                ls_empMobileNo = Trim(txtEmpMobileNo.Text.Replace("'", "''"))
+            End If
+
+
+            If Trim(txtEmpEMail.Text) = "" Then
+                ls_empEmail = ""
+            Else
+                ls_empEmail = Trim(txtEmpEMail.Text.Replace("'", "''"))
+            End If
+
+            If IsNothing(cboDesignation.SelectedValue) Then
+                ll_empDesig = 0
+            Else
+                ll_empDesig = CLng(cboDesignation.SelectedValue)
+            End If
+
+
+            If IsNothing(cboReportingManager.SelectedValue) Then
+                ll_empReportingMngr = 0
+            Else
+                ll_empReportingMngr = CLng(cboReportingManager.SelectedValue)
+            End If
+
+            ls_empJoinDate = "'" & Format(dtpJoinDate.Value.Date, "yyyy-MM-dd") & "'"
+
+            ls_empEffectiveDate = "'" & Format(dtpEffectiveDate.Value.Date, "yyyy-MM-dd") & "'"
+
+            If dtpLeaveDate.Checked = False Then
+                ls_empLeaveDate = "NULL"
+            Else
+                ls_empLeaveDate = "'" & Format(dtpLeaveDate.Value.Date, "yyyy-MM-dd") & "'"
+            End If
+
+            If IsNothing(cboLeavingReason.SelectedValue) Then
+                ll_empLeaveReason = 0
+            Else
+                ll_empLeaveReason = CLng(cboLeavingReason.SelectedValue)
+            End If
+
+            If Trim(txtRemarks.Text) = "" Then
+                ls_empNotes = ""
+            Else
+                ls_empNotes = Trim(txtRemarks.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtLogin.Text) = "" Then
+                ls_empLoginID = ""
+            Else
+                ls_empLoginID = Trim(txtLogin.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtPassword.Text) = "" Then
+                ls_empPassword = ""
+            Else
+                ls_empPassword = Trim(txtPassword.Text.Replace("'", "''"))
+            End If
+
+
+            If IsNothing(cboProfile.SelectedValue) Then
+                ll_profID = 0
+            Else
+                ll_profID = CLng(cboProfile.SelectedValue)
+            End If
+
+
+            If IsNothing(cboHldLst.SelectedValue) Then
+                ll_hlID = 0
+            Else
+                ll_hlID = CLng(cboHldLst.SelectedValue)
+            End If
+
+            If IsNumeric(txtCost.Text) = False Then
+                ldbl_empCostPerHr = 0
+            Else
+                ldbl_empCostPerHr = Math.Round(CDbl(txtCost.Text), 2)
+            End If
+
+            If IsNumeric(txtOTCPH.Text) = False Then
+                ldbl_empOTCostPerHr = 0
+            Else
+                ldbl_empOTCostPerHr = Math.Round(CDbl(txtOTCPH.Text), 2)
+            End If
+
+
+            If Trim(txtLOB.Text) = "" Then
+                ls_LOB = CStr(0)
+            Else
+                ls_LOB = Trim(txtLOB.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtLOC.Text) = "" Then
+                ls_LOC = CStr(0)
+            Else
+                ls_LOC = Trim(txtLOC.Text.Replace("'", "''"))
+            End If
+
+            If Trim(txtCC.Text) = "" Then
+                ls_CC = CStr(0)
+            Else
+                ls_CC = Trim(txtCC.Text.Replace("'", "''"))
+            End If
+
+
+            If IsNumeric(txtBaseHrs.Text) = False Then
+                ldbl_empBaseHrs = 0
+            Else
+                ldbl_empBaseHrs = CDbl(Trim(txtBaseHrs.Text.Replace("'", "''")))
+            End If
+
+            If IsNumeric(txtBDED.Text) = False Then
+                ll_empBackdtEntyDays = 0
+            Else
+                ll_empBackdtEntyDays = CLng(Trim(txtBDED.Text.Replace("'", "''")))
+            End If
+
+
+            If txtLogin.Text <> "" Then
+                If wf_CheckLoginIdExist("SELECT empID FROM Employee WHERE empLoginID ='" & Trim(txtLogin.Text.Replace("'", "''")) & "'") = True Then
+                    epEmployee.SetError(txtLogin, "Login ID already exist")
+                    utcEmployee.Tabs("Login Details").Selected = True
+                    txtLogin.Focus()
+                    Exit Sub
+                Else
+                    epEmployee.SetError(txtLogin, "")
+                End If
+            End If
+
+            lt_DataAccess.BeginTransaction()
+
+            wl_EmpID = lt_DataAccess.InsertStatement( _
+                            "INSERT INTO  Employee" & _
+                            "(empName,empAddress,empTelNo,empMobileNo, empEmail,empDesig_usrcID,empJoinDate,empLeaveDate, empLeaveReason_usrcID," & _
+                            "empNotes,empLoginID, empPassword,profID,empCostPerHr,empLOB,empLOC, empCC,empBaseHrs,empBackdtEntryDays, " & _
+                            "empReportingMngr_empID,hlID,empLeaveEffectiveDate,empOTCostPerHr,empIsActive) " & _
+                            "VALUES ('" & ls_empName & "','" & ls_empAddress & "','" & ls_empTelNo & "','" & ls_empMobileNo & "','" & ls_empEmail & "'," & _
+                            ll_empDesig & "," & ls_empJoinDate & "," & ls_empLeaveDate & "," & ll_empLeaveReason & ",'" & ls_empNotes & "','" & ls_empLoginID & _
+                            "','" & ls_empPassword & "'," & ll_profID & "," & ldbl_empCostPerHr & ",'" & ls_LOB & "','" & ls_LOC & "','" & ls_CC & "'," & ldbl_empBaseHrs & "," & _
+                            ll_empBackdtEntyDays & "," & ll_empReportingMngr & "," & ll_hlID & "," & ls_empEffectiveDate & "," & ldbl_empOTCostPerHr & ",'" & chkIsActive.CheckState & "')")
+
+            For Each lr_Row In odt_Project.Rows
+                If lr_Row("IsDeleted") = False Then                  'if a record is just inserted and deleted right after, reject
+                    lt_DataAccess.InsertStatement("INSERT INTO  EmployeeProject(empID,pmID) VALUES (" & _
+                                                CStr(wl_EmpID) & "," & _
+                                                lr_Row("PMID") & ")")
+                End If
+            Next
+
+            For Each lr_Row In odt_Task.Rows
+                If lr_Row("IsDeleted") = False Then
+                    lt_DataAccess.InsertStatement( _
+                    "INSERT INTO  EmployeeTask" & _
+                            "(tsID,empID) " & _
+                            "VALUES (" & lr_Row("TSID") & "," & _
+                             wl_EmpID & ")")
+                End If
+            Next
+
+            For Each lr_Row In odt_AhcPro.Rows
+                If lr_Row("IsDeleted") = False Then
+                    lt_DataAccess.InsertStatement( _
+                        "INSERT INTO  AdhocProjectEmployee" & _
+                        "(empID,pmID) " & _
+                        "VALUES (" & CStr(wl_EmpID) & "," & _
+                                     lr_Row("PMID") & ")")
+                End If
+            Next
+
+            For Each lr_Row In odt_AhcEmp.Rows
+                If lr_Row("IsDeleted") = False Then
+                    lt_DataAccess.InsertStatement( _
+                        "INSERT INTO  AdhocEmployee" & _
+                        "(ateReportingMngr_EmpID,empID) " & _
+                        "VALUES(" & CStr(wl_EmpID) & "," & _
+                                     lr_Row("EmpID") & ")")
+                End If
+            Next
+
+            For Each lr_Row In odt_EmpLeave.Rows
+                If lr_Row("IsDeleted") = False Then
+                    lt_DataAccess.InsertStatement( _
+                        "INSERT INTO EmployeeLeave" & _
+                        "(empID,lvID,elvDays) " & _
+                        "VALUES(" & CStr(wl_EmpID) & "," & "" & lr_Row("lvID") & "," & lr_Row("elvDays") & ")")
+                End If
+            Next
+
+            lt_DataAccess.CommitTransaction()
+            MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
+            wp_Clear()
+            wp_Fill()
+
+        Catch ex As Exception
+            lt_DataAccess.RollbackTransaction()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            lt_DataAccess = Nothing
+            lr_Row = Nothing
+            ls_empName = Nothing
+            ls_empAddress = Nothing
+            ls_empTelNo = Nothing
+            ls_empMobileNo = Nothing
+            ls_empEmail = Nothing
+            ll_empDesig = 0
+            ls_empJoinDate = Nothing
+            ls_empLeaveDate = Nothing
+            ll_empLeaveReason = 0
+            ls_empNotes = Nothing
+            ls_empLoginID = Nothing
+            ls_empPassword = Nothing
+            ll_profID = 0
+        End Try
+
+    End Sub
+
+#End Region
+
+#End Region
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmMyMIS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsMyMIS As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tvMyMIS As System.Windows.Forms.TreeView
+    Friend WithEvents cboProject As System.Windows.Forms.ComboBox
+    Friend WithEvents lblProject As System.Windows.Forms.Label
+    Friend WithEvents lblFromDate As System.Windows.Forms.Label
+    Friend WithEvents lblToDate As System.Windows.Forms.Label
+    Friend WithEvents dtpFromDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnShow As System.Windows.Forms.Button
+    Friend WithEvents grdMyMIS As System.Windows.Forms.DataGridView
+    Private WithEvents ucMyMIS As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents btnView As System.Windows.Forms.Button
+    Friend WithEvents ugbDetails As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblGrdName As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents lblMyRep As System.Windows.Forms.Label
+    Friend WithEvents pbLine As System.Windows.Forms.PictureBox
+    Friend WithEvents btnEnlarge As System.Windows.Forms.Button
+    Friend WithEvents btnDates As System.Windows.Forms.Button
+    Friend WithEvents cmsQuickDates As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiThisWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiThisMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiThisYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ttMyMIS As System.Windows.Forms.ToolTip
+    Friend WithEvents tsmiAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbZoom As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmsDateFilter As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDateFilteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCustom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFilter As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents pnlMisTitle As System.Windows.Forms.Panel
+    Friend WithEvents pbMIS As System.Windows.Forms.PictureBox
+    Friend WithEvents lblFilteredBy As System.Windows.Forms.Label
+    Friend WithEvents uegbCustomSearch As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents lblCustomTitle As System.Windows.Forms.Label
+    Friend WithEvents btnSearchClose As System.Windows.Forms.Button
+    Friend WithEvents cmsQuickDateQ As System.Windows.Forms.ContextMenuStrip
+
+End Class
