@@ -18,8 +18,8 @@ Module ObjectForm
     ''' date.
     ''' </summary>
     Public gdt_SQLDate As Date
-    Public go_frmThinClient As frmThinClient
-    Public go_frmLiteCError As frmLiteCError
+    Public go_frmThinClient As Form
+    Public go_frmLiteCError As Form
     Public wl_LvType As Long
     Public gl_lvID As Long
 
@@ -28,14 +28,14 @@ Module ObjectForm
     ''' for Nothing before use. A closed and disposed form stays referenced here until the field is
     ''' reset.
     ''' </summary>
-    Public objfrmMain As frmMain
+    Public objfrmMain As frmMainEnterprise
     Public objfrmParameter As frmParameter
     Public objfrmProject As frmProject
     Public objfrmWork As frmWork
     Public objfrmTask As frmTask
     Public objfrmSubTask As frmSubTask
     Public objfrmEmployee As frmEmployee
-    Public objfrmDesignation As frmDesignation
+    Public objfrmDesignation As Form
     Public objfrmEmpProject As frmEmpProject
     Public objfrmEmpTask As frmEmpTask
     Public objfrmAhcProject As frmAdhProject
@@ -43,23 +43,23 @@ Module ObjectForm
     Public objfrmHoliday As frmHoliday
     Public objfrmLeave As frmLeave
     Public objfrmProfileRights As frmProfileRights
-    Public objfrmReports As frmReports
-    Public objfrmMyReports As frmMyReports
+    Public objfrmReports As frmOrganizationReport
+    Public objfrmMyReports As frmMyReport
     Public objfrmTimeSheet As frmTimeSheet
     Public objfrmTimeDetails As frmTimeDetails
     Public objfrmMonthview As frmMonthView
     Public objfrmChangePassword As frmChangePassword
-    Public objfrmregisterTo As frmRegistertTo
+    Public objfrmregisterTo As Form
     Public objfrmregister As frmRegister
     Public objfrmINISettings As frmINISettings
-    Public objfrmProTimesheet As frmProjectTimesheet
-    Public objfrmProMonthView As frmProjectMonthview
+    Public objfrmProTimesheet As frmPMTimesheetDetails
+    Public objfrmProMonthView As frmPMMonthview
     Public objfrmAdhocTimeSheet As frmAdhocTimesheet
     Public objfrmAdhocMonthView As frmAdhocMonthView
     Public objfrmsplash As frmSplash
-    Public ObjLicence As frmLicence
-    Public objfrmMyEmployee As frmMyEmployee
-    Public ObjFrmLkey As Lkey
+    Public ObjLicence As Form
+    Public objfrmMyEmployee As Form
+    Public ObjFrmLkey As Form
     Public objfrmSubmitTimesheet As frmSubmitTimesheet
     Public objfrmApproveTimesheet As frmApproveTimesheet
     Public objfrmRequestLeave As frmRequestLeave
@@ -89,7 +89,7 @@ Module ObjectForm
     Public objfrmLiteDashboard As frmLiteDashboard
     Public objfrmLiteDashboard_My As frmLiteDashboard_My
     Public objfrmMyDashboard As frmMyDashboard
-    Public objfrmControlPanel As frmControlPanel
+    Public objfrmControlPanel As Form
     Public objfrmPopup As frmPopup
     Public objfrmRMTSApprovedReject As frmRMTSApprovedReject
     Public objfrmRMTSHistory As frmRMTSHistory

@@ -42,7 +42,7 @@ Public Class frmEmpTask
 
 #Region "Class Property"
 
-    Public Property StaticID() As Long Implements IMaster.StaticID
+    Public Property StaticID() As Long
         Get
             Return wl_EmpTskID
         End Get

@@ -890,4 +890,59 @@ Partial Class frmMyReport
         Me.PerformLayout()
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents tsMyReport As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbFilter As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents cmsDateFilter As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDateFilteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCustom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmioptions As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmioptions_old As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmiFilter1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmigroup1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAggregate1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnExExcel As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmifieldchooser As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Cmsquickdates As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmithisweek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiThisMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiThisYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLastYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents ExportExcel As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+    Friend WithEvents ugbDetails As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblText As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents lblMyRep As System.Windows.Forms.Label
+    Friend WithEvents tsmiFilter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAggregate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ttreport As System.Windows.Forms.ToolTip
+    Friend WithEvents uegbSearchBox As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents btnSearchClose As System.Windows.Forms.Button
+    Friend WithEvents sfdExcelFile As System.Windows.Forms.SaveFileDialog
 End Class

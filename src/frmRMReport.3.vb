@@ -87,8 +87,8 @@ Partial Public Class frmRMReport
                     lblText.Text = "Timesheet Time In-Out"
                     'Added to support condition in report based on selection
                     ws_Query = "SELECT DISTINCT tmDate AS [Date],Employee," _
-                             & FormatTimeField("FT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time In]," _
-                             & FormatTimeField("TT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time Out],[No of Hours Worked]" _
+                             & ClsFieldParser.FormatTimeField("FT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time In]," _
+                             & ClsFieldParser.FormatTimeField("TT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time Out],[No of Hours Worked]" _
                              & " FROM " _
                             & "(" _
                             & " SELECT Timesheet.tmDate,Employee.empName as Employee,Timesheet.empID," _
@@ -136,8 +136,8 @@ Partial Public Class frmRMReport
                     ws_Query = "SELECT Timesheet.tmDate AS [Date],Emp1.empName AS [Employee], " _
                     & " Project.PMName AS [Project], Work.WMName AS [Work], Task.tsName AS [Task]," _
                     & "Subtask.stsName AS [Sub Task]," _
-                    & FormatTimeField("TimeSheetDetail.TmdFromTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [From Time]," _
-                    & FormatTimeField("TimeSheetDetail.TmdToTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [To Time], " _
+                    & ClsFieldParser.FormatTimeField("TimeSheetDetail.TmdFromTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [From Time]," _
+                    & ClsFieldParser.FormatTimeField("TimeSheetDetail.TmdToTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [To Time], " _
                     & " tmdNoOfHours AS [No of Hrs Worked], TimesheetDetail.tmdtNotes as Notes " _
                     & " FROM ((((((TimesheetDetail LEFT JOIN Timesheet ON TimesheetDetail.tmID=Timesheet.tmID)" _
                     & " LEFT JOIN Project ON TimesheetDetail.pmID = Project.PMID)" _
@@ -271,7 +271,7 @@ Partial Public Class frmRMReport
                     ' reference date.
                     ws_Query = "SELECT Employee.empName AS [Employee]," _
                     & "MAX(stmToDate) AS [Last Submitted]," _
-                    & datediffformat(ClsFieldParser.DateInterval.day, "MAX(stmToDate)", "'" & ls_firstDate & "'") & " AS [Pending for (no of days)] " _
+                    & ClsFieldParser.datediffformat(ClsFieldParser.DateInterval.day, "MAX(stmToDate)", "'" & ls_firstDate & "'") & " AS [Pending for (no of days)] " _
                     & "FROM SubmitTimesheet" _
                     & " LEFT JOIN Employee ON Employee.empID = SubmitTimesheet.empID " _
                     & " WHERE empReportingMngr_empID = " & gl_EmpID _
@@ -326,8 +326,8 @@ Partial Public Class frmRMReport
                     ' the outer WHERE limits rows to reports of gl_EmpID, ignoring the employee
                     ' selection.
                     ws_Query = "SELECT DISTINCT tmDate AS [Date],empName AS [Employee]," _
-                             & FormatTimeField("FT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time In]," _
-                             & FormatTimeField("TT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time Out],[Total Hours],[OT Hours]," _
+                             & ClsFieldParser.FormatTimeField("FT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time In]," _
+                             & ClsFieldParser.FormatTimeField("TT", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Time Out],[Total Hours],[OT Hours]," _
                              & "[Cost],[OT Cost],[Total Cost]" _
                              & " FROM " _
                             & "(" _
@@ -658,8 +658,8 @@ Partial Public Class frmRMReport
                         ls_whereCondition = " WHERE Timesheet.empID IN (" & ls_empIDs & ")"
                     End If
                     ws_Query = "SELECT Timesheet.tmDate AS [Date],  Project.PMName AS [Project], Work.WMName AS [Work], Task.tsName AS [Task],Subtask.stsName AS [Sub Task], Emp1.empName AS [Employee],UC.usrcName AS [Designation], " _
-                    & FormatTimeField("TimeSheetDetail.TmdFromTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [From Time]," _
-                    & FormatTimeField("TimeSheetDetail.TmdToTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [To Time], " _
+                    & ClsFieldParser.FormatTimeField("TimeSheetDetail.TmdFromTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [From Time]," _
+                    & ClsFieldParser.FormatTimeField("TimeSheetDetail.TmdToTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [To Time], " _
                     & " tmdNoOfHours AS [No of Hrs Worked],tmdNoOfHours * Emp1.empCostPerHr AS [Total Cost], tmNotes AS [Notes],TimesheetDetail.tmdtNotes as Description " _
                     & " FROM ((((((TimesheetDetail" _
                     & " LEFT JOIN Timesheet ON TimesheetDetail.tmID=Timesheet.tmID)" _

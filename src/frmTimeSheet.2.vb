@@ -150,7 +150,8 @@ Partial Public Class frmTimeSheet
                         "WHERE tmID = " & wl_TmID
                         oTRans.UpdateStatement(sSQL)
 
-                        Call wp_DeleteDMS()
+                        ' The slot's attachment files go with its AttachmentTimesheetDetail rows (frmTimeDetails keeps them in Task\<tmdID>).
+                        If IO.Directory.Exists(DMSPath & "\TimeTracker_DMS\Task\" & wl_TmdID) Then IO.Directory.Delete(DMSPath & "\TimeTracker_DMS\Task\" & wl_TmdID, True)
                         oTRans.CommitTransaction()
                         wp_Retrieve()
                         wl_StaticID = 0

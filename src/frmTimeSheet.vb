@@ -116,4 +116,17 @@ Partial Public Class frmTimeSheet
     Private wi_Month As Integer
     Private wl_ModID As Long
 
+    ''' <summary>
+    ''' Where the form takes its day from. FromTimeSheet is also handed to frmExpense as its module
+    ''' (My expense). Load and wp_RetrieveToday take the same day: InTimeSheet pairs with MonthView
+    ''' (the form's own calendar), FromMonthView with MonthLoad (frmMonthView's selection).
+    ''' </summary>
+    Friend Enum eLoadType
+        FromTimeSheet = eModules.My_Expense_Detail
+        InTimeSheet = 1
+        MonthView = InTimeSheet
+        FromMonthView = 2
+        MonthLoad = FromMonthView
+    End Enum
+
 End Class

@@ -913,7 +913,33 @@ Module modLogin
         Premium = 5
         Online_Standard = 7
         Basic = 8
+        ' Other names of the editions above.
+        eStandard = Standard
+        eEnterprise = Enterprise
+        eProfessional = Professional
+        ' Editions that no numbering has: values that no edition uses, so they never match.
+        Build = 101
+        Space = 102
+        Workgroup = 103
+        Plus = 104
+        FreeTrail = 105
+        Trial = 106
+        ASP = 107
+        eSilver = 108
+        eSilver_rui = 109
+        eGold_rui = 110
+        eGold = 111
 
+    End Enum
+
+    ''' <summary>
+    ''' Compared with lg_Edition, so each member keeps the value of the eEdition member of the same
+    ''' name.
+    ''' </summary>
+    Enum eProdServID
+        eEnterprise = eEdition.eEnterprise
+        eProfessional = eEdition.eProfessional
+        eSilver = eEdition.eSilver
     End Enum
 
     ''' <summary>
@@ -926,6 +952,8 @@ Module modLogin
         Online = 3
         Buy = 4
         DealerCopy = 5
+        ' A licence type that no numbering has: a value that no licence type uses.
+        ASP = 101
     End Enum
 
     ''' <summary>
@@ -989,6 +1017,7 @@ Module modLogin
         Admin_Attachment_Backup = 57
         Admin_Attachment_Restore = 58
         Force_logout = 59
+        ApproveTimesheet = ReportingManager_Timesheet_Approve
     End Enum
 
     ''' <summary>
@@ -1043,6 +1072,10 @@ Module modLogin
         Rejected = 5
         Approved = 6
         HalfDay = 7
+        ' Other names of the statuses above.
+        Submit = Submitted
+        Reject = Rejected
+        Approve = Approved
     End Enum
 #End Region
 End Module

@@ -13,7 +13,8 @@ Module modMain
             lg_Edition = Val(INIReadWrite.INIRead(sl_INIPath, "App", "Edition"))
             Product_Name = gcs_ApplicationTitle
             Product_Version = Application.ProductVersion
-            Product_Edition = [Enum].GetName(GetType(eEdition), lg_Edition)
+            ' The first name an edition number has; its other names come later in eEdition.
+            Product_Edition = GetType(eEdition).GetFields().First(Function(f) f.IsLiteral AndAlso CLng(f.GetValue(Nothing)) = lg_Edition).Name
             Product_LicenseType = [Enum].GetName(GetType(eLicenseType), lg_LicenseType)
             gp_SetMdiEdition()
 

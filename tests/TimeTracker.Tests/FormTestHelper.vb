@@ -33,7 +33,7 @@ Public Class FormTestHelper
             For Each lo_Action In wo_Actions
                 If lo_Form.Modal AndAlso lo_Form.Visible AndAlso lo_Form.GetType() Is lo_Action.Key Then
                     wo_Actions.Remove(lo_Action)
-                    lo_Action.Value(lo_Form)
+                    lo_Action.Value.Invoke(lo_Form)
                     Exit Sub
                 End If
             Next

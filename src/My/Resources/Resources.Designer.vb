@@ -1045,6 +1045,13 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property SpinsoLogo() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SpinsoLogo", resourceCulture)
+                Return CType(obj, System.Drawing.Icon)
+            End Get
+        End Property
+
         Friend ReadOnly Property Splash() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Splash", resourceCulture)

@@ -1,0 +1,4 @@
+' Compile-only placeholder until the issue that writes this form lands; that issue deletes it.
+Public Class frmCpNew
+    Inherits System.Windows.Forms.Form
+End Class
