@@ -107,7 +107,7 @@ CREATE TABLE Employee (
   empReportingMngr_empID INTEGER DEFAULT 0,
   hlID                   INTEGER DEFAULT 0,
   empIsActive            BIT NOT NULL DEFAULT 0,
-  usrSessionID           TEXT COLLATE NOCASE
+  usrSessionID           TEXT COLLATE NOCASE DEFAULT ''
 );
 CREATE TABLE Project (
   PMID             INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lets a test drive the program's forms without a person at the screen: while a form's code waits
-''' in a message box or a modal form, a timer on the UI thread answers the box (keeping its text in
+''' in a message box or a form, a timer on the UI thread answers the box (keeping its text in
 ''' Messages) or hands the form to the action the test registered for its type.
 ''' </summary>
 Public Class FormTestHelper
@@ -16,7 +16,7 @@ Public Class FormTestHelper
         wo_Timer.Start()
     End Sub
 
-    ''' <summary>Runs the action once on the next modal form of type T that opens.</summary>
+    ''' <summary>Runs the action once on the next form of type T that shows.</summary>
     Public Sub WhenShown(Of T As Form)(ByVal Action As Action(Of T))
         wo_Actions.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) Action(CType(f, T))))
     End Sub
@@ -31,7 +31,7 @@ Public Class FormTestHelper
                 Exit Sub
             End If
             For Each lo_Action In wo_Actions
-                If lo_Form.Modal AndAlso lo_Form.Visible AndAlso lo_Form.GetType() Is lo_Action.Key Then
+                If lo_Form.Visible AndAlso lo_Form.GetType() Is lo_Action.Key Then
                     wo_Actions.Remove(lo_Action)
                     lo_Action.Value.Invoke(lo_Form)
                     Exit Sub
