@@ -157,6 +157,9 @@ Namespace DbEngine
         Private Function ExpressionType(ByVal name As String, ByVal rows As List(Of Object()), ByVal i As Integer) As Type
             Dim ls_Decl As String = Nothing
             Dim hints As Dictionary(Of String, String) = SchemaHints()
+            ' MAX(col) and MIN(col) keep the type of their column (MAX(seToDate) is a date).
+            Dim lo_Match As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(name, "^\s*(?:MAX|MIN)\s*\(\s*(?:\[?\w+\]?\.)?\[?(\w+)\]?\s*\)\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If lo_Match.Success Then name = lo_Match.Groups(1).Value
             If hints.TryGetValue(name, ls_Decl) AndAlso SqlFunctions.DeclaredType(ls_Decl) IsNot Nothing Then
                 Dim t As Type = SqlFunctions.DeclaredType(ls_Decl)
                 If ConvertAll(rows, i, t) Then Return t
