@@ -81,9 +81,9 @@ Public Class frmAttachmentExpense
 
             oFileName = System.IO.Path.GetFileName(txtFileName.Text)
 
-            odr_Row("aexFilePath") = Trim(txtFileName.Text.Replace("'", "''"))
-            odr_Row("aexFileName") = oFileName.Replace("'", "''")
-            odr_Row("aexNotes") = Trim(txtNotes.Text.Replace("'", "''"))
+            odr_Row("aexFilePath") = Trim(txtFileName.Text)
+            odr_Row("aexFileName") = oFileName
+            odr_Row("aexNotes") = Trim(txtNotes.Text)
             Me.odt_ExpAtt.Rows.Add(odr_Row)
             ' The dialog closes only after the row is added, so a duplicate leaves it open.
             Close()

@@ -62,9 +62,8 @@ Public Class frmFTPExpense
             wf_GetFileSize(txtFileName.Text)
 
             loRow("fexFilePath") = Trim(txtFileName.Text)
-            ' Single quotes are doubled in the stored name and notes, but not in fexFilePath.
-            loRow("fexFileName") = ls_TextFileName.Replace("'", "''")
-            loRow("fexNotes") = Trim(txtNotes.Text.Replace("'", "''"))
+            loRow("fexFileName") = ls_TextFileName
+            loRow("fexNotes") = Trim(txtNotes.Text)
             loRow("fexFilesize") = wd_Size
             odt_ExpFTP.Rows.Add(loRow)
             Me.Close()
