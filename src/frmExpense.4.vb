@@ -175,13 +175,13 @@ Partial Public Class frmExpense
 
     Private Sub wp_FillCboSearch()
         Dim lcol_Values As New List(Of Object)
-        cboSEmployee.DataSource = clsDataStore.Access.FillStatement(wf_ModeQuery("DISTINCT Expense.empID, empName", lcol_Values) & " ORDER BY empName", lcol_Values.ToArray())
         cboSEmployee.DisplayMember = "empName"
         cboSEmployee.ValueMember = "empID"
+        cboSEmployee.DataSource = clsDataStore.Access.FillStatement(wf_ModeQuery("DISTINCT Expense.empID, empName", lcol_Values) & " ORDER BY empName", lcol_Values.ToArray())
         cboSEmployee.SelectedIndex = -1
-        cboStatus.DataSource = clsDataStore.Access.FillStatement("SELECT syscID, syscName FROM sysChild WHERE syspID = @p0", eSysParent.Status)
         cboStatus.DisplayMember = "syscName"
         cboStatus.ValueMember = "syscID"
+        cboStatus.DataSource = clsDataStore.Access.FillStatement("SELECT syscID, syscName FROM sysChild WHERE syspID = @p0", eSysParent.Status)
         cboStatus.SelectedIndex = -1
     End Sub
 
@@ -253,40 +253,40 @@ Partial Public Class frmExpense
     ''' timesheet does; the same goes for tasks (edition 6 lists the employee's).
     ''' </summary>
     Private Sub wp_FillCboProject()
+        cboProject.DisplayMember = "PMName"
+        cboProject.ValueMember = "PMID"
         Select Case lg_Edition
             Case 1, 2, 6, 8
                 cboProject.DataSource = clsDataStore.Access.FillStatement("SELECT PMID, PMName FROM Project WHERE PMIsActive = @p0 ORDER BY PMName", True)
             Case Else
                 cboProject.DataSource = clsDataStore.Access.FillStatement("SELECT Project.PMID, PMName FROM EmployeeProject LEFT JOIN Project ON EmployeeProject.pmID = Project.PMID WHERE EmployeeProject.empID = @p0 AND PMIsActive = @p1 ORDER BY PMName", gl_EmpID, True)
         End Select
-        cboProject.DisplayMember = "PMName"
-        cboProject.ValueMember = "PMID"
         cboProject.SelectedIndex = -1
     End Sub
 
     Private Sub wp_FillCboWork()
-        cboWork.DataSource = clsDataStore.Access.FillStatement("SELECT WMID, WMName FROM [Work] WHERE PMID = @p0 AND WMIsActive = @p1 ORDER BY WMName", wf_Value(cboProject), True)
         cboWork.DisplayMember = "WMName"
         cboWork.ValueMember = "WMID"
+        cboWork.DataSource = clsDataStore.Access.FillStatement("SELECT WMID, WMName FROM [Work] WHERE PMID = @p0 AND WMIsActive = @p1 ORDER BY WMName", wf_Value(cboProject), True)
         cboWork.SelectedIndex = -1
     End Sub
 
     Private Sub wp_FillCboTask()
+        cboTask.DisplayMember = "tsName"
+        cboTask.ValueMember = "tsID"
         Select Case lg_Edition
             Case 1, 2, 8
                 cboTask.DataSource = clsDataStore.Access.FillStatement("SELECT tsID, tsName FROM Task WHERE tsIsActive = @p0 ORDER BY tsName", True)
             Case Else
                 cboTask.DataSource = clsDataStore.Access.FillStatement("SELECT Task.tsID, tsName FROM EmployeeTask LEFT JOIN Task ON EmployeeTask.tsID = Task.tsID WHERE EmployeeTask.empID = @p0 AND tsIsActive = @p1 ORDER BY tsName", gl_EmpID, True)
         End Select
-        cboTask.DisplayMember = "tsName"
-        cboTask.ValueMember = "tsID"
         cboTask.SelectedIndex = -1
     End Sub
 
     Private Sub wp_FillCboSubTask()
-        cboSubtask.DataSource = clsDataStore.Access.FillStatement("SELECT stsID, stsName FROM SubTask WHERE tsID = @p0 AND stsIsActive = @p1 ORDER BY stsName", wf_Value(cboTask), True)
         cboSubtask.DisplayMember = "stsName"
         cboSubtask.ValueMember = "stsID"
+        cboSubtask.DataSource = clsDataStore.Access.FillStatement("SELECT stsID, stsName FROM SubTask WHERE tsID = @p0 AND stsIsActive = @p1 ORDER BY stsName", wf_Value(cboTask), True)
         cboSubtask.SelectedIndex = -1
     End Sub
 

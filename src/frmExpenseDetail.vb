@@ -75,9 +75,9 @@ Public Class frmExpenseDetail
     End Sub
 
     Private Sub wp_Fill() Implements IMaster.wp_Fill
-        cboType.DataSource = clsDataStore.Access.FillStatement("SELECT usrcID, usrcName FROM usrChild WHERE usrpID = @p0 AND usrcIsActive = @p1 ORDER BY usrcName", eUserParent.ExpenseType, True)
         cboType.DisplayMember = "usrcName"
         cboType.ValueMember = "usrcID"
+        cboType.DataSource = clsDataStore.Access.FillStatement("SELECT usrcID, usrcName FROM usrChild WHERE usrpID = @p0 AND usrcIsActive = @p1 ORDER BY usrcName", eUserParent.ExpenseType, True)
         cboType.SelectedIndex = -1
     End Sub
 

@@ -93,6 +93,7 @@ Public Class ExpenseTests
             Assert.Equal(25.0, wf_Value("SELECT expTotalAmount FROM Expense WHERE expID = " & ll_ExpID))
             Assert.Equal("1|25.0", wf_Value("SELECT group_concat(exdType_usrcID || '|' || exdAmount) FROM ExpenseDetail WHERE expID = " & ll_ExpID))
             Assert.Equal(1L, wf_Value("SELECT COUNT(1) FROM AttachmentExpense WHERE expID = " & ll_ExpID))
+            Assert.Equal(New String() {"Record Saved!", "Record Saved!"}, lo_Helper.Messages)
         End Using
     End Sub
 
@@ -184,6 +185,7 @@ Public Class ExpenseTests
                     Assert.Equal(lo_Case(0) = eModules.My_Expense_Detail, lo_Form.btnSave.Enabled)
                 End Using
             Next
+            Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
 
