@@ -165,8 +165,8 @@ Partial Public Class frmExpense
                 If cboStatus.SelectedValue IsNot Nothing Then ls_SQL &= wf_Condition("Expense.expStatus_syscID =", cboStatus.SelectedValue, lcol_Values)
                 If cboSEmployee.SelectedValue IsNot Nothing Then ls_SQL &= wf_Condition("Expense.empID =", cboSEmployee.SelectedValue, lcol_Values)
             End If
+            grdExpense.Tag = New String() {"", "Date", "Employee", "Project", "Amount", "Status", "Notes"}
             grdExpense.DataSource = clsDataStore.Access.FillStatement(ls_SQL & " ORDER BY expDate", lcol_Values.ToArray())
-            wp_SetColumns(grdExpense, "", "Date", "Employee", "Project", "Amount", "Status", "Notes")
             grdExpense.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -206,10 +206,19 @@ Partial Public Class frmExpense
         ldt_Table.Columns.Add(New DataColumn("IsDeleted", GetType(Boolean)) With {.DefaultValue = False})
         If FilePathColumn IsNot Nothing Then ldt_Table.Columns.Add(FilePathColumn, GetType(String))
         ldt_Table.DefaultView.RowFilter = "IsDeleted = False"
+        Grid.Tag = Headers
         Grid.DataSource = ldt_Table.DefaultView
-        wp_SetColumns(Grid, Headers)
         Return ldt_Table
     End Function
+
+    ''' <summary>
+    ''' A grid makes its columns anew when it is bound again (as when its tab comes up), so their
+    ''' headers (kept in the grid's Tag) are given after each binding.
+    ''' </summary>
+    Private Sub grdExpense_DataBindingComplete(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewBindingCompleteEventArgs) Handles grdExpense.DataBindingComplete, grdExpDetails.DataBindingComplete, grdExpLink.DataBindingComplete, grdExpAttchment.DataBindingComplete, grdFTP.DataBindingComplete
+        Dim lo_Grid As DataGridView = CType(sender, DataGridView)
+        If lo_Grid.Tag IsNot Nothing Then wp_SetColumns(lo_Grid, CType(lo_Grid.Tag, String()))
+    End Sub
 
     ''' <summary>
     ''' Gives the grid's columns their headers in order; a column with no header (or past the last)
