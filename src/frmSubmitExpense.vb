@@ -340,7 +340,7 @@ Public Class frmSubmitExpense
                 ' Each new submission starts the day after the last one ends, and From is locked
                 ' so ranges stay contiguous. For example, a last To on the 14th gives a From of
                 ' the 15th.
-                ldtm_and_data = CDate(ldtm_and_data).AddDays(1)
+                ldtm_and_data = ldtm_and_data.AddDays(1)
                 dtpFromDate.Value = CDate(ldtm_and_data)
                 dtpToDate.Value = dtpFromDate.Value
                 dtpFromDate.Enabled = False

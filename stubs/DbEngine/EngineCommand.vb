@@ -111,7 +111,7 @@ Namespace DbEngine
         ''' A column read straight from a table keeps its declared type (REAL as Double). An expression
         ''' column has no declared type, and SQLite types each of its values on its own: it takes the
         ''' declared type of the table column of the same name (FieldIsNull(lvIncludeHoliday,'0') AS
-        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values.
+        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values; stored dates read as dates.
         ''' </summary>
         Private Function ReadTable(ByVal r As SqliteDataReader) As DataTable
             Dim n As Integer = r.FieldCount
@@ -157,9 +157,6 @@ Namespace DbEngine
         Private Function ExpressionType(ByVal name As String, ByVal rows As List(Of Object()), ByVal i As Integer) As Type
             Dim ls_Decl As String = Nothing
             Dim hints As Dictionary(Of String, String) = SchemaHints()
-            ' MAX(col) and MIN(col) keep the type of their column (MAX(seToDate) is a date).
-            Dim lo_Match As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(name, "^\s*(?:MAX|MIN)\s*\(\s*(?:\[?\w+\]?\.)?\[?(\w+)\]?\s*\)\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase)
-            If lo_Match.Success Then name = lo_Match.Groups(1).Value
             If hints.TryGetValue(name, ls_Decl) AndAlso SqlFunctions.DeclaredType(ls_Decl) IsNot Nothing Then
                 Dim t As Type = SqlFunctions.DeclaredType(ls_Decl)
                 If ConvertAll(rows, i, t) Then Return t
@@ -177,6 +174,8 @@ Namespace DbEngine
                 End If
             Next
             If lo_Type Is Nothing Then lo_Type = GetType(Double)
+            ' Text that is all stored dates ('yyyy-MM-dd', e.g. MAX(seToDate) AS [Last Submitted]) reads as dates.
+            If lo_Type Is GetType(String) AndAlso rows.All(Function(v) v(i) Is DBNull.Value OrElse Text.RegularExpressions.Regex.IsMatch(CStr(v(i)), "^\d{4}-\d{2}-\d{2}$")) AndAlso ConvertAll(rows, i, GetType(DateTime)) Then Return GetType(DateTime)
             ConvertAll(rows, i, lo_Type)
             Return lo_Type
         End Function
