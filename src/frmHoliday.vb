@@ -638,6 +638,13 @@ Partial Public Class frmHoliday
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again once the form's tables exist.
+    ''' </summary>
+    Private Sub grdHoliday_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdHoliday.DataBindingComplete
+        If odt_Employee IsNot Nothing Then wp_AddTblStyles()
+    End Sub
 #End Region
 
 #Region "Search"

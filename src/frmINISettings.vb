@@ -47,13 +47,13 @@ Public Class frmINISettings
             ' returns False, so Save stays disabled for it.
             If lg_Edition = 8 Or lg_Edition = 2 Or lg_Edition = 4 Or lg_Edition = 5 Then
                 ' Lowercased so the file-name test below ignores case, e.g.
-                ' "D:\Data\TimeTracker.MDB" passes.
+                ' "D:\Data\TimeTracker.MDB" passes; the file itself is looked up as typed.
                 dbpath = txtDBPath.Text.ToLower
-                If IO.File.Exists(dbpath) Then
+                If IO.File.Exists(txtDBPath.Text) Then
                     flag = True
                     ' The file must exist and be named timetracker.mdb. Any other existing file is
                     ' rejected.
-                    If Not (dbpath.EndsWith("\timetracker.mdb")) Then
+                    If Not (dbpath.Replace("/", "\").EndsWith("\timetracker.mdb")) Then
                         flag = False
                         msg += "Invalid Database" & vbCrLf & " DB Path ...  Not OK " & vbCrLf
                     Else

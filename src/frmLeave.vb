@@ -294,6 +294,13 @@ Public Class frmLeave
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again.
+    ''' </summary>
+    Private Sub grdLeave_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdLeave.DataBindingComplete
+        wp_AddTblStyles()
+    End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Me.Cursor = Cursors.WaitCursor

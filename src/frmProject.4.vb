@@ -64,6 +64,13 @@ Partial Public Class frmProject
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again once the form's tables exist.
+    ''' </summary>
+    Private Sub grdProject_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdProject.DataBindingComplete
+        If odt_TeamMembers IsNot Nothing Then wp_AddTableStyles()
+    End Sub
 
     Private Sub frmProject_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try

@@ -195,29 +195,26 @@ Public Class frmSqlSettings
     ''' own OK or Not OK line.
     ''' </summary>
     Private Function wf_CheckConnectivity(Optional ByRef statusmsg As String = "") As Boolean
-        Dim SqlConn As New SqlConnection
+        ' The server is reached as the program reaches it: through its data layer, with the
+        ' database provider named in the settings file.
+        Dim SqlConn As New clsDataStore.Access.Transaction
         wf_CheckConnectivity = False
         Try
-            Dim csb As New SqlConnectionStringBuilder
-            ' With PersistSecurityInfo off, the password is dropped from ConnectionString once the
-            ' connection opens.
-            csb.PersistSecurityInfo = False
-            csb.UserID = txtUserID.Text
-            csb.Password = txtPassword.Text
-            csb.InitialCatalog = txtDBName.Text
-            csb.DataSource = txtServer.Text
-            SqlConn.ConnectionString = csb.ConnectionString
+            SqlConn.DatabaseType = clsDataStore.Access.Transaction.dbType.SQLServer
+            SqlConn.LoginName = txtUserID.Text
+            SqlConn.Password = txtPassword.Text
+            SqlConn.DatabaseName = txtDBName.Text
+            SqlConn.ServerName = txtServer.Text
 
-            SqlConn.Open()
-            ' True only if Open left the connection in a state other than Closed.
-            wf_CheckConnectivity = Not (SqlConn.State = ConnectionState.Closed)
+            ' True once the connection is open.
+            SqlConn.BeginTransaction()
+            wf_CheckConnectivity = True
             statusmsg = "Connection Succeeded"
         Catch ex As Exception
             statusmsg = ex.Message
         Finally
             ' Runs on success and on failure, so no connection stays open after the test.
-            SqlConn.Close()
-            SqlConn.Dispose()
+            SqlConn.RollbackTransaction()
             SqlConn = Nothing
         End Try
     End Function

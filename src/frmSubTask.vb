@@ -408,6 +408,13 @@ Public Class frmSubTask
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again.
+    ''' </summary>
+    Private Sub grdSubTask_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdSubTask.DataBindingComplete
+        wp_AddTableStyles()
+    End Sub
 
     Private Sub frmSubTask_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try

@@ -458,7 +458,6 @@ Public Class frmTask : Implements ITransaction
 
             coll.Add("SELECT COUNT(1) FROM TimeSheetdetail WHERE tsID = " & wl_TaskID)
             coll.Add("SELECT COUNT(1) FROM SubTask WHERE tsID = " & wl_TaskID)
-            coll.Add("SELECT COUNT(1) FROM EmployeeTask WHERE tsID = " & wl_TaskID)
             If clsDataStore.Access.CanDeleteStatements(coll) Then
                 Return True
             Else
@@ -727,6 +726,13 @@ Public Class frmTask : Implements ITransaction
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
 
+    End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again once the form's tables exist.
+    ''' </summary>
+    Private Sub grdTask_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdTask.DataBindingComplete
+        If odt_TeamMembers IsNot Nothing Then wp_AddTableStyles()
     End Sub
 
     Private Sub frmTask_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

@@ -1,0 +1,318 @@
+''' <summary>
+''' The organization's masters and views: projects with their team, tasks, subtasks, holiday lists,
+''' leave types, the organization's timesheets, month view, report and the Lite dashboard.
+''' </summary>
+Public Class OrganizationTests
+
+    ''' <summary>A database with two employees beside the administrator, who is signed in.</summary>
+    Private Shared Function wf_Setup(ByVal Edition As eEdition) As String
+        Dim ls_Folder As String = TestDatabase.Create()
+        clsDataStore.Access.InsertStatement("INSERT INTO Employee(empID, empName, profID, empIsActive, empCostPerHr) VALUES (2, 'Bina', 8, 1, 10), (3, 'Chand', 8, 1, 20)")
+        lg_Edition = Edition
+        ObjectForm.gl_EmpID = 1
+        ObjectForm.gl_ProfileID = 1
+        ObjectForm.gdt_SQLDate = Today
+        Return ls_Folder
+    End Function
+
+    Private Shared Function wf_Value(ByVal SQL As String, ByVal ParamArray Values() As Object) As Object
+        Return clsDataStore.Access.GetSingleValue(SQL, Values)
+    End Function
+
+    ''' <summary>Raises a grid event as a click on the cell does.</summary>
+    Private Shared Sub wp_Raise(ByVal Grid As DataGridView, ByVal OnEvent As String, ByVal Column As Integer, ByVal Row As Integer)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        GetType(DataGridView).GetMethod(OnEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Column, Row)})
+    End Sub
+
+    <Fact>
+    Public Sub Project_WithItsTeam_IsSavedEditedAndDeleted()
+        wf_Setup(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmProject
+            lo_Form.LoadProject = 13
+            lo_Form.Show()
+            lo_Form.txtProjectName.Text = "Alpha"
+            lo_Form.cboproManager.SelectedValue = 2L
+            lo_Form.txtEstimatedHours.Text = "100"
+            lo_Helper.WhenShown(Of frmTeamMember)(Sub(f)
+                                                      f.clbEmployee.SelectedIndex = 0
+                                                      f.clbEmployee.SetItemChecked(0, True)
+                                                      f.clbEmployee.SelectedIndex = 2
+                                                      f.clbEmployee.SetItemChecked(2, True)
+                                                      f.BeginInvoke(New Action(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.utcProject.Tabs("Employee").Selected = True
+            lo_Form.tsmiEDadd.PerformClick()
+            Assert.Equal(2, lo_Form.grdProEmployee.RowCount)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(New String() {"2 item(s) added", "Record Saved!"}, lo_Helper.Messages.ToArray())
+            ' The list, filled again, keeps its look.
+            Assert.Equal("Project Name", lo_Form.grdProject.Columns(1).HeaderText)
+            Assert.False(lo_Form.grdProject.Columns(0).Visible)
+            Dim ll_ID As Long = wf_Value("SELECT PMID FROM Project WHERE PMName = 'Alpha' AND empID = 2 AND PMEstimatedHours = 100")
+            Assert.Equal("1,3", wf_Value("SELECT group_concat(empID) FROM (SELECT empID FROM EmployeeProject WHERE pmID = @p0 ORDER BY empID)", ll_ID))
+
+            ' Chosen from the list: the manager becomes Chand, the first member goes.
+            wp_Raise(lo_Form.grdProject, "OnCellClick", 1, 0)
+            Assert.Equal("Alpha", lo_Form.txtProjectName.Text)
+            Assert.Equal(2, lo_Form.grdProEmployee.RowCount)
+            lo_Form.cboproManager.SelectedValue = 3L
+            lo_Form.grdProEmployee.CurrentCell = lo_Form.grdProEmployee.Rows(0).Cells(4)
+            lo_Form.tsmiEDdelete.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(3L, wf_Value("SELECT empID FROM Project WHERE PMID = @p0", ll_ID))
+            Assert.Equal("3", wf_Value("SELECT group_concat(empID) FROM EmployeeProject WHERE pmID = @p0", ll_ID))
+
+            wp_Raise(lo_Form.grdProject, "OnCellClick", 1, 0)
+            lo_Helper.Answer = DialogResult.Yes
+            lo_Form.btnDelete.PerformClick()
+            Assert.Equal("Data Deleted Succesfully", lo_Helper.LastMessage)
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM Project"))
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM EmployeeProject"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Task_IsSavedEditedAndDeleted_WithItsTeam()
+        wf_Setup(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmTask
+            lo_Form.Show()
+            lo_Form.txtTask.Text = "Design"
+            lo_Form.txtDescription.Text = "Drawings"
+            lo_Form.chkForwardCapture.Checked = True
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record saved!", lo_Helper.LastMessage)
+            Assert.Equal("Task Name", lo_Form.grdTask.Columns(1).HeaderText)
+            Dim ll_ID As Long = wf_Value("SELECT tsID FROM Task WHERE tsName = 'Design' AND tsDescription = 'Drawings' AND tsFwdCapture AND tsIsActive AND tsIncludeInWrkHrs")
+            clsDataStore.Access.InsertStatement("INSERT INTO EmployeeTask(tsID, empID) VALUES (@p0, 2), (@p0, 3)", ll_ID)
+
+            wp_Raise(lo_Form.grdTask, "OnCellClick", 1, 0)
+            Assert.True(lo_Form.chkForwardCapture.Checked)
+            lo_Form.utcTask.Tabs("Employee").Selected = True
+            Assert.Equal(2, lo_Form.grdTEmployee.RowCount)
+            lo_Form.grdTEmployee.CurrentCell = lo_Form.grdTEmployee.Rows(0).Cells(4)
+            lo_Form.tsmiEDdelete.PerformClick()
+            lo_Form.txtTask.Text = "Design work"
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Design work", wf_Value("SELECT tsName FROM Task WHERE tsID = @p0", ll_ID))
+            Assert.Equal(1L, wf_Value("SELECT COUNT(1) FROM EmployeeTask WHERE tsID = @p0", ll_ID))
+
+            ' Deleted with its team.
+            wp_Raise(lo_Form.grdTask, "OnCellClick", 1, 0)
+            lo_Helper.Answer = DialogResult.Yes
+            lo_Form.btnDelete.PerformClick()
+            Assert.Equal("Data Deleted Succesfully", lo_Helper.LastMessage)
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM Task") + wf_Value("SELECT COUNT(1) FROM EmployeeTask"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SubTask_IsSavedEditedAndDeleted()
+        wf_Setup(eEdition.Professional)
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID, tsName, tsIsActive) VALUES (1, 'Design', 1), (2, 'Build', 1)")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmSubTask
+            lo_Form.Show()
+            lo_Form.cboTask.SelectedValue = 2L
+            lo_Form.txtSubTask.Text = "Walls"
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Sub Task Name", lo_Form.grdSubTask.Columns(1).HeaderText)
+            Dim ll_ID As Long = wf_Value("SELECT stsID FROM SubTask WHERE tsID = 2 AND stsName = 'Walls' AND stsIsActive")
+
+            wp_Raise(lo_Form.grdSubTask, "OnCellClick", 1, 0)
+            Assert.Equal(2L, lo_Form.cboTask.SelectedValue)
+            lo_Form.cboTask.SelectedValue = 1L
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(1L, wf_Value("SELECT tsID FROM SubTask WHERE stsID = @p0", ll_ID))
+
+            wp_Raise(lo_Form.grdSubTask, "OnCellClick", 1, 0)
+            lo_Helper.Answer = DialogResult.Yes
+            lo_Form.btnDelete.PerformClick()
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM SubTask"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HolidayList_WithItsDates_IsSavedEditedAndDeleted()
+        wf_Setup(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmHoliday
+            lo_Form.Show()
+            lo_Form.txtHLName.Text = "India"
+            lo_Form.utcHoliday.Tabs("Holiday").Selected = True
+            For Each ld_Date As Date In New Date() {#1/26/2024#, #8/15/2024#}
+                Dim ld_Day As Date = ld_Date
+                lo_Helper.WhenShown(Of frmHolidayList)(Sub(f)
+                                                           f.dtpHolidayDate.Value = ld_Day
+                                                           f.txtHLName.Text = "Day " & ld_Day.Month
+                                                           f.btnSave.PerformClick()
+                                                       End Sub)
+                lo_Form.tsmiHLadd.PerformClick()
+            Next
+            Assert.Equal(2, lo_Form.grdHolidayList.RowCount)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved !", lo_Helper.LastMessage)
+            Assert.Equal("Holiday List Name", lo_Form.grdHoliday.Columns(1).HeaderText)
+            Dim ll_ID As Long = wf_Value("SELECT hlID FROM Holiday WHERE hlName = 'India' AND hlIsActive")
+            Assert.Equal("2024-01-26 Day 1,2024-08-15 Day 8", wf_Value("SELECT group_concat(hllDate || ' ' || hllName) FROM (SELECT * FROM HolidayList WHERE hlID = @p0 ORDER BY hllDate)", ll_ID))
+
+            ' Opened again: the first date moves to the 27th, the second goes.
+            wp_Raise(lo_Form.grdHoliday, "OnCellClick", 1, 0)
+            lo_Form.utcHoliday.Tabs("Holiday").Selected = True
+            Assert.Equal(2, lo_Form.grdHolidayList.RowCount)
+            lo_Form.grdHolidayList.CurrentCell = lo_Form.grdHolidayList.Rows(0).Cells(3)
+            lo_Helper.WhenShown(Of frmHolidayList)(Sub(f)
+                                                       Assert.Equal(#1/26/2024#, f.dtpHolidayDate.Value.Date)
+                                                       f.dtpHolidayDate.Value = #1/27/2024#
+                                                       f.btnSave.PerformClick()
+                                                   End Sub)
+            lo_Form.tsmiHLdit.PerformClick()
+            lo_Form.grdHolidayList.CurrentCell = lo_Form.grdHolidayList.Rows(1).Cells(3)
+            lo_Form.tsmiHLdelete.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("2024-01-27 Day 1", wf_Value("SELECT group_concat(hllDate || ' ' || hllName) FROM HolidayList WHERE hlID = @p0", ll_ID))
+
+            wp_Raise(lo_Form.grdHoliday, "OnCellClick", 1, 0)
+            lo_Helper.Answer = DialogResult.Yes
+            lo_Form.btnDelete.PerformClick()
+            Assert.Equal("Data Deleted Succesfully", lo_Helper.LastMessage)
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM Holiday") + wf_Value("SELECT COUNT(1) FROM HolidayList"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeaveType_IsSavedEditedAndDeleted()
+        wf_Setup(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmLeave
+            lo_Form.Show()
+            lo_Form.txtName.Text = "Casual"
+            lo_Form.txtNoOfDays.Text = "12"
+            lo_Form.chkNeedApproval.Checked = True
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Name", lo_Form.grdLeave.Columns(1).HeaderText)
+            Dim ll_ID As Long = wf_Value("SELECT lvID FROM Leave WHERE lvName = 'Casual' AND lvNoOfDays = 12 AND lvNeedsApproval AND lvIncludeHoliday AND lvIsActive")
+
+            wp_Raise(lo_Form.grdLeave, "OnCellClick", 1, 0)
+            Assert.Equal("12", lo_Form.txtNoOfDays.Text)
+            lo_Form.txtNoOfDays.Text = "10.5"
+            lo_Form.chkIncludeHoliday.Checked = False
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(10.5, wf_Value("SELECT lvNoOfDays FROM Leave WHERE lvID = @p0 AND NOT lvIncludeHoliday", ll_ID))
+
+            wp_Raise(lo_Form.grdLeave, "OnCellClick", 1, 0)
+            lo_Helper.Answer = DialogResult.Yes
+            lo_Form.btnDelete.PerformClick()
+            Assert.Equal("Data Deleted Succesfully", lo_Helper.LastMessage)
+            Assert.Equal(0L, wf_Value("SELECT COUNT(1) FROM Leave"))
+        End Using
+    End Sub
+
+    ''' <summary>Bina's day of 4 March 2024: 3 hours of Design and 2 of Build on project Alpha.</summary>
+    Private Shared Sub wp_AddTimesheet(Optional ByVal OnDay As String = "2024-03-04")
+        clsDataStore.Access.InsertStatement("INSERT INTO Project(PMID, PMName, empID, PMIsActive) VALUES (1, 'Alpha', 1, 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID, tsName, tsIsActive, tsIncludeInWrkHrs) VALUES (1, 'Design', 1, 1), (2, 'Build', 1, 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmID, tmDate, empID, tmNoOfHours, tmNotes) VALUES (1, @p0, 2, 5, 'Busy')", OnDay)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, PMID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours) VALUES (1, 1, 1, '09:00', '12:00', 3), (1, 1, 2, '13:00', '15:00', 2)")
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationTimesheet_ShowsAnEmployeesDay()
+        wf_Setup(eEdition.Professional)
+        wp_AddTimesheet()
+        ObjectForm.gdt_SQLDate = #3/4/2024#
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationTimesheet
+            lo_Form.Show()
+            lo_Form.tvOrgTimesheet.SelectedNode = lo_Form.tvOrgTimesheet.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Bina")
+            Assert.Equal(2, lo_Form.udvDay.CalendarInfo.Appointments.Count)
+            Assert.Equal("Total hrs   5", lo_Form.lblTotal.Text)
+            Assert.Equal("Alpha", lo_Form.grdProjectSummary.Rows(0).Cells(1).Value)
+            Assert.Equal(5.0, lo_Form.grdProjectSummary.Rows(0).Cells(2).Value)
+            Assert.Equal(2, lo_Form.grdTaskSummary.RowCount)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationMonthview_ShowsAnEmployeesHoursPerDay()
+        wf_Setup(eEdition.Professional)
+        wp_AddTimesheet()
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationMonthview
+            lo_Form.Show()
+            lo_Form.tvOrgMonthview.SelectedNode = lo_Form.tvOrgMonthview.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Bina")
+            Dim lo_Appointment = lo_Form.UmvsMonthview.CalendarInfo.Appointments(0)
+            Assert.Equal(1, lo_Form.UmvsMonthview.CalendarInfo.Appointments.Count)
+            Assert.Equal("5 Hrs ", lo_Appointment.Subject)
+            Assert.Equal(#3/4/2024#, lo_Appointment.StartDateTime.Date)
+            lo_Form.btnPrev.PerformClick()
+            Assert.Equal(MonthName(Today.AddMonths(-1).Month, True) & " " & Today.AddMonths(-1).Year, lo_Form.lblMonth.Text)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Theory, InlineData(1), InlineData(2), InlineData(3), InlineData(4), InlineData(5), InlineData(8)>
+    Public Sub Explore_Report(ByVal Edition As Integer)
+        wf_Setup(Edition)
+        wp_AddTimesheet()
+        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvID, lvName, lvIsActive, lvNoOfDays) VALUES (1, 'Casual', 1, 10)")
+        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeLeave(empID, lvID, elvDays) VALUES (2, 1, 10)")
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID, lvID, rlAppliedDate, rlFromDate, rlToDate, rlStatus_syscID) VALUES (2, 1, '2024-03-01', '2024-03-11', '2024-03-12', 6)")
+        clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrcID, usrpID, usrcName, usrcIsActive) VALUES (1, 4, 'Travel', 1), (2, 3, 'Engineer', 1)")
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET empDesig_usrcID = 2, hlID = 1, empReportingMngr_empID = 1")
+        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expID, expDate, expTotalAmount, empID, PMID, expStatus_syscID) VALUES (1, '2024-03-04', 20, 2, 1, 4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO ExpenseDetail(expID, exdType_usrcID, exdAmount) VALUES (1, 1, 20)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID, hlName, hlIsActive) VALUES (1, 'India', 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO HolidayList(hlID, hllDate, hllName) VALUES (1, '2024-03-25', 'Holi')")
+        clsDataStore.Access.InsertStatement("INSERT INTO ForgotTimesheetRequest(empID, ftrDate, ftrTimesheetDate, ftrReason, ftrStatus_syscID) VALUES (2, '2024-03-10', '2024-03-05', 'ill', 4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmID, empID, stmDate, stmFromDate, stmToDate, stmStatus_syscID) VALUES (1, 2, '2024-03-08', '2024-03-04', '2024-03-08', 6)")
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET stmID = 1, tmStatus_syscID = 6")
+        clsDataStore.Access.InsertStatement("INSERT INTO SubTask(tsID, stsName, stsIsActive) VALUES (1, 'Walls', 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Work(PMID, WMName, WMIsActive) VALUES (1, 'Phase 1', 1)")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationReport
+            lo_Form.Show()
+            Dim lo_All As New List(Of TreeNode)
+            Dim lo_Walk As Action(Of TreeNodeCollection) = Nothing
+            lo_Walk = Sub(c)
+                          For Each n As TreeNode In c
+                              lo_All.Add(n)
+                              lo_Walk(n.Nodes)
+                          Next
+                      End Sub
+            lo_Walk(lo_Form.tvOrgReports.Nodes)
+            lo_Form.dtpFromDate.Value = #3/1/2024#
+            lo_Form.dtpToDate.Value = #3/31/2024#
+            For Each n In lo_All
+                lo_Helper.Messages.Clear()
+                lo_Form.tvOrgReports.SelectedNode = n
+                lo_Form.dtpFromDate.Checked = True
+                lo_Form.dtpToDate.Checked = True
+                lo_Form.btnShow.PerformClick()
+                Dim ls_Row As String = ""
+                Dim lo_Table As DataTable = TryCast(lo_Form.grdReports.DataSource, DataTable)
+                If lo_Table IsNot Nothing AndAlso lo_Table.Rows.Count > 0 Then ls_Row = String.Join(";", lo_Table.Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)))
+                Console.WriteLine(Edition & " " & n.Text & " [" & CStr(n.Tag) & "] en=" & lo_Form.btnShow.Enabled & " rows=" & lo_Form.grdReports.Rows.Count & " {" & ls_Row & "} " & String.Join(" | ", lo_Helper.Messages))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LiteDashboard_ShowsThisMonthsProjectsAndHours()
+        wf_Setup(eEdition.Lite)
+        wp_AddTimesheet(Format(Today, "yyyy-MM-dd"))
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmLiteDashboard
+            lo_Form.Show()
+            Assert.Equal("1", lo_Form.lblMnthProjectCount.Text)
+            Assert.Equal("5 hours", lo_Form.lblMnthProjectHours.Text)
+            ' The charts are private to the form: found by name, read late-bound.
+            Dim lo_Chart As Object = lo_Form.Controls.Find("ucMnthPieChartTask", True)(0)
+            Dim lo_Tasks As DataTable = lo_Chart.DataSource
+            Assert.Equal("Build 2|Design 3", String.Join("|", lo_Tasks.Rows.Cast(Of DataRow).Select(Function(r) r("Task") & " " & r("Hours"))))
+            lo_Chart = lo_Form.Controls.Find("chtTimesheet", True)(0)
+            Dim lo_Months As DataTable = lo_Chart.DataSource
+            Assert.Equal(13, lo_Months.Rows.Count)
+            Assert.Equal(5L, lo_Months.Rows(12)("Hours"))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+End Class
