@@ -639,10 +639,10 @@ Partial Public Class frmHoliday
         End Try
     End Sub
     ''' <summary>
-    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
-    ''' its column styles again once the form's tables exist.
+    ''' Under Mono a grid makes its columns anew at each binding (a grid on a tab is bound again when
+    ''' the tab comes up), so the grids get their column styles again once the form's tables exist.
     ''' </summary>
-    Private Sub grdHoliday_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdHoliday.DataBindingComplete
+    Private Sub grdHoliday_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdHoliday.DataBindingComplete, grdHolidayList.DataBindingComplete, grdHlEmployee.DataBindingComplete
         If odt_Employee IsNot Nothing Then wp_AddTblStyles()
     End Sub
 #End Region

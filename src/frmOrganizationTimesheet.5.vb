@@ -2,6 +2,14 @@ Partial Public Class frmOrganizationTimesheet
     Inherits System.Windows.Forms.Form
     Implements IMaster
 
+    ''' <summary>
+    ''' Under Mono a grid makes its columns anew at each binding (a grid in a closed group is bound
+    ''' again when the group opens), so the grids get their column styles again once all are bound.
+    ''' </summary>
+    Private Sub grdProjectSummary_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdProjectSummary.DataBindingComplete, grdTaskSummary.DataBindingComplete, grdLink.DataBindingComplete, grdAttachment.DataBindingComplete, grdFTP.DataBindingComplete, grdExpense.DataBindingComplete
+        If grdExpense.DataSource IsNot Nothing Then wp_AddTableStyles()
+    End Sub
+
     Private Sub wp_AddTableStyles()
         Try
             grdProjectSummary.ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font("Tahoma", 9, FontStyle.Bold, GraphicsUnit.Point)

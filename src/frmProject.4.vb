@@ -65,10 +65,10 @@ Partial Public Class frmProject
         End Try
     End Sub
     ''' <summary>
-    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
-    ''' its column styles again once the form's tables exist.
+    ''' Under Mono a grid makes its columns anew at each binding (a grid on a tab is bound again when
+    ''' the tab comes up), so the grids get their column styles again once the form's tables exist.
     ''' </summary>
-    Private Sub grdProject_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdProject.DataBindingComplete
+    Private Sub grdProject_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdProject.DataBindingComplete, grdProEmployee.DataBindingComplete
         If odt_TeamMembers IsNot Nothing Then wp_AddTableStyles()
     End Sub
 

@@ -728,10 +728,10 @@ Public Class frmTask : Implements ITransaction
 
     End Sub
     ''' <summary>
-    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
-    ''' its column styles again once the form's tables exist.
+    ''' Under Mono a grid makes its columns anew at each binding (a grid on a tab is bound again when
+    ''' the tab comes up), so the grids get their column styles again once the form's tables exist.
     ''' </summary>
-    Private Sub grdTask_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdTask.DataBindingComplete
+    Private Sub grdTask_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdTask.DataBindingComplete, grdTEmployee.DataBindingComplete
         If odt_TeamMembers IsNot Nothing Then wp_AddTableStyles()
     End Sub
 

@@ -44,6 +44,7 @@ Public Class OrganizationTests
             lo_Form.utcProject.Tabs("Employee").Selected = True
             lo_Form.tsmiEDadd.PerformClick()
             Assert.Equal(2, lo_Form.grdProEmployee.RowCount)
+            Assert.Equal("Employee Name", lo_Form.grdProEmployee.Columns(4).HeaderText)
             lo_Form.btnSave.PerformClick()
             Assert.Equal(New String() {"2 item(s) added", "Record Saved!"}, lo_Helper.Messages.ToArray())
             ' The list, filled again, keeps its look.
@@ -140,6 +141,7 @@ Public Class OrganizationTests
             lo_Form.Show()
             lo_Form.txtHLName.Text = "India"
             lo_Form.utcHoliday.Tabs("Holiday").Selected = True
+            Assert.False(lo_Form.grdHolidayList.Columns("HldStaticID").Visible)
             For Each ld_Date As Date In New Date() {#1/26/2024#, #8/15/2024#}
                 Dim ld_Day As Date = ld_Date
                 lo_Helper.WhenShown(Of frmHolidayList)(Sub(f)
@@ -208,6 +210,126 @@ Public Class OrganizationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Masters_RefuseAnEmptyNameAndOtherMistakes()
+        wf_Setup(eEdition.Professional)
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID, tsName, tsIsActive) VALUES (1, 'Design', 1)")
+        Using lo_Helper As New FormTestHelper
+            Using lo_Form As New frmProject
+                lo_Form.LoadProject = 13
+                lo_Form.Show()
+                lo_Form.txtEstimatedHours.Text = "many"
+                lo_Form.dtpStartDate.Value = #3/10/2024#
+                lo_Form.dtpEndDate.Checked = True
+                lo_Form.dtpEndDate.Value = #3/1/2024#
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please enter Project Name", lo_Form.epProject.GetError(lo_Form.txtProjectName))
+                Assert.Equal("Please select a Project Manager", lo_Form.epProject.GetError(lo_Form.cboproManager))
+                Assert.Equal("Please enter the value in numeric form", lo_Form.epProject.GetError(lo_Form.txtEstimatedHours))
+                Assert.Equal("To date cannot be less than Start date", lo_Form.epProject.GetError(lo_Form.dtpEndDate))
+            End Using
+            Using lo_Form As New frmTask
+                lo_Form.Show()
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please enter Task Name", lo_Form.epTask.GetError(lo_Form.txtTask))
+            End Using
+            Using lo_Form As New frmSubTask
+                lo_Form.Show()
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please select the Task", lo_Form.epSubTask.GetError(lo_Form.cboTask))
+                Assert.Equal("Please enter Sub Task Name", lo_Form.epSubTask.GetError(lo_Form.txtSubTask))
+            End Using
+            Using lo_Form As New frmHoliday
+                lo_Form.Show()
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please enter the Name", lo_Form.epHoliday.GetError(lo_Form.txtHLName))
+                Assert.Equal("Please enter Holiday", lo_Form.epHoliday.GetError(lo_Form.grdHolidayList))
+                ' A second holiday on the same date is refused by the date dialog.
+                lo_Form.utcHoliday.Tabs("Holiday").Selected = True
+                For Each ls_Name As String In New String() {"Holi", "Again"}
+                    Dim ls_Holiday As String = ls_Name
+                    lo_Helper.WhenShown(Of frmHolidayList)(Sub(f)
+                                                               f.dtpHolidayDate.Value = #3/25/2024#
+                                                               f.txtHLName.Text = ls_Holiday
+                                                               f.btnSave.PerformClick()
+                                                               If f.Visible Then
+                                                                   ls_Holiday = f.epHolidayList.GetError(f.dtpHolidayDate)
+                                                                   f.Close()
+                                                               End If
+                                                           End Sub)
+                    lo_Form.tsmiHLadd.PerformClick()
+                    If ls_Name = "Again" Then Assert.Equal("Holiday already added of this date", ls_Holiday)
+                Next
+                Assert.Equal(1, lo_Form.grdHolidayList.RowCount)
+            End Using
+            Using lo_Form As New frmLeave
+                lo_Form.Show()
+                lo_Form.txtNoOfDays.Text = "ten"
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please enter Leave Name", lo_Form.epLeave.GetError(lo_Form.txtName))
+                Assert.Equal("Please enter no. of days in numeric form", lo_Form.epLeave.GetError(lo_Form.txtNoOfDays))
+            End Using
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+        Assert.Equal(0L, wf_Value("SELECT (SELECT COUNT(1) FROM Project) + (SELECT COUNT(1) FROM Task) - 1 + (SELECT COUNT(1) FROM SubTask) + (SELECT COUNT(1) FROM Holiday) + (SELECT COUNT(1) FROM Leave)"))
+    End Sub
+
+    ''' <summary>Deletes the first row of the master's list, answering Yes, and returns the message.</summary>
+    Private Shared Function wf_DeleteFirst(ByVal Helper As FormTestHelper, ByVal Form As Form, ByVal Grid As DataGridView, ByVal Delete As ToolStripButton) As String
+        Form.Show()
+        wp_Raise(Grid, "OnCellClick", 1, 0)
+        Helper.Answer = DialogResult.Yes
+        Delete.PerformClick()
+        Form.Close()
+        Return Helper.LastMessage
+    End Function
+
+    <Fact>
+    Public Sub Delete_IsRefusedWhileTheRecordIsInUse()
+        wf_Setup(eEdition.Professional)
+        wp_AddTimesheet()
+        clsDataStore.Access.InsertStatement("INSERT INTO SubTask(stsID, tsID, stsName, stsIsActive) VALUES (1, 1, 'Walls', 1), (2, 2, 'Roof', 1)")
+        clsDataStore.Access.UpdateStatement("UPDATE TimesheetDetail SET stsID = 1")
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID, hlName, hlIsActive) VALUES (1, 'India', 1)")
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET hlID = 1 WHERE empID = 2")
+        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvID, lvName, lvIsActive, lvNoOfDays) VALUES (1, 'Casual', 1, 10)")
+        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeLeave(empID, lvID, elvDays) VALUES (2, 1, 10)")
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Project As New frmProject With {.LoadProject = 13}
+            Assert.Equal("Project cannot be deleted " & vbCrLf & "Project already used in TimeSheet", wf_DeleteFirst(lo_Helper, lo_Project, lo_Project.grdProject, lo_Project.btnDelete))
+            ' Build (the list's first task) has the subtask Roof.
+            Dim lo_Task As New frmTask
+            Assert.Equal("Task cannot be deleted " & vbCrLf & "Task already used in TimeSheet or SubTask", wf_DeleteFirst(lo_Helper, lo_Task, lo_Task.grdTask, lo_Task.btnDelete))
+            ' Walls (the list's first subtask) is in Bina's timesheet.
+            Dim lo_SubTask As New frmSubTask
+            Assert.Equal("Sub Task cannot be deleted " & vbNewLine & "Sub Task already used in TimeSheet", wf_DeleteFirst(lo_Helper, lo_SubTask, lo_SubTask.grdSubTask, lo_SubTask.btnDelete))
+            Dim lo_Holiday As New frmHoliday
+            Assert.Equal("Holiday cannot be deleted  " & vbCrLf & "Holiday already in used.", wf_DeleteFirst(lo_Helper, lo_Holiday, lo_Holiday.grdHoliday, lo_Holiday.btnDelete))
+            Dim lo_Leave As New frmLeave
+            Assert.Equal("Leave cannot be deleted  " & vbNewLine & "Leave already in used.", wf_DeleteFirst(lo_Helper, lo_Leave, lo_Leave.grdLeave, lo_Leave.btnDelete))
+        End Using
+        Assert.Equal(1L + 2 + 2 + 1 + 1, wf_Value("SELECT (SELECT COUNT(1) FROM Project) + (SELECT COUNT(1) FROM Task) + (SELECT COUNT(1) FROM SubTask) + (SELECT COUNT(1) FROM Holiday) + (SELECT COUNT(1) FROM Leave)"))
+    End Sub
+
+    <Fact>
+    Public Sub HolidayLists_StandardEditionKeepsOne()
+        wf_Setup(eEdition.Standard)
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID, hlName, hlIsActive) VALUES (1, 'India', 1)")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmHoliday
+            lo_Form.Show()
+            lo_Form.txtHLName.Text = "Second"
+            lo_Form.utcHoliday.Tabs("Holiday").Selected = True
+            lo_Helper.WhenShown(Of frmHolidayList)(Sub(f)
+                                                       f.txtHLName.Text = "Day"
+                                                       f.btnSave.PerformClick()
+                                                   End Sub)
+            lo_Form.tsmiHLadd.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("You Can Enter only one Holiday list", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal(1L, wf_Value("SELECT COUNT(1) FROM Holiday"))
+    End Sub
+
     ''' <summary>Bina's day of 4 March 2024: 3 hours of Design and 2 of Build on project Alpha.</summary>
     Private Shared Sub wp_AddTimesheet(Optional ByVal OnDay As String = "2024-03-04")
         clsDataStore.Access.InsertStatement("INSERT INTO Project(PMID, PMName, empID, PMIsActive) VALUES (1, 'Alpha', 1, 1)")
@@ -229,6 +351,32 @@ Public Class OrganizationTests
             Assert.Equal("Alpha", lo_Form.grdProjectSummary.Rows(0).Cells(1).Value)
             Assert.Equal(5.0, lo_Form.grdProjectSummary.Rows(0).Cells(2).Value)
             Assert.Equal(2, lo_Form.grdTaskSummary.RowCount)
+            Assert.Equal("Project Name", lo_Form.grdProjectSummary.Columns(1).HeaderText)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The month shows the chosen employee's holidays in orange, whether or not the month has a
+    ''' timesheet, and the days with a timesheet in bold.
+    ''' </summary>
+    <Fact>
+    Public Sub OrganizationTimesheet_MarksTheMonthsHolidaysAndTimesheetDays()
+        wf_Setup(eEdition.Professional)
+        wp_AddTimesheet()
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID, hlName, hlIsActive) VALUES (1, 'India', 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO HolidayList(hlID, hllDate, hllName) VALUES (1, '2024-03-25', 'Holi')")
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET hlID = 1 WHERE empID IN (2, 3)")
+        ObjectForm.gdt_SQLDate = #3/4/2024#
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationTimesheet
+            lo_Form.Show()
+            Dim lo_Look = lo_Form.UltraCalendarLook1
+            For Each ls_Name As String In New String() {"Chand", "Bina"}
+                lo_Form.tvOrgTimesheet.SelectedNode = lo_Form.tvOrgTimesheet.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = ls_Name)
+                Assert.Equal(Drawing.Color.Orange, lo_Look.GetDayLook(#3/25/2024#, True).Appearance.ForeColor)
+                Assert.Equal("Holi", lo_Look.GetDayLook(#3/25/2024#, True).Tag)
+            Next
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, lo_Look.DaysOfYearLook(#3/4/2024#).Appearance.FontData.Bold)
             Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
@@ -250,48 +398,28 @@ Public Class OrganizationTests
         End Using
     End Sub
 
-    <Theory, InlineData(1), InlineData(2), InlineData(3), InlineData(4), InlineData(5), InlineData(8)>
-    Public Sub Explore_Report(ByVal Edition As Integer)
-        wf_Setup(Edition)
+    <Fact>
+    Public Sub OrganizationReport_ShowsTheChosenReportForTheChosenDates()
+        wf_Setup(eEdition.Enterprise)
         wp_AddTimesheet()
-        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvID, lvName, lvIsActive, lvNoOfDays) VALUES (1, 'Casual', 1, 10)")
-        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeLeave(empID, lvID, elvDays) VALUES (2, 1, 10)")
-        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID, lvID, rlAppliedDate, rlFromDate, rlToDate, rlStatus_syscID) VALUES (2, 1, '2024-03-01', '2024-03-11', '2024-03-12', 6)")
-        clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrcID, usrpID, usrcName, usrcIsActive) VALUES (1, 4, 'Travel', 1), (2, 3, 'Engineer', 1)")
-        clsDataStore.Access.UpdateStatement("UPDATE Employee SET empDesig_usrcID = 2, hlID = 1, empReportingMngr_empID = 1")
-        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expID, expDate, expTotalAmount, empID, PMID, expStatus_syscID) VALUES (1, '2024-03-04', 20, 2, 1, 4)")
-        clsDataStore.Access.InsertStatement("INSERT INTO ExpenseDetail(expID, exdType_usrcID, exdAmount) VALUES (1, 1, 20)")
-        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID, hlName, hlIsActive) VALUES (1, 'India', 1)")
-        clsDataStore.Access.InsertStatement("INSERT INTO HolidayList(hlID, hllDate, hllName) VALUES (1, '2024-03-25', 'Holi')")
-        clsDataStore.Access.InsertStatement("INSERT INTO ForgotTimesheetRequest(empID, ftrDate, ftrTimesheetDate, ftrReason, ftrStatus_syscID) VALUES (2, '2024-03-10', '2024-03-05', 'ill', 4)")
-        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmID, empID, stmDate, stmFromDate, stmToDate, stmStatus_syscID) VALUES (1, 2, '2024-03-08', '2024-03-04', '2024-03-08', 6)")
-        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET stmID = 1, tmStatus_syscID = 6")
-        clsDataStore.Access.InsertStatement("INSERT INTO SubTask(tsID, stsName, stsIsActive) VALUES (1, 'Walls', 1)")
-        clsDataStore.Access.InsertStatement("INSERT INTO Work(PMID, WMName, WMIsActive) VALUES (1, 'Phase 1', 1)")
         Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationReport
             lo_Form.Show()
-            Dim lo_All As New List(Of TreeNode)
-            Dim lo_Walk As Action(Of TreeNodeCollection) = Nothing
-            lo_Walk = Sub(c)
-                          For Each n As TreeNode In c
-                              lo_All.Add(n)
-                              lo_Walk(n.Nodes)
-                          Next
-                      End Sub
-            lo_Walk(lo_Form.tvOrgReports.Nodes)
+            lo_Form.tvOrgReports.SelectedNode = lo_Form.tvOrgReports.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Tag = TreeNodeType.Report_Timesheet_ProjectSummary)
+            ' Chosen, the report shows this month; the custom date filter shows March 2024.
+            lo_Form.tsmiCustom.PerformClick()
             lo_Form.dtpFromDate.Value = #3/1/2024#
             lo_Form.dtpToDate.Value = #3/31/2024#
-            For Each n In lo_All
-                lo_Helper.Messages.Clear()
-                lo_Form.tvOrgReports.SelectedNode = n
-                lo_Form.dtpFromDate.Checked = True
-                lo_Form.dtpToDate.Checked = True
-                lo_Form.btnShow.PerformClick()
-                Dim ls_Row As String = ""
-                Dim lo_Table As DataTable = TryCast(lo_Form.grdReports.DataSource, DataTable)
-                If lo_Table IsNot Nothing AndAlso lo_Table.Rows.Count > 0 Then ls_Row = String.Join(";", lo_Table.Rows(0).ItemArray.Select(Function(o) Convert.ToString(o)))
-                Console.WriteLine(Edition & " " & n.Text & " [" & CStr(n.Tag) & "] en=" & lo_Form.btnShow.Enabled & " rows=" & lo_Form.grdReports.Rows.Count & " {" & ls_Row & "} " & String.Join(" | ", lo_Helper.Messages))
-            Next
+            lo_Form.btnShow.PerformClick()
+            Dim lo_Report As DataTable = lo_Form.grdReports.DataSource
+            ' Bina's 5 hours on Alpha at 10 an hour.
+            Assert.Equal("Bina|Alpha|5|50", String.Join("|", lo_Report.Rows.Cast(Of DataRow).Select(Function(r) r("Employee Name") & "|" & r("Project") & "|" & r("No of Hours Worked") & "|" & r("Cost"))))
+            Assert.Equal("Timesheet - Project Summary", lo_Form.lblText.Text)
+
+            ' A to date before the from date finds nothing.
+            lo_Form.dtpToDate.Value = #2/1/2024#
+            lo_Form.btnShow.PerformClick()
+            Assert.Equal(0, CType(lo_Form.grdReports.DataSource, DataTable).Rows.Count)
+            Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
 

@@ -21,7 +21,9 @@ Namespace Infragistics.Win.UltraWinSchedule
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>The look of one date; it keeps its appearance and tag until DaysOfYearLook.Reset.</summary>
+        ''' <summary>The look of one date; it keeps its appearance and tag until the caller changes them
+        ''' (DaysOfYearLook.Reset leaves it: the program's views give their coloured days back their plain
+        ''' colour themselves).</summary>
         Public Function GetDayLook(d As Date, create As Boolean) As DayLook
             OnChanged()
             Return FindDayLook(d, create)
@@ -35,11 +37,6 @@ Namespace Infragistics.Win.UltraWinSchedule
             End If
             Return result
         End Function
-
-        Friend Sub ClearDayLooks()
-            dayLooks.Clear()
-            OnChanged()
-        End Sub
 
         Public ReadOnly Property DaysOfYearLook As DaysOfYearLookCollection
         Public ReadOnly Property DaysOfWeekLook As New DaysOfWeekLookCollection()
@@ -97,10 +94,10 @@ Namespace Infragistics.Win.UltraWinSchedule
             Return result
         End Function
 
-        ''' <summary>Drops every per-date look (these and the day looks), so all days paint plain again.</summary>
+        ''' <summary>Drops every day-of-year look, so those days paint plain again.</summary>
         Public Sub Reset()
             looks.Clear()
-            owner.ClearDayLooks()
+            owner.OnChanged()
         End Sub
     End Class
 
