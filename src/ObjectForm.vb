@@ -38,8 +38,8 @@ Module ObjectForm
     Public objfrmDesignation As frmDesignation
     Public objfrmEmpProject As frmEmpProject
     Public objfrmEmpTask As frmEmpTask
-    Public objfrmAhcProject As frmAdhProject
-    Public objfrmAhcEmployee As frmAdhEmployee
+    Public objfrmAhcProject As frmEmpProject
+    Public objfrmAhcEmployee As frmTeamMember
     Public objfrmHoliday As frmHoliday
     Public objfrmLeave As frmLeave
     Public objfrmProfileRights As frmProfileRights

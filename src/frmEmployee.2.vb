@@ -354,6 +354,78 @@ Partial Public Class frmEmployee
 
     End Sub
 
+    ''' <summary>
+    ''' Updates the loaded employee, then writes its lists as the grids left them (wp_EditList); a
+    ''' kept leave quota is updated too. Activating an inactive employee takes a user, as adding one
+    ''' does, so wf_CanAddEmployee's user limit holds.
+    ''' </summary>
+    Private Sub wp_Edit() Implements ITransaction.wp_Edit
+        Dim lt_DataAccess As New clsDataStore.Access.Transaction
+        Dim lf_ID = Function(Combo As ComboBox) If(IsNothing(Combo.SelectedValue), 0L, CLng(Combo.SelectedValue))
+        Try
+            If clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM Employee WHERE empLoginID = @p0 AND empID <> @p1", Trim(txtLogin.Text), wl_EmpID) > 0 Then
+                epEmployee.SetError(txtLogin, "Login ID already exist")
+                utcEmployee.Tabs("Login Details").Selected = True
+                txtLogin.Focus()
+                Exit Sub
+            End If
+            epEmployee.SetError(txtLogin, "")
+            If chkIsActive.Checked AndAlso Not CBool(clsDataStore.Access.GetSingleValue("SELECT empIsActive FROM Employee WHERE empID = @p0", wl_EmpID)) AndAlso Not wf_CanAddEmployee() Then
+                MsgBox("You have exceeded the maximum user limit" & vbCrLf & " Kindly deactivate current employee.", MsgBoxStyle.Information, "TimeTracker")
+                Exit Sub
+            End If
+
+            lt_DataAccess.BeginTransaction()
+            lt_DataAccess.UpdateStatement("UPDATE Employee SET empName = @p0, empAddress = @p1, empTelNo = @p2, empMobileNo = @p3, empEmail = @p4, " & _
+                "empDesig_usrcID = @p5, empJoinDate = @p6, empLeaveDate = @p7, empLeaveReason_usrcID = @p8, empNotes = @p9, empLoginID = @p10, " & _
+                "empPassword = @p11, profID = @p12, empCostPerHr = @p13, empLOB = @p14, empLOC = @p15, empCC = @p16, empBaseHrs = @p17, " & _
+                "empBackdtEntryDays = @p18, empReportingMngr_empID = @p19, hlID = @p20, empLeaveEffectiveDate = @p21, empOTCostPerHr = @p22, " & _
+                "empIsActive = @p23 WHERE empID = @p24",
+                Trim(txtEmpName.Text), Trim(txtEmpAddress.Text), Trim(txtEmpTelephoneNo.Text), Trim(txtEmpMobileNo.Text), Trim(txtEmpEMail.Text),
+                lf_ID(cboDesignation), Format(dtpJoinDate.Value.Date, "yyyy-MM-dd"), If(dtpLeaveDate.Checked, CObj(Format(dtpLeaveDate.Value.Date, "yyyy-MM-dd")), DBNull.Value),
+                lf_ID(cboLeavingReason), Trim(txtRemarks.Text), Trim(txtLogin.Text), Trim(txtPassword.Text), lf_ID(cboProfile),
+                If(IsNumeric(txtCost.Text), Math.Round(CDbl(txtCost.Text), 2), 0), If(Trim(txtLOB.Text) = "", "0", Trim(txtLOB.Text)),
+                If(Trim(txtLOC.Text) = "", "0", Trim(txtLOC.Text)), If(Trim(txtCC.Text) = "", "0", Trim(txtCC.Text)),
+                If(IsNumeric(txtBaseHrs.Text), CDbl(txtBaseHrs.Text), 0), If(IsNumeric(txtBDED.Text), CLng(txtBDED.Text), 0),
+                lf_ID(cboReportingManager), lf_ID(cboHldLst), Format(dtpEffectiveDate.Value.Date, "yyyy-MM-dd"),
+                If(IsNumeric(txtOTCPH.Text), Math.Round(CDbl(txtOTCPH.Text), 2), 0), chkIsActive.Checked, wl_EmpID)
+
+            For Each lr_Row As DataRow In odt_EmpLeave.Rows
+                If lr_Row("IsDeleted") = False AndAlso lr_Row("elvID") > 0 Then
+                    lt_DataAccess.UpdateStatement("UPDATE EmployeeLeave SET elvDays = @p0 WHERE elvID = @p1", lr_Row("elvDays"), lr_Row("elvID"))
+                End If
+            Next
+            wp_EditList(lt_DataAccess, odt_Project, "epID", "DELETE FROM EmployeeProject WHERE epID = @p0", "INSERT INTO EmployeeProject(empID,pmID) VALUES(@p0,@p1)", "PMID")
+            wp_EditList(lt_DataAccess, odt_Task, "ETID", "DELETE FROM EmployeeTask WHERE etID = @p0", "INSERT INTO EmployeeTask(empID,tsID) VALUES(@p0,@p1)", "TSID")
+            wp_EditList(lt_DataAccess, odt_AhcPro, "AhProID", "DELETE FROM AdhocProjectEmployee WHERE apeID = @p0", "INSERT INTO AdhocProjectEmployee(empID,pmID) VALUES(@p0,@p1)", "PMID")
+            wp_EditList(lt_DataAccess, odt_AhcEmp, "AhEmpID", "DELETE FROM AdhocEmployee WHERE ateID = @p0", "INSERT INTO AdhocEmployee(ateReportingMngr_EmpID,empID) VALUES(@p0,@p1)", "EmpID")
+            wp_EditList(lt_DataAccess, odt_EmpLeave, "elvID", "DELETE FROM EmployeeLeave WHERE elvID = @p0", "INSERT INTO EmployeeLeave(empID,lvID,elvDays) VALUES(@p0,@p1,@p2)", "lvID", "elvDays")
+
+            lt_DataAccess.CommitTransaction()
+            MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
+            wp_Clear()
+            wp_Fill()
+
+        Catch ex As Exception
+            lt_DataAccess.RollbackTransaction()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes one list of the employee: a loaded row (Key above 0) flagged deleted is deleted, and a
+    ''' new row (Key 0) that is kept is inserted with the employee's id and the values of Columns.
+    ''' </summary>
+    Private Sub wp_EditList(ByVal Tran As clsDataStore.Access.Transaction, ByVal List As DataTable, ByVal Key As String, ByVal DeleteSQL As String, ByVal InsertSQL As String, ByVal ParamArray Columns() As String)
+        For Each lr_Row As DataRow In List.Rows
+            If lr_Row("IsDeleted") = True Then
+                If lr_Row(Key) > 0 Then Tran.DeleteStatement(DeleteSQL, lr_Row(Key))
+            ElseIf lr_Row(Key) = 0 Then
+                Tran.InsertStatement(InsertSQL, New Object() {wl_EmpID}.Concat(Columns.Select(Function(ls_Column) lr_Row(ls_Column))).ToArray())
+            End If
+        Next
+    End Sub
+
 #End Region
 
 #End Region

@@ -635,7 +635,7 @@ FinishHim:
 
 
     Private Sub btnAdProAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdProAdd.Click
-        Dim lfrm_AddAdProject As New frmAdhProject
+        Dim lfrm_AddAdProject As New frmEmpProject
 
         Try
             lfrm_AddAdProject.StaticID = 0

@@ -7,12 +7,12 @@ Partial Public Class frmEmployee
 #Region "       Adhoc Employee  "
     Private Sub btnAdEmpAdd_Click(ByVal sender As System.Object, _
                                          ByVal e As System.EventArgs) Handles btnAdEmpAdd.Click
-        Dim wof_Ahcemp As frmAdhEmployee = New frmAdhEmployee
+        Dim wof_Ahcemp As frmTeamMember = New frmTeamMember
         Try
             ' A StaticID of 0 opens the ad hoc employee form for a new entry, working against
             ' odt_AhcEmp.
             wof_Ahcemp.StaticID = 0
-            wof_Ahcemp.Employee = odt_AhcEmp
+            wof_Ahcemp.odt_TeamMembers = odt_AhcEmp
             wof_Ahcemp.ShowDialog()
 
         Catch ex As Exception
@@ -175,7 +175,7 @@ Partial Public Class frmEmployee
 
     Private Sub btnLeaveAdd_Click(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs) Handles btnLeaveAdd.Click
-        Dim wof_emplv As frmEmpLeaves = New frmEmpLeaves
+        Dim wof_emplv As frmEmployeeLeave = New frmEmployeeLeave
         Try
             ' A StaticID of 0 opens the leave form for a new entry, working against odt_EmpLeave.
             wof_emplv.StaticID = 0

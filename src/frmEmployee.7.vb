@@ -415,7 +415,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub tsmiAdhocProjectAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAdhocProjectAdd.Click
-        Dim objApro As New frmAdhProject
+        Dim objApro As New frmEmpProject
         Try
             objApro.StaticID = 0
             objApro.Project = odt_AhcPro
@@ -436,10 +436,10 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub tsmiAdhocEmployeeAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAdhocEmployeeAdd.Click
-        Dim objemp As New frmAdhEmployee
+        Dim objemp As New frmTeamMember
         Try
             objemp.StaticID = 0
-            objemp.Employee = odt_AhcEmp
+            objemp.odt_TeamMembers = odt_AhcEmp
             objemp.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -520,7 +520,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub tsmiLeaveAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLeaveAdd.Click
-        Dim objLeave As New frmEmpLeaves
+        Dim objLeave As New frmEmployeeLeave
         Try
             objLeave.StaticID = 0
             objLeave.Leaves = odt_EmpLeave

@@ -96,10 +96,22 @@ Public Class frmEmployeeLeave
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new entry picks its leave from the active leaves in cboEmpLeaves, shown in place of the
+    ''' read-only leave name that an edit shows.
+    ''' </summary>
     Private Sub wp_Fill() Implements IMaster.wp_Fill
 
         Try
-
+            If wl_EmpLeave = 0 Then
+                cboEmpLeaves.DisplayMember = "lvName"
+                cboEmpLeaves.ValueMember = "lvID"
+                cboEmpLeaves.DataSource = clsDataStore.Access.FillStatement("SELECT lvID, lvName FROM Leave WHERE lvIsActive = @p0 ORDER BY lvName", True)
+                cboEmpLeaves.SelectedIndex = -1
+                cboEmpLeaves.Bounds = txtLeave.Bounds
+                cboEmpLeaves.Visible = True
+                txtLeave.Visible = False
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

@@ -586,10 +586,10 @@ Partial Public Class frmHoliday
 
 #Region "Add Employee"
     Private Sub btnAddEmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddEmp.Click
-        Dim odfrmEmp As New frmHolidayEmployee
+        Dim odfrmEmp As New frmTeamMember
         Try
             odfrmEmp.StaticID = 0
-            odfrmEmp.odt_HolidayEmployee = odt_Employee
+            odfrmEmp.odt_TeamMembers = odt_Employee
             odfrmEmp.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -996,11 +996,11 @@ Partial Public Class frmHoliday
 #Region " Context Menu Events"
 #Region "Employee Addform"
     Private Sub tsmiEmpAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiEmpAdd.Click
-        Dim odfrmEmp As New frmHolidayEmployee
+        Dim odfrmEmp As New frmTeamMember
         Me.Cursor = Cursors.WaitCursor
         Try
             odfrmEmp.StaticID = 0
-            odfrmEmp.odt_HolidayEmployee = odt_Employee
+            odfrmEmp.odt_TeamMembers = odt_Employee
             odfrmEmp.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")

@@ -740,7 +740,7 @@ Public Class frmTask : Implements ITransaction
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
-            Dim lo_TMForm As New frmTaskTMember
+            Dim lo_TMForm As New frmTeamMember
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
@@ -884,7 +884,7 @@ Public Class frmTask : Implements ITransaction
         Cursor = Cursors.WaitCursor
         Try
 
-            Dim lo_TMForm As New frmTaskTMember
+            Dim lo_TMForm As New frmTeamMember
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
