@@ -18,12 +18,16 @@ Public Class MastersTests
     End Sub
 
     ''' <summary>
-    ''' The organization's administrator (profile 1, every right) is signed in.
+    ''' The organization's administrator (profile 1, every right) is signed in, and the main menu
+    ''' follows the rights as at the sign-in. The forms open on their own: no main window is shown, so
+    ''' none is their MDI parent.
     ''' </summary>
     Private Shared Sub SignInAdmin()
         TestDatabase.Create()
         gl_EmpID = 1
         gl_ProfileID = 1
+        gp_CheckViewRights(gl_EmpID)
+        ow_Main = Nothing
     End Sub
 
     Private Shared Function AddProject(ByVal Name As String, ByVal Manager As Long) As Long
@@ -155,35 +159,42 @@ Public Class MastersTests
     <Fact>
     Public Sub Parameter_RefusesEmptyDuplicateAndUsedNames_AndOpensOnTheTypeTheEmployeeFormAsksFor()
         SignInAdmin()
-        Using lo_Helper As New FormTestHelper
-            Dim lo_Employee As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
-            lo_Employee.Show()
-            lo_Employee.btnEmployee.PerformClick()
-            Dim lo_Form As frmParameter = objfrmParameter
-            Assert.Equal(eUserParent.Designation, lo_Form.cboType.SelectedValue)
+        ' An edition whose employee form offers the designation button (Lite, Basic and Standard hide it).
+        Dim ll_Edition As Long = lg_Edition
+        lg_Edition = eEdition.Professional
+        Try
+            Using lo_Helper As New FormTestHelper
+                Dim lo_Employee As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
+                lo_Employee.Show()
+                lo_Employee.btnEmployee.PerformClick()
+                Dim lo_Form As frmParameter = objfrmParameter
+                Assert.Equal(eUserParent.Designation, lo_Form.cboType.SelectedValue)
 
-            lo_Form.btnSave.PerformClick()
-            Assert.Equal("Please enter the Name", lo_Form.epParameter.GetError(lo_Form.txtParaName))
-            lo_Form.txtParaName.Text = "Analyst"
-            lo_Form.btnSave.PerformClick()
-            lo_Form.txtParaName.Text = "analyst"
-            lo_Form.btnSave.PerformClick()
-            Assert.Equal("Name already exists for this Type", lo_Form.epParameter.GetError(lo_Form.txtParaName))
-            lo_Form.cboType.SelectedValue = eUserParent.LeavingReason
-            lo_Form.txtParaName.Text = "Analyst"
-            lo_Form.btnSave.PerformClick()
-            Assert.Equal(2L, Count("SELECT COUNT(1) FROM usrChild WHERE usrcName = 'Analyst'"))
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Please enter the Name", lo_Form.epParameter.GetError(lo_Form.txtParaName))
+                lo_Form.txtParaName.Text = "Analyst"
+                lo_Form.btnSave.PerformClick()
+                lo_Form.txtParaName.Text = "analyst"
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Name already exists for this Type", lo_Form.epParameter.GetError(lo_Form.txtParaName))
+                lo_Form.cboType.SelectedValue = eUserParent.LeavingReason
+                lo_Form.txtParaName.Text = "Analyst"
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal(2L, Count("SELECT COUNT(1) FROM usrChild WHERE usrcName = 'Analyst'"))
 
-            clsDataStore.Access.UpdateStatement("UPDATE Employee SET empDesig_usrcID = (SELECT usrcID FROM usrChild WHERE usrpID = @p0)", eUserParent.Designation)
-            lo_Helper.Answer = DialogResult.Yes
-            lo_Form.cboType.SelectedValue = eUserParent.Designation
-            ClickRow(lo_Form.grdParameter, 0)
-            lo_Form.btnDelete.PerformClick()
-            Assert.StartsWith("Parameter cannot be deleted", lo_Helper.LastMessage)
-            Assert.Equal(2L, Count("SELECT COUNT(1) FROM usrChild"))
-            lo_Form.Close()
-            lo_Employee.Close()
-        End Using
+                clsDataStore.Access.UpdateStatement("UPDATE Employee SET empDesig_usrcID = (SELECT usrcID FROM usrChild WHERE usrpID = @p0)", eUserParent.Designation)
+                lo_Helper.Answer = DialogResult.Yes
+                lo_Form.cboType.SelectedValue = eUserParent.Designation
+                ClickRow(lo_Form.grdParameter, 0)
+                lo_Form.btnDelete.PerformClick()
+                Assert.StartsWith("Parameter cannot be deleted", lo_Helper.LastMessage)
+                Assert.Equal(2L, Count("SELECT COUNT(1) FROM usrChild"))
+                lo_Form.Close()
+                lo_Employee.Close()
+            End Using
+        Finally
+            lg_Edition = ll_Edition
+        End Try
     End Sub
 
     ''' <summary>
@@ -263,6 +274,202 @@ Public Class MastersTests
             lo_Form.btnDelete.PerformClick()
             Assert.StartsWith("Profile cannot be deleted", lo_Helper.LastMessage)
             Assert.Equal(1L, Count("SELECT COUNT(1) FROM Profile WHERE profID = 1"))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Ticks an item of a picker's checked list as the user does (the item is selected first). The
+    ''' pickers' OK is clicked after the helper's turn (BeginInvoke), so that the helper answers the
+    ''' message box it shows.
+    ''' </summary>
+    Private Shared Sub Pick(ByVal List As CheckedListBox, ByVal Text As String)
+        List.SelectedIndex = Enumerable.Range(0, List.Items.Count).First(Function(i) List.GetItemText(List.Items(i)) = Text)
+        List.SetItemChecked(List.SelectedIndex, True)
+    End Sub
+
+    <Fact>
+    Public Sub Employee_AddedWithItsListsAndEdited_ShowsTheEditWhenReopened()
+        SignInAdmin()
+        Dim ll_Apollo As Long = AddProject("Apollo", 1)
+        AddProject("Gemini", 1)
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsName, tsIsActive) VALUES('Testing', @p0), ('Review', @p0)", True)
+        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvName, lvNoOfDays, lvIsActive) VALUES('Casual', 10, @p0)", True)
+        clsDataStore.Access.InsertStatement("INSERT INTO Employee(empName, profID, empIsActive) VALUES('Ravi', 8, @p0)", True)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
+            lo_Form.Show()
+            lo_Form.txtEmpName.Text = "Asha Rao"
+            lo_Form.txtLogin.Text = "asha"
+            lo_Form.txtPassword.Text = "Secret1"
+            lo_Form.cboProfile.SelectedValue = 8L
+            lo_Helper.WhenShown(Of frmEmpProject)(Sub(f)
+                                                      Pick(f.clbEmpProject, "Apollo")
+                                                      f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.tsmAdd.PerformClick()
+            lo_Helper.WhenShown(Of frmEmpTask)(Sub(f)
+                                                   Pick(f.clbEmpTask, "Testing")
+                                                   f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                               End Sub)
+            lo_Form.tsmiTaskAdd.PerformClick()
+            lo_Helper.WhenShown(Of frmEmployeeLeave)(Sub(f)
+                                                         f.cboEmpLeaves.SelectedIndex = 0
+                                                         f.txtNoOfDays.Text = "12"
+                                                         f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                     End Sub)
+            lo_Form.tsmiLeaveAdd.PerformClick()
+            lo_Helper.WhenShown(Of frmTeamMember)(Sub(f)
+                                                      Pick(f.clbEmployee, "Ravi")
+                                                      f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.tsmiAdhocEmployeeAdd.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Dim ll_Asha As Long = Count("SELECT empID FROM Employee WHERE empLoginID = 'asha'")
+            Assert.Equal(1L, Count("SELECT COUNT(1) FROM EmployeeProject WHERE empID = @p0 AND pmID = @p1", ll_Asha, ll_Apollo))
+            Assert.Equal(1L, Count("SELECT COUNT(1) FROM EmployeeLeave WHERE empID = @p0 AND elvDays = 12", ll_Asha))
+
+            ' Edit: the name, the leave quota, the task taken away, an adhoc project added.
+            ClickRow(lo_Form.grdEmployee, lo_Form.grdEmployee.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "Asha Rao").Index)
+            Assert.Equal(1, lo_Form.grdEmpTask.RowCount)
+            lo_Form.txtEmpName.Text = "Asha R. Rao"
+            lo_Helper.WhenShown(Of frmEmployeeLeave)(Sub(f)
+                                                         f.txtNoOfDays.Text = "15"
+                                                         f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                     End Sub)
+            lo_Form.tsmiLeaveEdit.PerformClick()
+            lo_Form.tsmiTaskDelete.PerformClick()
+            lo_Helper.WhenShown(Of frmEmpProject)(Sub(f)
+                                                      Pick(f.clbEmpProject, "Gemini")
+                                                      f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.tsmiAdhocProjectAdd.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            lo_Form.Close()
+
+            Dim lo_Again As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
+            lo_Again.Show()
+            ClickRow(lo_Again.grdEmployee, lo_Again.grdEmployee.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = ll_Asha).Index)
+            Assert.Equal("Asha R. Rao", lo_Again.txtEmpName.Text)
+            Assert.Equal("asha", lo_Again.txtLogin.Text)
+            Assert.Equal(8L, CLng(lo_Again.cboProfile.SelectedValue))
+            Assert.Equal(New String() {"Apollo"}, lo_Again.grdEmpProject.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("PMName").Value)).ToArray())
+            Assert.Equal(0, lo_Again.grdEmpTask.RowCount)
+            Assert.Equal(15.0, CDbl(lo_Again.grdLeave.Rows(0).Cells("elvDays").Value))
+            Assert.Equal("Ravi", lo_Again.grdAEmployee.Rows(0).Cells("EmpName").Value)
+            Assert.Equal("Gemini", lo_Again.grdAdProject.Rows(0).Cells("PMName").Value)
+            Assert.Equal(1L, Count("SELECT COUNT(1) FROM EmployeeLeave WHERE empID = @p0", ll_Asha))
+            lo_Again.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Employee_EditRefusesATakenLoginAndAnActivationBeyondTheUserLimit()
+        SignInAdmin()
+        Dim ll_Edition As Long = lg_Edition
+        lg_Edition = eEdition.Lite
+        Try
+            clsDataStore.Access.InsertStatement("INSERT INTO Employee(empName, empLoginID, empPassword, profID, empIsActive) VALUES('Asha', 'asha', 'x', 8, @p0), ('Ravi', 'ravi', 'x', 8, @p0), ('Old', 'old', 'x', 8, @p1)", True, False)
+            Using lo_Helper As New FormTestHelper
+                Dim lo_Form As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
+                lo_Form.Show()
+                ClickRow(lo_Form.grdEmployee, lo_Form.grdEmployee.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "Old").Index)
+                lo_Form.txtLogin.Text = "asha"
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Login ID already exist", lo_Form.epEmployee.GetError(lo_Form.txtLogin))
+
+                ' Lite has three users, all taken (Administrator, Asha, Ravi): Old cannot be made active.
+                lo_Form.txtLogin.Text = "old"
+                lo_Form.chkIsActive.Checked = True
+                lo_Form.btnSave.PerformClick()
+                Assert.StartsWith("You have exceeded the maximum user limit", lo_Helper.LastMessage)
+                Assert.Equal(0L, Count("SELECT COUNT(1) FROM Employee WHERE empLoginID = 'old' AND empIsActive = @p0", True))
+                clsDataStore.Access.UpdateStatement("UPDATE Employee SET empIsActive = @p0 WHERE empLoginID = 'ravi'", False)
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+                Assert.Equal(1L, Count("SELECT COUNT(1) FROM Employee WHERE empLoginID = 'old' AND empIsActive = @p0", True))
+                lo_Form.Close()
+            End Using
+        Finally
+            lg_Edition = ll_Edition
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Holiday_GetsEmployeesAndWeeklyOffs()
+        SignInAdmin()
+        clsDataStore.Access.InsertStatement("INSERT INTO Employee(empName, profID, empIsActive) VALUES('Ravi', 8, @p0)", True)
+        Dim ls_Refused As String = ""
+        ' The weekly-off pickers are disposed at the end: under Mono a message box left to its finalizer
+        ' lays out its owner, and an undisposed owner whose fonts are already finalized fails there.
+        Dim lo_WeeklyOffs As New List(Of Form)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As New frmHoliday
+            lo_Form.Show()
+            lo_Form.txtHLName.Text = "Office"
+            lo_Helper.WhenShown(Of frmTeamMember)(Sub(f)
+                                                      Pick(f.clbEmployee, "Ravi")
+                                                      f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.tsmiEmpAdd.PerformClick()
+            lo_Helper.WhenShown(Of frmWeeklyOff)(Sub(f)
+                                                     lo_WeeklyOffs.Add(f)
+                                                     ' Refused without a day, and with the dates the wrong way round.
+                                                     f.dtpFromDate.Value = New Date(2024, 1, 31)
+                                                     f.dtpToDate.Value = New Date(2024, 1, 1)
+                                                     f.btnSave.PerformClick()
+                                                     ls_Refused = f.epWeeklyOff.GetError(f.clbDays) & "|" & f.epWeeklyOff.GetError(f.dtpToDate)
+                                                     f.clbDays.SetItemChecked(DayOfWeek.Sunday, True)
+                                                     f.dtpFromDate.Value = New Date(2024, 1, 1)
+                                                     f.dtpToDate.Value = New Date(2024, 1, 31)
+                                                     f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                 End Sub)
+            lo_Form.tsmiHLWeeklyHoliday.PerformClick()
+            Assert.Equal("Please select the days|Please enter To Date greater than From Date", ls_Refused)
+            Assert.Equal("4 item(s) added", lo_Helper.LastMessage)
+            lo_Form.btnSave.PerformClick()
+            Dim ll_List As Long = Count("SELECT hlID FROM Holiday WHERE hlName = 'Office'")
+            Assert.Equal(ll_List, Count("SELECT hlID FROM Employee WHERE empName = 'Ravi'"))
+            Assert.Equal(New String() {"2024-01-07", "2024-01-14", "2024-01-21", "2024-01-28"},
+                         clsDataStore.Access.FillStatement("SELECT hllDate FROM HolidayList WHERE hlID = @p0 AND hllName = 'Sunday' ORDER BY hllDate", ll_List).Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0)).ToString("yyyy-MM-dd")).ToArray())
+
+            ' Saturdays are added to the saved list; the Sundays it has are not added twice.
+            ClickRow(lo_Form.grdHoliday, 0)
+            lo_Helper.WhenShown(Of frmWeeklyOff)(Sub(f)
+                                                     lo_WeeklyOffs.Add(f)
+                                                     f.clbDays.SetItemChecked(DayOfWeek.Sunday, True)
+                                                     f.clbDays.SetItemChecked(DayOfWeek.Saturday, True)
+                                                     f.dtpFromDate.Value = New Date(2024, 1, 1)
+                                                     f.dtpToDate.Value = New Date(2024, 1, 31)
+                                                     f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                 End Sub)
+            lo_Form.tsmiHLWeeklyHoliday.PerformClick()
+            Assert.Equal("4 item(s) added", lo_Helper.LastMessage)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(8L, Count("SELECT COUNT(1) FROM HolidayList WHERE hlID = @p0", ll_List))
+            lo_WeeklyOffs.ForEach(Sub(f) f.Dispose())
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Task_GetsItsTeamFromTheTeamMemberPicker()
+        SignInAdmin()
+        clsDataStore.Access.InsertStatement("INSERT INTO Employee(empName, profID, empIsActive) VALUES('Ravi', 8, @p0)", True)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As New frmTask
+            lo_Form.Show()
+            lo_Form.txtTask.Text = "Testing"
+            lo_Helper.WhenShown(Of frmTeamMember)(Sub(f)
+                                                      Pick(f.clbEmployee, "Ravi")
+                                                      f.BeginInvoke(New MethodInvoker(AddressOf f.btnSave.PerformClick))
+                                                  End Sub)
+            lo_Form.tsmiEDadd.PerformClick()
+            Assert.Equal("1 item(s) added", lo_Helper.LastMessage)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal(1L, Count("SELECT COUNT(1) FROM EmployeeTask JOIN Task ON Task.tsID = EmployeeTask.tsID JOIN Employee ON Employee.empID = EmployeeTask.empID WHERE tsName = 'Testing' AND empName = 'Ravi'"))
             lo_Form.Close()
         End Using
     End Sub
