@@ -171,7 +171,7 @@ Public Class frmProfileRights
     End Sub
 
     ''' <summary>
-    ''' Lists every module of eModules with its rights unticked.
+    ''' Lists every module of eModules (once per modID: some have two names) with its rights unticked.
     ''' </summary>
     Private Sub frmProfileRights_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -181,7 +181,7 @@ Public Class frmProfileRights
             For Each ls_Right As String In cs_Rights
                 odt_Rights.Columns.Add(ls_Right, GetType(Boolean)).DefaultValue = False
             Next
-            For Each le_Module As eModules In [Enum].GetValues(GetType(eModules))
+            For Each le_Module As eModules In [Enum].GetValues(GetType(eModules)).Cast(Of eModules).Distinct()
                 odt_Rights.Rows.Add(CLng(le_Module), le_Module.ToString().Replace("_", " "))
             Next
             grdRights.DataSource = odt_Rights

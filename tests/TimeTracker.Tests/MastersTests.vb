@@ -217,7 +217,8 @@ Public Class MastersTests
             lo_Form.btnSave.PerformClick()
             Assert.Equal("Record Saved!", lo_Helper.LastMessage)
             Dim ll_Profile As Long = Count("SELECT profID FROM Profile WHERE profName = 'Clerk'")
-            Assert.Equal(CLng([Enum].GetValues(GetType(eModules)).Length), Count("SELECT COUNT(1) FROM ProfileRights WHERE profID = @p0", ll_Profile))
+            Assert.Equal(CLng([Enum].GetValues(GetType(eModules)).Cast(Of eModules).Distinct().Count()), Count("SELECT COUNT(DISTINCT modID) FROM ProfileRights WHERE profID = @p0", ll_Profile))
+            Assert.Equal(Count("SELECT COUNT(DISTINCT modID) FROM ProfileRights WHERE profID = @p0", ll_Profile), Count("SELECT COUNT(1) FROM ProfileRights WHERE profID = @p0", ll_Profile))
             Assert.Equal(1L, Count("SELECT COUNT(1) FROM ProfileRights WHERE profID = @p0 AND modID = @p1 AND prCanView = @p2 AND prCanAdd = @p2 AND prCanEdit = @p3", ll_Profile, CLng(eModules.Organization_Master_Work), True, False))
 
             ClickRow(lo_Form.grdProfile, lo_Form.grdProfile.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "Clerk").Index)
