@@ -144,7 +144,7 @@ Partial Public Class frmTimeDetails
 
 #Region "Events"
 
-    Private Sub frmTimeDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmTimeDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim ldt_Temp As DateTime
         Try
@@ -261,11 +261,11 @@ Partial Public Class frmTimeDetails
         End Try
     End Sub
 
-    Private Sub cboTask_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTask_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTask.SelectedValueChanged
 
     End Sub
 
-    Private Sub cboTask_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTask_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTask.SelectionChangeCommitted
         Try
             ' The sub task list follows only a committed user choice. Code that sets the task
             ' calls wp_ShowSubTask itself.
@@ -275,7 +275,7 @@ Partial Public Class frmTimeDetails
         End Try
     End Sub
 
-    Private Sub frmTimeDetails_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmTimeDetails_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             ' Clears the shared reference to this form on closing, so it no longer points at a
             ' closed window.
@@ -287,7 +287,7 @@ Partial Public Class frmTimeDetails
 
 #Region "Link Tab"
 
-    Private Sub btnView_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnView.Click, tsmiLinkView.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             If grdTaskLink.Rows.Count > 0 Then
@@ -308,7 +308,7 @@ Partial Public Class frmTimeDetails
     End Sub
 
 
-    Private Sub btnAddLink_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddLink_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddLink.Click, tsmiLinkAdd.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim lfrmLinkTskTime As New frmLinkTimesheetDetail
@@ -324,7 +324,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub btnDeleteLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteLink.Click, tsmiLinkDelete.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ll_StaticID As Long
@@ -356,7 +356,7 @@ Partial Public Class frmTimeDetails
     ''' Each duration item sets the end to the start plus a fixed number of minutes, 30 here. The
     ''' day changes with AddMinutes, so a late start can push the end past midnight.
     ''' </summary>
-    Private Sub tsmi30Min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi30Min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi30Min.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(30)
@@ -366,7 +366,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi1Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi1Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi1Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(60)
@@ -375,7 +375,7 @@ Partial Public Class frmTimeDetails
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmi1Hr30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi1Hr30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi1Hr30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(90)
@@ -386,7 +386,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi2Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi2Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi2Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(120)
@@ -399,7 +399,7 @@ Partial Public Class frmTimeDetails
     ''' <summary>
     ''' 150 minutes is 2 hours 30, e.g. a 9:00 AM start gives an 11:30 AM end.
     ''' </summary>
-    Private Sub tsmi2Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi2Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi2Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(150)
@@ -410,7 +410,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi3Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi3Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi3Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(180)
@@ -420,7 +420,7 @@ Partial Public Class frmTimeDetails
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmi3Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi3Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi3Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(210)
@@ -431,7 +431,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi4Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi4Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi4Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(240)
@@ -442,7 +442,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi4Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi4Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi4Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(270)
@@ -453,7 +453,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi5Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi5Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi5Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(300)
@@ -464,7 +464,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi5Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi5Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi5Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(330)
@@ -475,7 +475,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi6Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi6Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi6Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(360)
@@ -485,7 +485,7 @@ Partial Public Class frmTimeDetails
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmi6Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi6Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi6Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(390)
@@ -496,7 +496,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi7Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi7Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi7Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(420)
@@ -506,7 +506,7 @@ Partial Public Class frmTimeDetails
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmi7Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi7Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi7Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(450)
@@ -517,7 +517,7 @@ Partial Public Class frmTimeDetails
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmi8Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi8Hrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi8Hrs.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(480)
@@ -527,7 +527,7 @@ Partial Public Class frmTimeDetails
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmi8Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmi8Hrs30Mins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi8Hrs30Mins.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             dtpToTime.Value = dtpFromTime.Value.AddMinutes(510)

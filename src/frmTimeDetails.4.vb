@@ -410,7 +410,7 @@ Partial Public Class frmTimeDetails
     ' Procedure Name    :   btnViewAtt_Click   
     ' Description       :   On clicking a file is opened from the path mentioned from grid
     '******************************************************************************************************************************************
-    Private Sub btnViewAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnViewAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewAtt.Click, tsmiAttachmentView.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             If grdTskAtt.RowCount > 0 Then
@@ -434,7 +434,7 @@ Partial Public Class frmTimeDetails
     ' Procedure Name    :   btnAddAtt_Click
     ' Description       :   On Clicking Add Button
     '******************************************************************************************************************************************
-    Private Sub btnAddAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAtt.Click, tsmiAttachmentAdd.Click
         Dim lfrm_AttachmentTimesheetDetail As frmAttachmentTimesheetDetail
         Dim ls_DMSPath As String = ""
         ' Calls the file save path setting window
@@ -465,7 +465,7 @@ Partial Public Class frmTimeDetails
     ' Procedure Name    :   btnDelAtt_Click
     ' Description       :   Deleteing A row from Grid
     '******************************************************************************************************************************************
-    Private Sub btnDelAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelAtt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelAtt.Click, tsmiAttachmentDelete.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             ' Checks whether the record is selected or not

@@ -47,6 +47,8 @@ Partial Public Class frmTimeDetails
         Dim wi_AppEdition As Long
 
         cmd_Comm = New clsDataStore.Access.Transaction
+        ' The overtime reason is written in the same transaction.
+        OAccessTrans = cmd_Comm
 
         Try
             If wl_TimeDetID = 0 Then

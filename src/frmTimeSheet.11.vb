@@ -45,7 +45,7 @@ Partial Public Class frmTimeSheet
                     If ll_Diff = 6 Then
                         ls_Mail = "mailto:sales@galbetia.com?subject=Intersted to buy TimeTracker " & Product_Edition & " Edition"
                         Me.Cursor = Cursors.WaitCursor
-                        wp_ProcessInfo(ls_Mail)
+                        gp_ProcessInfo(ls_Mail)
                         Me.Cursor = Cursors.Arrow
                     End If
                     Exit Sub

@@ -76,7 +76,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiAttachmentView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentView.Click
+    Private Sub tsmiAttachmentView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentView.Click, btnViewAtt.Click
         Cursor = Cursors.WaitCursor
         Try
             If grdAttachment.RowCount > 0 Then
@@ -97,7 +97,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiAttachmentAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentAdd.Click
+    Private Sub tsmiAttachmentAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentAdd.Click, btnAddAtt.Click
         Try
             ' The status check comes before the task check, so a locked timesheet is reported even
             ' when no task is selected.
@@ -130,7 +130,7 @@ Partial Public Class frmTimeSheet
         End Try
     End Sub
 
-    Private Sub tsmiAttachmentDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentDelete.Click
+    Private Sub tsmiAttachmentDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAttachmentDelete.Click, btnDelAtt.Click
         Cursor = Cursors.WaitCursor
         Try
             If wl_StatusID = StatusID.Submitted Or wl_StatusID = StatusID.Approved Then
@@ -201,7 +201,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub cmsLinkView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkView.Click
+    Private Sub cmsLinkView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkView.Click, btnView.Click
         Cursor = Cursors.WaitCursor
         Try
             ' Only an empty grid is filtered out here. Unlike attachments and FTP, no selected-ID
@@ -213,7 +213,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub cmsLinkAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkAdd.Click
+    Private Sub cmsLinkAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkAdd.Click, btnAddLink.Click
         Cursor = Cursors.WaitCursor
         Try
             If wl_StatusID = StatusID.Submitted Or wl_StatusID = StatusID.Approved Then
@@ -236,7 +236,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub cmsLinkDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkDelete.Click
+    Private Sub cmsLinkDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLinkDelete.Click, btnDeleteLink.Click
         Cursor = Cursors.WaitCursor
         Try
             If wl_StatusID = StatusID.Submitted Or wl_StatusID = StatusID.Approved Then
@@ -258,7 +258,7 @@ Partial Public Class frmTimeSheet
 
 #Region " FTP "
 
-    Private Sub tsmiFTPView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPView.Click
+    Private Sub tsmiFTPView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPView.Click, btnViewFTP.Click
         Cursor = Cursors.WaitCursor
         Try
             If grdFTP.RowCount > 0 Then wp_ViewFTP()
@@ -268,7 +268,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiFTPAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPAdd.Click
+    Private Sub tsmiFTPAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPAdd.Click, btnAddFTP.Click
         Cursor = Cursors.WaitCursor
         Try
             If wl_StatusID = StatusID.Submitted Or wl_StatusID = StatusID.Approved Then
@@ -290,7 +290,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiFTPDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPDelete.Click
+    Private Sub tsmiFTPDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPDelete.Click, btnDeleteFTP.Click
         Cursor = Cursors.WaitCursor
         Try
             If wl_StatusID = StatusID.Submitted Or wl_StatusID = StatusID.Approved Then
@@ -343,7 +343,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub pbAttachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAttachment.Click
+    Private Sub pbAttachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAttachment.Click, lblAtt.Click
         Cursor = Cursors.WaitCursor
         Dim ls_dmsPath As String = ""
         Try
@@ -401,7 +401,7 @@ Partial Public Class frmTimeSheet
 
 #Region " Expense "
 
-    Private Sub pbExpense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbExpense.Click
+    Private Sub pbExpense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbExpense.Click, lblimgExpense.Click, tsmiExpenseDetail.Click, tsmiQlExpDet.Click
 
         Cursor = Cursors.WaitCursor
         Try
@@ -434,7 +434,7 @@ Partial Public Class frmTimeSheet
 
 #Region " OT Reason "
 
-    Private Sub tsmiOTEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOTEdit.Click
+    Private Sub tsmiOTEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOTEdit.Click, btnEditOTRsn.Click
         Cursor = Cursors.WaitCursor
         Try
             If grdOTReason.RowCount > 0 Then
@@ -472,7 +472,7 @@ Partial Public Class frmTimeSheet
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiOTDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOTDelete.Click
+    Private Sub tsmiOTDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOTDelete.Click, btnDeleteOTRsn.Click
         Cursor = Cursors.WaitCursor
         Dim ll_ortID As Long
         Dim ls_sql As String

@@ -441,7 +441,7 @@ Partial Public Class frmTimeSheet
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAdd.Click
+    Private Sub tsmAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAdd.Click, btnAdd.Click, tsbAdd.Click
         Me.Cursor = Cursors.WaitCursor
         Dim lo_Add As New frmTimeDetails
 
