@@ -28,6 +28,8 @@ Public Class TimesheetTests
     ''' <summary>The timesheet as the menu's My Timesheet opens it.</summary>
     Private Shared Function OpenTimesheet() As frmTimeSheet
         ObjectForm.objfrmTimeSheet = Nothing
+        ' The main window is not shown in the tests, so the timesheet is a window of its own.
+        ow_Main = Nothing
         TimeTracker.My.MyProject.Forms.frmMainEnterprise.tsmiDTimesheet.PerformClick()
         Return ObjectForm.objfrmTimeSheet
     End Function
