@@ -111,7 +111,7 @@ Partial Public Class frmMainEnterprise
 
     Private Sub tsmiExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiExit.Click
         Try
-            Application.Exit()
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

@@ -538,10 +538,9 @@ Partial Public Class frmMainEnterprise
 
                 Case "mnuUserExit"
                     Try
-                        ' Application.Exit raises FormClosing on the open forms, and any of them
-                        ' can cancel it. So the application does not necessarily close on this
-                        ' click.
-                        Application.Exit()
+                        ' Closing the main window runs its closing steps (backup offer, session),
+                        ' which end with Application.Exit.
+                        Me.Close()
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
                     End Try

@@ -20,7 +20,6 @@ Module modMain
 
             If New frmLogin().ShowDialog() <> DialogResult.OK Then Exit Sub
             gdt_SQLDate = CDate(clsDataStore.Access.GetSingleValue("SELECT " & ClsValueParser.GetdbDate()))
-            wp_getsessionID()
             wp_LoadSystemSettings()
 
             ' The free trial's entry cap holds for every edition but Lite, which has no cap.
