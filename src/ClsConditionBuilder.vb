@@ -74,6 +74,8 @@ Public Class ClsConditionBuilder
     Private Function wf_Value(ByVal Value As Object, ByVal FieldType As DataType) As String
         Select Case FieldType
             Case DataType.NumericType
+                ' An enum member (eSysChild.Approved) is written as its number, not its name.
+                If TypeOf Value Is [Enum] Then Value = Convert.ToInt64(Value)
                 Return Convert.ToString(Value, Globalization.CultureInfo.InvariantCulture)
             Case DataType.DateType
                 Return "'" & Format(CDate(Value), "yyyy-MM-dd") & "'"

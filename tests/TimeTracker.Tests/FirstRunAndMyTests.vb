@@ -23,6 +23,18 @@ Public Class FirstRunAndMyTests
         lo_Login.txtPassword.Text = If(LoginID = "", "sysadmin", Password)
         lo_Login.btnLogin.PerformClick()
         Assert.Equal(DialogResult.OK, lo_Login.DialogResult)
+        gdt_SQLDate = CDate(clsDataStore.Access.GetSingleValue("SELECT " & ClsValueParser.GetdbDate()))
+    End Sub
+
+    ''' <summary>The open window of type T (a form the menu opened inside the main window).</summary>
+    Friend Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>A day of Asha's timesheet, as the timesheet form keeps it (hours of a project and task).</summary>
+    Friend Shared Sub AddTimesheet(ByVal Day As Date, ByVal Hours As Double)
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES (@p0, 2, @p1)", Format(Day, "yyyy-MM-dd"), Hours)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, PMID, tsID, tmdNoOfHours) VALUES ((SELECT MAX(tmID) FROM Timesheet), 1, 1, @p0)", Hours)
     End Sub
 
     ''' <summary>The main window: the program's default instance, as the splash and the wizard show it.</summary>
@@ -47,6 +59,10 @@ Public Class FirstRunAndMyTests
 
     ''' <summary>Closes every window the test left open, so the next test starts as the program does.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The windows the menu opens once are forgotten with the program.
+        For Each lo_Field As Reflection.FieldInfo In GetType(ObjectForm).GetFields()
+            If GetType(Form).IsAssignableFrom(lo_Field.FieldType) Then lo_Field.SetValue(Nothing, Nothing)
+        Next
         For Each lo_Form As Form In Application.OpenForms.Cast(Of Form).ToList()
             lo_Form.Dispose()
         Next
@@ -174,6 +190,202 @@ Public Class FirstRunAndMyTests
         Assert.Single(IO.Directory.GetFiles(ls_Backups, "*.bup", IO.SearchOption.AllDirectories))
         ' Closing ends the session.
         Assert.Equal("", Scalar("SELECT usrSessionID FROM Employee WHERE empID = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub My_SubmitTimesheet_SubmitsThePeriodAndEveryDayOfIt()
+        Start(eEdition.Lite, "asha", "asha")
+        AddTimesheet(Today.AddDays(-2), 8)
+        Using lo_Helper As New FormTestHelper
+            lo_Helper.Answer = DialogResult.Yes
+            Main().Show()
+            ClickMenu("My", "Timesheet", "Submit")
+            With Opened(Of frmSubmitTimesheet)()
+                ' A harmless mistake: the period ends before it starts.
+                .dtpFromDate.Value = Today.AddDays(-2)
+                .dtpToDate.Value = Today.AddDays(-3)
+                .btnSave.PerformClick()
+                Assert.Equal("From date cannot be greater than To date", .epSubTimesheet.GetError(.dtpFromDate))
+                .dtpToDate.Value = Today
+                .txtNotes.Text = "Week's work"
+                .btnSave.PerformClick()
+                ' Two of the three days have no timesheet: the form asks before it submits them.
+                Assert.StartsWith("Incomplete timesheet for 2 Day(s)", lo_Helper.Messages(0))
+                Assert.Equal(1, .grdSubTms.Rows.Count)
+            End With
+        End Using
+        Assert.Equal("Week's work", Scalar("SELECT stmNotes FROM SubmitTimesheet WHERE empID = 2 AND stmFromDate = @p0 AND stmStatus_SyscID = 4", Format(Today.AddDays(-2), "yyyy-MM-dd")))
+        Assert.Equal(3L, CLng(Scalar("SELECT COUNT(1) FROM Timesheet WHERE empID = 2 AND tmStatus_syscID = 4 AND stmID > 0")))
+    End Sub
+
+    <Fact>
+    Public Sub My_MonthView_ShowsTheMonthsHoursAndADoubleClickOpensTheDay()
+        Start(eEdition.Lite, "asha", "asha")
+        AddTimesheet(Today, 7.5)
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "Timesheet", "Monthview")
+            With Opened(Of frmMonthView)()
+                Dim lo_Hours = .UmvsMonthview.CalendarInfo.Appointments(0)
+                Assert.Equal("7.5 Hrs ", lo_Hours.Subject)
+                Assert.Equal(Today, lo_Hours.StartDateTime.Date)
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.UmvsMonthview, New Object() {EventArgs.Empty})
+            End With
+        End Using
+        ' The day's timesheet opens on the month view's day.
+        Assert.Equal(Today, Opened(Of frmTimeSheet)().umvmMonth.CalendarInfo.ActiveDay.Date)
+    End Sub
+
+    <Fact>
+    Public Sub My_ForgotTimesheetRequest_IsSavedOnceForADay()
+        Start(eEdition.Lite, "asha", "asha")
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "Timesheet", "Forgot Timesheet")
+            With Opened(Of frmForgotTimesheetRequest)()
+                .dtpDate.Value = Today.AddDays(-10)
+                ' A harmless mistake: no reason.
+                .btnSave.PerformClick()
+                Assert.Equal("Please enter the reason to open the timesheet", .epReqFrgtTms.GetError(.txtReason))
+                .txtReason.Text = "Was on site"
+                .btnSave.PerformClick()
+                Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+                Assert.Equal(1, .grdReqFrgtTms.Rows.Count)
+                ' The same day again is refused.
+                .btnNew.PerformClick()
+                .dtpDate.Value = Today.AddDays(-10)
+                .txtReason.Text = "Again"
+                .btnSave.PerformClick()
+                Assert.StartsWith("Request forgot timesheet for the date", lo_Helper.LastMessage)
+            End With
+        End Using
+        Assert.Equal("Was on site", Scalar("SELECT ftrReason FROM ForgotTimesheetRequest WHERE empID = 2 AND ftrTimesheetDate = @p0 AND ftrStatus_syscID = 4", Format(Today.AddDays(-10), "yyyy-MM-dd")))
+    End Sub
+
+    <Fact>
+    Public Sub My_SubmitExpense_SubmitsTheExpensesOfThePeriod()
+        Start(eEdition.Lite, "asha", "asha")
+        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, empID, pmID) VALUES (@p0, 2, 1)", Format(Today.AddDays(-1), "yyyy-MM-dd"))
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "Expense", "Submit")
+            With Opened(Of frmSubmitExpense)()
+                .dtpFromDate.Value = Today.AddDays(-3)
+                .dtpToDate.Value = Today
+                .btnSave.PerformClick()
+                Assert.Equal("Record saved!", lo_Helper.LastMessage)
+                ' A period that overlaps a submitted one is refused.
+                .btnNew.PerformClick()
+                .dtpFromDate.Value = Today.AddDays(-1)
+                .dtpToDate.Value = Today
+                .btnSave.PerformClick()
+                Assert.StartsWith("Expense already submitted from", lo_Helper.LastMessage)
+            End With
+        End Using
+        Assert.Equal(4L, CLng(Scalar("SELECT e.expStatus_SyscID FROM Expense e JOIN SubmitExpense s ON s.seID = e.seID WHERE s.empID = 2 AND s.seStatus_syscID = 4")))
+    End Sub
+
+    <Fact>
+    Public Sub My_MIS_ChartsTheProjectSummaryAndEnlargesIt()
+        Start(eEdition.Lite, "asha", "asha")
+        AddTimesheet(Today, 6)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Enlarged As DataTable = Nothing
+            lo_Helper.WhenShown(Of frmMISEnlarge)(Sub(f)
+                                                     lo_Enlarged = f.DataTable
+                                                     f.Close()
+                                                 End Sub)
+            Main().Show()
+            ClickMenu("My", "Reports", "MIS")
+            With Opened(Of frmMyMIS)()
+                .tvMyMIS.SelectedNode = FindNode(.tvMyMIS.Nodes, "1")
+                .btnShow.PerformClick()
+                Assert.Equal(1, .grdMyMIS.Rows.Count)
+                .tsbZoom.PerformClick()
+            End With
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal(1, lo_Enlarged.Rows.Count)
+        End Using
+    End Sub
+
+    Private Shared Function FindNode(ByVal Nodes As TreeNodeCollection, ByVal Tag As String) As TreeNode
+        For Each lo_Node As TreeNode In Nodes
+            If CStr(lo_Node.Tag) = Tag Then Return lo_Node
+            Dim lo_Found As TreeNode = FindNode(lo_Node.Nodes, Tag)
+            If lo_Found IsNot Nothing Then Return lo_Found
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub My_Dashboards_ShowThisMonthsHours()
+        For Each ll_Edition As Long In New Long() {eEdition.Lite, eEdition.Professional}
+            Start(ll_Edition, "asha", "asha")
+            AddTimesheet(Today, 5)
+            Using lo_Helper As New FormTestHelper
+                Main().Show()
+                ClickMenu("My", "Reports", "Dashboard")
+                If ll_Edition = eEdition.Lite Then
+                    Assert.Equal("5 hours", Opened(Of frmLiteDashboard_My)().lblMnthProjectHours.Text)
+                Else
+                    Assert.Equal("5 hours", Opened(Of frmMyDashboard)().lblMnthProjectHours.Text)
+                End If
+                Assert.Empty(lo_Helper.Messages)
+            End Using
+            Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub My_Profile_ShowsTheEmployeeHisManagerAndProjects()
+        Start(eEdition.Lite, "asha", "asha")
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "My Profile")
+            With Opened(Of frmMyProfile)()
+                Assert.Equal("Asha Rao", .lblname.Text)
+                Assert.Equal("Administrator", .lblRM.Text)
+                Assert.Equal(1, .lstProjectList.Items.Count)
+                Assert.Equal(1, .lstTaskList.Items.Count)
+            End With
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub My_ChangePassword_RefusesAWrongOldPassword()
+        Start(eEdition.Lite, "asha", "asha")
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("User", "Change Password")
+            With Opened(Of frmChangePassword)()
+                .txtOldPwd.Text = "wrong"
+                .txtNewPwd.Text = "n3w"
+                .txtConfirmPwd.Text = "n3w"
+                .btnSave.PerformClick()
+                Assert.Equal("Old Password Did Not Match !!!", lo_Helper.LastMessage)
+                .txtOldPwd.Text = "asha"
+                .btnSave.PerformClick()
+                Assert.Equal("Record Saved.", lo_Helper.LastMessage)
+            End With
+        End Using
+        Assert.Equal("n3w", Scalar("SELECT empPassword FROM Employee WHERE empID = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub My_PendingTask_ListsTheTeamsSubmissionsAndMyRejections()
+        Start(eEdition.Lite, "admin", "secret")
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmDate, stmFromDate, stmToDate, empID, stmStatus_SyscID) VALUES ('2024-03-08', '2024-03-04', '2024-03-08', 2, 4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID, rlFromDate, rlToDate, rlStatus_syscID) VALUES (1, '2024-03-11', '2024-03-12', 5)")
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "Pending Task")
+            With Opened(Of frmPopup)()
+                Dim ldt_Items As DataTable = .grdReportsMy.DataSource
+                Assert.Equal({"Timesheet|Asha Rao", "Leave|Administrator"}, ldt_Items.Rows.Cast(Of DataRow).Select(Function(r) r("Approval For") & "|" & r("Employee")).OrderByDescending(Function(x) x))
+            End With
+            Assert.Empty(lo_Helper.Messages)
+        End Using
     End Sub
 
 End Class
