@@ -858,7 +858,7 @@ Public Class frmSubmitTimesheet
                 btnSave.Enabled = False
             Else
                 If Not IsDBNull(ldt_Fromdate) Then
-                    ldt_Fromdate = ldt_Fromdate.AddDays(1)
+                    ldt_Fromdate = CDate(ldt_Fromdate).AddDays(1)
                     dtpFromDate.Value = ldt_Fromdate
                     dtpToDate.Value = dtpFromDate.Value
                     dtpFromDate.Enabled = False

@@ -388,4 +388,19 @@ Public Class FirstRunAndMyTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub My_SubmitTimesheet_TheNextPeriodStartsAfterTheLastSubmitted()
+        Start(eEdition.Lite, "asha", "asha")
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmDate, stmFromDate, stmToDate, empID, stmStatus_SyscID) VALUES (@p0, @p1, @p0, 2, 4)", Format(Today.AddDays(-2), "yyyy-MM-dd"), Format(Today.AddDays(-8), "yyyy-MM-dd"))
+        Using lo_Helper As New FormTestHelper
+            Main().Show()
+            ClickMenu("My", "Timesheet", "Submit")
+            With Opened(Of frmSubmitTimesheet)()
+                Assert.Equal(Today.AddDays(-1), .dtpFromDate.Value.Date)
+                Assert.False(.dtpFromDate.Enabled)
+            End With
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
 End Class
