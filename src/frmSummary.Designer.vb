@@ -1,0 +1,163 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSummary
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.tsSummary = New System.Windows.Forms.ToolStrip()
+        Me.btnClose = New System.Windows.Forms.ToolStripButton()
+        Me.tsptitle = New System.Windows.Forms.ToolStripLabel()
+        Me.lblEmpName = New System.Windows.Forms.Label()
+        Me.grdSummary = New System.Windows.Forms.DataGridView()
+        Me.lblTotal = New System.Windows.Forms.Label()
+        Me.tsSummary.SuspendLayout()
+        CType(Me.grdSummary, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'tsSummary
+        '
+        Me.tsSummary.BackColor = System.Drawing.Color.White
+        Me.tsSummary.Font = New System.Drawing.Font("Tahoma", 9.0!)
+        Me.tsSummary.GripMargin = New System.Windows.Forms.Padding(0)
+        Me.tsSummary.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.tsSummary.ImageScalingSize = New System.Drawing.Size(22, 22)
+        Me.tsSummary.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnClose, Me.tsptitle})
+        Me.tsSummary.Location = New System.Drawing.Point(0, 0)
+        Me.tsSummary.Name = "tsSummary"
+        Me.tsSummary.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        Me.tsSummary.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.tsSummary.Size = New System.Drawing.Size(700, 54)
+        Me.tsSummary.TabIndex = 36
+        '
+        'btnClose
+        '
+        Me.btnClose.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.btnClose.Font = New System.Drawing.Font("Webdings", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
+        Me.btnClose.Margin = New System.Windows.Forms.Padding(0, 2, 0, 2)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Padding = New System.Windows.Forms.Padding(10, 0, 10, 0)
+        Me.btnClose.Size = New System.Drawing.Size(49, 40)
+        Me.btnClose.Text = "r"
+        Me.btnClose.ToolTipText = "Close"
+        '
+        'tsptitle
+        '
+        Me.tsptitle.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.tsptitle.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsptitle.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tsptitle.Margin = New System.Windows.Forms.Padding(0, 1, 0, 1)
+        Me.tsptitle.Name = "tsptitle"
+        Me.tsptitle.Padding = New System.Windows.Forms.Padding(0, 0, 5, 0)
+        Me.tsptitle.Size = New System.Drawing.Size(160, 42)
+        Me.tsptitle.Text = "Summary"
+        '
+        'lblEmpName
+        '
+        Me.lblEmpName.AutoSize = True
+        Me.lblEmpName.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblEmpName.Location = New System.Drawing.Point(18, 64)
+        Me.lblEmpName.Name = "lblEmpName"
+        Me.lblEmpName.Size = New System.Drawing.Size(0, 16)
+        Me.lblEmpName.TabIndex = 37
+        '
+        'grdSummary
+        '
+        Me.grdSummary.AllowUserToAddRows = False
+        Me.grdSummary.AllowUserToDeleteRows = False
+        Me.grdSummary.AllowUserToResizeRows = False
+        Me.grdSummary.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.grdSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdSummary.BackgroundColor = System.Drawing.Color.White
+        Me.grdSummary.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.grdSummary.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised
+        Me.grdSummary.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(77, Byte), Integer), CType(CType(77, Byte), Integer), CType(CType(77, Byte), Integer))
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.grdSummary.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.grdSummary.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdSummary.EnableHeadersVisualStyles = False
+        Me.grdSummary.GridColor = System.Drawing.Color.FromArgb(CType(CType(77, Byte), Integer), CType(CType(77, Byte), Integer), CType(CType(77, Byte), Integer))
+        Me.grdSummary.Location = New System.Drawing.Point(18, 86)
+        Me.grdSummary.MultiSelect = False
+        Me.grdSummary.Name = "grdSummary"
+        Me.grdSummary.ReadOnly = True
+        Me.grdSummary.RowHeadersVisible = False
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Tahoma", 9.0!)
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(248, Byte), Integer), CType(CType(243, Byte), Integer))
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.Black
+        Me.grdSummary.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.grdSummary.RowTemplate.Height = 20
+        Me.grdSummary.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.grdSummary.Size = New System.Drawing.Size(664, 354)
+        Me.grdSummary.TabIndex = 38
+        '
+        'lblTotal
+        '
+        Me.lblTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.lblTotal.AutoSize = True
+        Me.lblTotal.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTotal.Location = New System.Drawing.Point(18, 450)
+        Me.lblTotal.Name = "lblTotal"
+        Me.lblTotal.Size = New System.Drawing.Size(0, 16)
+        Me.lblTotal.TabIndex = 39
+        '
+        'frmSummary
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(700, 480)
+        Me.Controls.Add(Me.lblTotal)
+        Me.Controls.Add(Me.grdSummary)
+        Me.Controls.Add(Me.lblEmpName)
+        Me.Controls.Add(Me.tsSummary)
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ForeColor = System.Drawing.Color.Black
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSummary"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Summary"
+        Me.tsSummary.ResumeLayout(False)
+        Me.tsSummary.PerformLayout()
+        CType(Me.grdSummary, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents tsSummary As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents lblEmpName As System.Windows.Forms.Label
+    Friend WithEvents grdSummary As System.Windows.Forms.DataGridView
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+End Class
