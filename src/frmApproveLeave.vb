@@ -256,6 +256,8 @@ Public Class frmApproveLeave
                             End If
                         End If
                     Next
+                    ' A half-day request marks its day as a half-day leave (7), as the month views read it.
+                    objTran.UpdateStatement("UPDATE Timesheet SET lvType_syscID = @p0 WHERE rlID = @p1", objTran.GetSingleValue("SELECT rlType_syscID FROM RequestLeave WHERE rlID = @p0", dr("rlID")), dr("rlID"))
                 End If
             Next
             objTran.CommitTransaction()
@@ -640,12 +642,12 @@ Public Class frmApproveLeave
                 .Columns(15).HeaderText = "Approve"
                 .Columns(15).Width = 100
                 .Columns(15).Resizable = DataGridViewTriState.True
-                .Columns(15).ReadOnly = True
+                .Columns(15).ReadOnly = False
                 .Columns(15).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns(16).HeaderText = "Reject"
                 .Columns(16).Width = 100
                 .Columns(16).Resizable = DataGridViewTriState.True
-                .Columns(16).ReadOnly = True
+                .Columns(16).ReadOnly = False
                 .Columns(16).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns(17).HeaderText = "Status Reason"
                 .Columns(17).Width = 150
