@@ -205,6 +205,7 @@ CREATE TABLE RequestLeave (
   rlAppliedDate         DATETIME,
   rlFromDate            DATETIME,
   rlToDate              DATETIME,
+  rlType_syscID         INTEGER DEFAULT 0,   -- 7 (Half Day) for a half-day request
   rlNotes               TEXT COLLATE NOCASE,
   rlStatus_syscID       INTEGER DEFAULT 0,
   rlStatusDate          DATETIME,

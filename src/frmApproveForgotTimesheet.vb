@@ -116,7 +116,8 @@ Public Class frmApproveForgotTimesheet
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Cursor = Cursors.WaitCursor
         Try
-            grdAppFrgtTms.EndEdit()
+            ' The ticks of the row being edited go to the table before they are read.
+            BindingContext(odt_Approve).EndCurrentEdit()
             If wf_Isvalid() Then
                 wp_Edit()
                 wp_Clear()
@@ -137,11 +138,12 @@ Public Class frmApproveForgotTimesheet
     End Sub
 
     ''' <summary>
-    ''' A tick is committed at once, so that Approve and Reject stay exclusive.
+    ''' A tick is committed at once; Approve and Reject are kept exclusive by locking the other cell
+    ''' while one is ticked.
     ''' </summary>
-    Private Sub grdAppFrgtTms_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdAppFrgtTms.CurrentCellDirtyStateChanged
+    Private Sub grdAppFrgtTms_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdAppFrgtTms.CellContentClick
         Try
-            If grdAppFrgtTms.IsCurrentCellDirty Then grdAppFrgtTms.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            grdAppFrgtTms.EndEdit()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -151,8 +153,8 @@ Public Class frmApproveForgotTimesheet
         Try
             If e.RowIndex < 0 Then Exit Sub
             Dim ls_Column As String = grdAppFrgtTms.Columns(e.ColumnIndex).Name
-            If (ls_Column = "Approve" Or ls_Column = "Reject") AndAlso grdAppFrgtTms.Item(ls_Column, e.RowIndex).Value = True Then
-                grdAppFrgtTms.Item(IIf(ls_Column = "Approve", "Reject", "Approve"), e.RowIndex).Value = False
+            If ls_Column = "Approve" Or ls_Column = "Reject" Then
+                grdAppFrgtTms.Item(IIf(ls_Column = "Approve", "Reject", "Approve"), e.RowIndex).ReadOnly = grdAppFrgtTms.Item(ls_Column, e.RowIndex).Value
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -162,9 +164,9 @@ Public Class frmApproveForgotTimesheet
     Private Sub chkAppAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAppAll.CheckedChanged
         Try
             If IsNothing(odt_Approve) Then Exit Sub
+            ' A rejected row keeps its Reject.
             For Each dr As DataRow In odt_Approve.Rows
-                dr("Approve") = chkAppAll.Checked
-                If chkAppAll.Checked Then dr("Reject") = False
+                If Not dr("Reject") Then dr("Approve") = chkAppAll.Checked
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")

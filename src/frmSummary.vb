@@ -68,7 +68,7 @@ Public Class frmSummary
         End Set
     End Property
 
-    Public Property LoadSummary() As eSummary
+    Friend Property LoadSummary() As eSummary
         Get
             Return we_Summary
         End Get
