@@ -120,7 +120,7 @@ Partial Class frmApproveForgotTimesheet
         Me.grdAppFrgtTms.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdAppFrgtTms.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdAppFrgtTms.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdAppFrgtTms.BackgroundColor = System.Drawing.Color.White
         Me.grdAppFrgtTms.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdAppFrgtTms.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

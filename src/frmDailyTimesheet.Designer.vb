@@ -88,7 +88,7 @@ Partial Class frmDailyTimesheet
         Me.grdDailyTimesheet.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdDailyTimesheet.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdDailyTimesheet.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdDailyTimesheet.BackgroundColor = System.Drawing.Color.White
         Me.grdDailyTimesheet.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdDailyTimesheet.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

@@ -88,7 +88,7 @@ Partial Class frmLeaveDetails
         Me.grdLeaveDetails.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdLeaveDetails.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdLeaveDetails.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdLeaveDetails.BackgroundColor = System.Drawing.Color.White
         Me.grdLeaveDetails.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdLeaveDetails.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

@@ -87,7 +87,7 @@ Partial Class frmLeaveSummary
         Me.grdLeaveSummary.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdLeaveSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdLeaveSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdLeaveSummary.BackgroundColor = System.Drawing.Color.White
         Me.grdLeaveSummary.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdLeaveSummary.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

@@ -87,7 +87,7 @@ Partial Class frmPlannedLeaves
         Me.grdPlannedLeaves.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdPlannedLeaves.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdPlannedLeaves.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdPlannedLeaves.BackgroundColor = System.Drawing.Color.White
         Me.grdPlannedLeaves.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdPlannedLeaves.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

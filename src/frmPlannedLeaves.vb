@@ -34,6 +34,7 @@ Public Class frmPlannedLeaves
                 "LEFT JOIN sysChild AS h ON RequestLeave.rlType_syscID = h.syscID " & _
                 "WHERE RequestLeave.empID = @p0 AND RequestLeave.rlToDate >= @p1 AND (RequestLeave.rlStatus_syscID = @p2 OR RequestLeave.rlStatus_syscID = @p3) " & _
                 "ORDER BY RequestLeave.rlFromDate", wl_EmpID, Format(Today, "yyyy-MM-dd"), CLng(eSysChild.Submitted), CLng(eSysChild.Approved))
+            grdPlannedLeaves.AutoResizeColumns()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

@@ -162,7 +162,7 @@ Partial Class frmRequestLeave
         Me.grdReqLeave.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdReqLeave.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdReqLeave.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdReqLeave.BackgroundColor = System.Drawing.Color.White
         Me.grdReqLeave.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdReqLeave.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

@@ -88,7 +88,7 @@ Partial Class frmSubTmsSummary
         Me.grdSubTmsSummary.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdSubTmsSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdSubTmsSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdSubTmsSummary.BackgroundColor = System.Drawing.Color.White
         Me.grdSubTmsSummary.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdSubTmsSummary.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised

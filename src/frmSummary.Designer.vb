@@ -88,7 +88,7 @@ Partial Class frmSummary
         Me.grdSummary.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.grdSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdSummary.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdSummary.BackgroundColor = System.Drawing.Color.White
         Me.grdSummary.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdSummary.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised
