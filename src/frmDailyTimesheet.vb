@@ -72,6 +72,8 @@ Public Class frmDailyTimesheet
                         "WHERE Timesheet.empID = @p0 AND Timesheet.tmDate >= @p1 AND Timesheet.tmDate <= @p2 " & _
                         "ORDER BY Timesheet.tmDate, TimesheetDetail.tmdFromTime", wl_EmpID, ws_FromDate, ws_ToDate)
             grdDailyTimesheet.DataSource = ldt_Daily
+            grdDailyTimesheet.Columns("From").DefaultCellStyle.Format = "HH:mm"
+            grdDailyTimesheet.Columns("To").DefaultCellStyle.Format = "HH:mm"
             lblTotal.Text = "Total Hours : " & Val(ldt_Daily.Compute("SUM(Hours)", "").ToString())
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")

@@ -71,6 +71,7 @@ Public Class frmLeaveDetails
                 "FROM (RequestLeave LEFT JOIN sysChild ON RequestLeave.rlStatus_syscID = sysChild.syscID) LEFT JOIN sysChild AS h ON RequestLeave.rlType_syscID = h.syscID " & _
                 "WHERE RequestLeave.empID = @p0 AND RequestLeave.lvID = @p1 ORDER BY RequestLeave.rlFromDate DESC", wl_EmpID, wl_LvID)
             grdLeaveDetails.Columns("rlID").Visible = False
+            grdLeaveDetails.AutoResizeColumns()
             For Each lo_Row As DataGridViewRow In grdLeaveDetails.Rows
                 lo_Row.Selected = (lo_Row.Cells("rlID").Value = wl_RlID)
             Next

@@ -29,6 +29,7 @@ Public Class frmLeaveSummary
             lblEmpName.Text = ws_EmpName
             grdLeaveSummary.DataSource = frmRequestLeave.wf_LeaveBalance(wl_EmpID)
             grdLeaveSummary.Columns("lvID").Visible = False
+            grdLeaveSummary.AutoResizeColumns()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

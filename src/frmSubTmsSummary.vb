@@ -38,6 +38,7 @@ Public Class frmSubTmsSummary
                           "LEFT JOIN Leave AS l ON RequestLeave.lvID = l.lvID " & _
                           "WHERE Timesheet.empID = @p0 AND Timesheet.tmDate >= @p1 AND Timesheet.tmDate <= @p2 ORDER BY Timesheet.tmDate", gl_EmpID, ws_FromDate, ws_ToDate)
             grdSubTmsSummary.DataSource = ldt_Summary
+            grdSubTmsSummary.AutoResizeColumns()
             lblTotal.Text = "Total Hours : " & Val(ldt_Summary.Compute("SUM(Hours)", "").ToString()) & _
                             "   OT Hours : " & Val(ldt_Summary.Compute("SUM([OT Hours])", "").ToString())
         Catch ex As Exception

@@ -99,6 +99,7 @@ Public Class frmSummary
                           "WHERE Timesheet.empID = @p0 AND Timesheet.tmDate >= @p1 AND Timesheet.tmDate <= @p2 " & _
                           "GROUP BY " & ls_Field & " ORDER BY " & ls_Field, wl_EmpID, ws_FromDate, ws_ToDate)
             grdSummary.DataSource = ldt_Summary
+            grdSummary.AutoResizeColumns()
             lblTotal.Text = "Total Hours : " & Val(ldt_Summary.Compute("SUM(Hours)", "").ToString())
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
