@@ -74,6 +74,8 @@ Public Class ClsConditionBuilder
     Private Function wf_Value(ByVal Value As Object, ByVal FieldType As DataType) As String
         Select Case FieldType
             Case DataType.NumericType
+                ' An enum member (eSysChild.Approve) is written as its number.
+                If TypeOf Value Is [Enum] Then Value = Convert.ChangeType(Value, [Enum].GetUnderlyingType(Value.GetType()))
                 Return Convert.ToString(Value, Globalization.CultureInfo.InvariantCulture)
             Case DataType.DateType
                 Return "'" & Format(CDate(Value), "yyyy-MM-dd") & "'"

@@ -85,6 +85,9 @@ Public Class DataLayerTests
         lo_CB.Add("empID", ClsConditionBuilder.ComparisionOperator.NotEquals, ClsConditionBuilder.DataType.NumericType, 2, Nothing, True)
         lo_CB.Add("tmDate", ClsConditionBuilder.ComparisionOperator.GreaterThan, ClsConditionBuilder.DataType.DateType, #3/1/2024#, Nothing, True)
         Assert.Equal(3L, CLng(clsDataStore.Access.GetSingleValue(lo_CB.GetQuery)))
+        ' An enum value, as frmSubmitTimesheet passes eSysChild.Approve, is written as its number.
+        lo_CB.Add("empID", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.NumericType, eSysChild.Submitted, Nothing, True)
+        Assert.Equal(3L, CLng(clsDataStore.Access.GetSingleValue(lo_CB.GetQuery)))
 
         ' Without a base query the conditions come alone, for the reports that join them to HAVING.
         lo_CB = New ClsConditionBuilder
