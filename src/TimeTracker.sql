@@ -107,7 +107,7 @@ CREATE TABLE Employee (
   empReportingMngr_empID INTEGER DEFAULT 0,
   hlID                   INTEGER DEFAULT 0,
   empIsActive            BIT NOT NULL DEFAULT 0,
-  usrSessionID           TEXT COLLATE NOCASE
+  usrSessionID           TEXT COLLATE NOCASE DEFAULT ''
 );
 CREATE TABLE Project (
   PMID             INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -205,6 +205,7 @@ CREATE TABLE RequestLeave (
   rlAppliedDate         DATETIME,
   rlFromDate            DATETIME,
   rlToDate              DATETIME,
+  rlType_syscID         INTEGER DEFAULT 0,   -- 7 (Half Day) for a half-day request
   rlNotes               TEXT COLLATE NOCASE,
   rlStatus_syscID       INTEGER DEFAULT 0,
   rlStatusDate          DATETIME,
