@@ -84,11 +84,10 @@ Public Class frmMyProfile
         Dim sSql As String
         Try
             ' The WHERE clause picks the signed-in employee as Emp2, and Emp1 is the row that Emp2
-            ' reports to. If the employee has no matching manager row, the query returns nothing
-            ' and every label keeps its empty designer text.
+            ' reports to. An employee with no manager still gets his row, with an empty manager.
             sSql = "SELECT Emp1.empName,Emp2.empName As employee,Emp2.empLOB,Emp2.empLOC,Emp2.empCC,usrChild.usrcName " & _
-                        " FROM (Employee AS Emp1 " & _
-                        " LEFT JOIN Employee AS Emp2 ON Emp2.empReportingMngr_empID = Emp1.empID) " & _
+                        " FROM (Employee AS Emp2 " & _
+                        " LEFT JOIN Employee AS Emp1 ON Emp2.empReportingMngr_empID = Emp1.empID) " & _
                         " LEFT JOIN usrChild ON usrChild.usrcID = emp2.empDesig_usrcID " & _
                         " WHERE Emp2.empID = " & gl_EmpID
             clsDataStore.Access.FillStatement(sSql, dtbl)

@@ -347,6 +347,14 @@ Public Class FirstRunAndMyTests
                 Assert.Equal("Administrator", .lblRM.Text)
                 Assert.Equal(1, .lstProjectList.Items.Count)
                 Assert.Equal(1, .lstTaskList.Items.Count)
+                .btnClose.PerformClick()
+            End With
+            ' An employee with no manager (as the Lite wizard leaves them) still sees himself.
+            clsDataStore.Access.UpdateStatement("UPDATE Employee SET empReportingMngr_empID = 0 WHERE empID = 2")
+            ClickMenu("My", "My Profile")
+            With Opened(Of frmMyProfile)()
+                Assert.Equal("Asha Rao", .lblname.Text)
+                Assert.Equal("", .lblRM.Text)
             End With
             Assert.Empty(lo_Helper.Messages)
         End Using
