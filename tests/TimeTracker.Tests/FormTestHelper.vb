@@ -33,7 +33,9 @@ Public Class FormTestHelper
             For Each lo_Action In wo_Actions
                 If lo_Form.Visible AndAlso lo_Form.GetType() Is lo_Action.Key Then
                     wo_Actions.Remove(lo_Action)
-                    lo_Action.Value.Invoke(lo_Form)
+                    ' Run after this tick, so that a message box the action raises is answered too.
+                    Dim lo_Target As Form = lo_Form, lo_Run As Action(Of Form) = lo_Action.Value
+                    lo_Form.BeginInvoke(New MethodInvoker(Sub() lo_Run.Invoke(lo_Target)))
                     Exit Sub
                 End If
             Next
