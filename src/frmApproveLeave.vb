@@ -640,12 +640,12 @@ Public Class frmApproveLeave
                 .Columns(15).HeaderText = "Approve"
                 .Columns(15).Width = 100
                 .Columns(15).Resizable = DataGridViewTriState.True
-                .Columns(15).ReadOnly = True
+                .Columns(15).ReadOnly = False
                 .Columns(15).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns(16).HeaderText = "Reject"
                 .Columns(16).Width = 100
                 .Columns(16).Resizable = DataGridViewTriState.True
-                .Columns(16).ReadOnly = True
+                .Columns(16).ReadOnly = False
                 .Columns(16).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns(17).HeaderText = "Status Reason"
                 .Columns(17).Width = 150

@@ -317,6 +317,8 @@ Public Class frmApproveTimesheet
                 ' Filling Grid
                 wp_Fill()
             End If
+            ' Under Mono the grid shows no column that the fill adds to its bound table: bind again.
+            grdApp.DataSource = Nothing : wp_FillGrdApp()
             ' Styling runs after the fill. wp_RowCount then caches the row count that Approve All
             ' loops over.
             wp_AddTblStyles()

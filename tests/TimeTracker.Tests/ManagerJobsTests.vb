@@ -1,0 +1,207 @@
+''' <summary>
+''' The reporting manager's, the project manager's and the adhoc group's jobs: team timesheets and
+''' month views, approving and rejecting timesheets and leave, reports and MIS charts. Rita
+''' (profile 10) manages Emil and Paul; Paul (profile 9) manages project Apollo, on which Emil
+''' works; Rita's adhoc group holds Emil.
+''' </summary>
+Public Class ManagerJobsTests
+
+    Private Shared Sub Seed()
+        TestDatabase.Create()
+        For Each ls_Sql As String In New String() {
+            "INSERT INTO Employee(empID,empName,empLoginID,empPassword,profID,empIsActive,empReportingMngr_empID) VALUES(2,'Rita','rita','rita',10,1,1)",
+            "INSERT INTO Employee(empID,empName,empLoginID,empPassword,profID,empIsActive,empReportingMngr_empID) VALUES(3,'Emil','emil','emil',8,1,2)",
+            "INSERT INTO Employee(empID,empName,empLoginID,empPassword,profID,empIsActive,empReportingMngr_empID) VALUES(4,'Paul','paul','paul',9,1,2)",
+            "INSERT INTO Project(PMID,PMName,empID,PMIsActive) VALUES(1,'Apollo',4,1)",
+            "INSERT INTO EmployeeProject(empID,pmID) VALUES(3,1)",
+            "INSERT INTO Task(tsID,tsName,tsIsActive,tsIncludeInWrkHrs) VALUES(1,'Coding',1,1)",
+            "INSERT INTO EmployeeTask(empID,tsID) VALUES(3,1)",
+            "INSERT INTO Leave(lvID,lvName,lvNoOfDays,lvIsActive,lvNeedsApproval) VALUES(1,'Casual',10,1,1)",
+            "INSERT INTO EmployeeLeave(empID,lvID,elvDays) VALUES(3,1,10)",
+            "INSERT INTO AdhocEmployee(ateReportingMngr_EmpID,empID) VALUES(2,3)"}
+            clsDataStore.Access.InsertStatement(ls_Sql)
+        Next
+    End Sub
+
+    ''' <summary>Emil's day: hours on Apollo/Coding, in a submitted period when StmID is above 0.</summary>
+    Private Shared Sub AddDay(ByVal Day As String, ByVal Hours As Double, Optional ByVal StmID As Long = 0)
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) VALUES(@p0,3,@p1,@p2,@p3)", Day, Hours, StmID, If(StmID > 0, 4, 0))
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID,PMID,tsID,tmdFromTime,tmdToTime,tmdNoOfHours) VALUES((SELECT MAX(tmID) FROM Timesheet),1,1,'09:00',@p0,@p1)", Format(9 + Hours, "00") & ":00", Hours)
+    End Sub
+
+    Private Shared Function Submit(ByVal FromDate As String, ByVal ToDate As String) As Long
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(empID,stmDate,stmFromDate,stmToDate,stmNotes,stmStatus_syscID) VALUES(3,@p1,@p0,@p1,'',4)", FromDate, ToDate)
+        Return clsDataStore.Access.GetSingleValue("SELECT MAX(stmID) FROM SubmitTimesheet")
+    End Function
+
+    ''' <summary>Signs the employee in as the login form does, under a main window.</summary>
+    Private Shared Sub SignIn(ByVal EmpID As Long, Optional ByVal Edition As Long = 1)
+        Dim ldr_Emp As DataRow = clsDataStore.Access.FillStatement("SELECT empName, profID FROM Employee WHERE empID = @p0", EmpID).Rows(0)
+        gl_EmpID = EmpID : gl_ProfileID = ldr_Emp("profID") : gs_EmpName = ldr_Emp("empName")
+        gdt_SQLDate = Today
+        lg_Edition = Edition
+        ow_Main = New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(1280, 1000)}
+        ow_Main.Show()
+    End Sub
+
+    ''' <summary>Opens the form inside the main window, as the menu does.</summary>
+    Private Shared Function Open(Of T As Form)(ByVal Form As T) As T
+        Form.MdiParent = ow_Main
+        Form.Show()
+        Application.DoEvents()
+        Return Form
+    End Function
+
+    ''' <summary>Ticks or unticks a check box cell the way a mouse click does.</summary>
+    Private Shared Sub ClickCell(ByVal Grid As DataGridView, ByVal Column As String, ByVal Row As Integer)
+        Grid.Focus()
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        Dim lo_Cell As Drawing.Rectangle = Grid.GetCellDisplayRectangle(Grid.Columns(Column).Index, Row, False)
+        Dim lo_Args As New MouseEventArgs(MouseButtons.Left, 1, lo_Cell.X + lo_Cell.Width \ 2, lo_Cell.Y + lo_Cell.Height \ 2, 0)
+        Raise(Grid, "OnMouseDown", lo_Args)
+        Raise(Grid, "OnMouseUp", lo_Args)
+        Raise(Grid, "OnMouseClick", lo_Args)
+    End Sub
+
+    Private Shared Sub Raise(ByVal Control As Control, ByVal Method As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(Control, New Object() {e})
+    End Sub
+
+    Private Shared Function Status(ByVal Sql As String, ByVal ParamArray Values() As Object) As String
+        Return String.Join(",", clsDataStore.Access.FillStatement(Sql, Values).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
+    End Function
+
+    <Fact>
+    Public Sub ApproveTimesheet_ApprovesOnePeriodAndRejectsDaysOfAnother()
+        Seed()
+        Dim ll_Approve As Long = Submit("2024-03-04", "2024-03-05")
+        AddDay("2024-03-04", 8, ll_Approve) : AddDay("2024-03-05", 7, ll_Approve)
+        Dim ll_Reject As Long = Submit("2024-03-11", "2024-03-12")
+        AddDay("2024-03-11", 6, ll_Reject) : AddDay("2024-03-12", 5, ll_Reject)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveTimesheet)
+            Assert.Equal(2, lo_Form.grdApp.Rows.Count)
+            Assert.Equal(15.0, lo_Form.grdApp.Rows(0).Cells("Total Hrs").Value)
+
+            ' Nothing ticked: refused.
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Please select Timesheet for Approval", lo_Form.epAppTimesheet.GetError(lo_Form.grdApp))
+
+            ClickCell(lo_Form.grdApp, "Approve", 0)
+            lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
+                                                        f.txtRejectReason.Text = "Hours missing"
+                                                        f.clbRejectedDates.SetItemChecked(0, False)
+                                                        f.btnSave.PerformClick()
+                                                    End Sub)
+            ClickCell(lo_Form.grdApp, "Reject", 1)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal(0, lo_Form.grdApp.Rows.Count)
+        End Using
+        Assert.Equal("5,Hours missing,2", Status("SELECT stmStatus_syscID || ',' || stmStatusReason || ',' || stmReportingMngr_empID FROM SubmitTimesheet WHERE stmID = @p0", ll_Reject))
+        Assert.Equal("6,6,4,5", Status("SELECT tmStatus_syscID FROM Timesheet ORDER BY tmDate"))
+    End Sub
+
+    <Fact>
+    Public Sub TimesheetHistory_RejectsAnApprovedPeriodAgain()
+        Seed()
+        Dim ll_First As Long = Submit("2024-03-04", "2024-03-05")
+        AddDay("2024-03-04", 8, ll_First) : AddDay("2024-03-05", 7, ll_First)
+        Dim ll_Second As Long = Submit("2024-04-01", "2024-04-01")
+        AddDay("2024-04-01", 8, ll_Second)
+        clsDataStore.Access.UpdateStatement("UPDATE SubmitTimesheet SET stmStatus_syscID = 6")
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 6")
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Open(New frmApproveTimesheet).btnHistory.PerformClick()
+            Dim lo_History As frmRMTSHistory = objfrmRMTSHistory
+            Assert.Equal(2, lo_History.grdApprovedTimesheet.Rows.Count)
+
+            ' The search by date: March only.
+            lo_History.btnShowSearch.PerformClick()
+            lo_History.dtpSFromDate.Checked = True : lo_History.dtpSFromDate.Value = #3/1/2024#
+            lo_History.dtpSToDate.Checked = True : lo_History.dtpSToDate.Value = #3/31/2024#
+            lo_History.btnSearch.PerformClick()
+            Assert.Equal(1, lo_History.grdApprovedTimesheet.Rows.Count)
+            ' The search leaves no row picked: refused.
+            lo_History.btnReject.PerformClick()
+            Assert.Equal("No Approved Timesheet selected to reject.", lo_Helper.LastMessage)
+
+            lo_History.grdApprovedTimesheet.Rows(0).Selected = True
+            Dim ls_Error As String = Nothing
+            lo_Helper.WhenShown(Of frmRMTSApprovedReject)(Sub(f)
+                                                               ' No reason: refused, the dialog stays.
+                                                               f.btnSave.PerformClick()
+                                                               ls_Error = f.epRjRsn.GetError(f.txtRejectReason)
+                                                               f.txtRejectReason.Text = "Wrong task"
+                                                               f.clbRejectedDates.SetItemChecked(0, False)
+                                                               ' Saved after this action ends, so the helper can answer its message.
+                                                               f.BeginInvoke(New Action(AddressOf f.btnSave.PerformClick))
+                                                           End Sub)
+            lo_History.btnReject.PerformClick()
+            Assert.Equal("Please enter the reject reason", ls_Error)
+            Assert.Equal("Timesheet Rejected", lo_Helper.LastMessage)
+            Assert.Equal(1, lo_History.grdApprovedTimesheet.Rows.Count)
+        End Using
+        Assert.Equal("5,Wrong task", Status("SELECT stmStatus_syscID || ',' || stmStatusReason FROM SubmitTimesheet WHERE stmID = @p0", ll_First))
+        Assert.Equal("6,5,6", Status("SELECT tmStatus_syscID FROM Timesheet ORDER BY tmDate"))
+    End Sub
+
+    <Fact>
+    Public Sub ApproveLeave_WritesApprovedDaysButHolidaysAndRejectsWithAReason()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlID,hlName,hlIsActive) VALUES(1,'Office',1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO HolidayList(hlID,hllDate,hllName) VALUES(1,'2024-03-12','Founders day')")
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET hlID = 1 WHERE empID = 3")
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID,lvID,rlAppliedDate,rlFromDate,rlToDate,rlNotes,rlStatus_syscID) VALUES(3,1,'2024-03-01','2024-03-11','2024-03-13','Trip',4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID,lvID,rlAppliedDate,rlFromDate,rlToDate,rlNotes,rlStatus_syscID) VALUES(3,1,'2024-03-02','2024-04-08','2024-04-08','Move',4)")
+        AddDay("2024-03-11", 2)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveLeave)
+            Assert.Equal(2, lo_Form.grdAppLeave.Rows.Count)
+            Assert.Equal(3L, lo_Form.grdAppLeave.Rows(0).Cells("NoofDays").Value)
+
+            ' Nothing ticked: refused.
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Please give the status to the Timesheet", lo_Form.epAppLeave.GetError(lo_Form.grdAppLeave))
+
+            ClickCell(lo_Form.grdAppLeave, "Approve", 0)
+            lo_Helper.WhenShown(Of frmLeaveRejectReason)(Sub(f)
+                                                              f.txtRejectReason.Text = "Audit week"
+                                                              f.btnSave.PerformClick()
+                                                          End Sub)
+            ClickCell(lo_Form.grdAppLeave, "Reject", 1)
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal(0, lo_Form.grdAppLeave.Rows.Count)
+        End Using
+        Assert.Equal("6,5 Audit week", Status("SELECT group_concat(rlStatus_syscID) || ' ' || max(rlStatusReason) FROM RequestLeave"))
+        ' The holiday is no leave day; the day with hours keeps them.
+        Assert.Equal("2024-03-11 2.0 1,2024-03-13 0.0 1", Status("SELECT tmDate || ' ' || tmNoOfHours || ' ' || rlID FROM Timesheet ORDER BY tmDate"))
+    End Sub
+
+    ''' <summary>Clicks a day of a month view.</summary>
+    Private Shared Sub ClickDay(ByVal View As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti, ByVal Day As Date)
+        View.CalendarInfo.ActiveDay = View.CalendarInfo.GetDay(Day, True)
+        Raise(View, "OnClick", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub RMTimesheetDetails_ShowsAReportsDay()
+        Seed()
+        Dim ll_Stm As Long = Submit("2024-03-04", "2024-03-05")
+        AddDay("2024-03-04", 8, ll_Stm) : AddDay("2024-03-05", 7, ll_Stm)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmRMTimesheetDetails)
+            lo_Form.tvRMTimesheet.SelectedNode = lo_Form.tvRMTimesheet.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Emil")
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal("Total hrs   8", lo_Form.lblTotal.Text)
+            Assert.Equal("Coding (Apollo)", lo_Form.udvDay.CalendarInfo.Appointments(0).Subject.Split(CChar(vbCr))(0))
+            Assert.Equal(8.0, lo_Form.grdProjectSummary.Rows(0).Cells("TmdNoOfHours").Value)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+End Class
