@@ -182,6 +182,11 @@ Public Class ManagerJobsTests
         Assert.Equal("2024-03-11 2.0 1,2024-03-13 0.0 1", Status("SELECT tmDate || ' ' || tmNoOfHours || ' ' || rlID FROM Timesheet ORDER BY tmDate"))
     End Sub
 
+    ''' <summary>The view's appointments, as "yyyy-MM-dd subject".</summary>
+    Private Shared Function Appointments(ByVal Info As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo) As String
+        Return String.Join(";", Enumerable.Range(0, Info.Appointments.Count).Select(Function(i) Format(Info.Appointments(i).StartDateTime, "yyyy-MM-dd") & " " & Info.Appointments(i).Subject))
+    End Function
+
     ''' <summary>Clicks a day of a month view.</summary>
     Private Shared Sub ClickDay(ByVal View As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti, ByVal Day As Date)
         View.CalendarInfo.ActiveDay = View.CalendarInfo.GetDay(Day, True)
@@ -201,6 +206,36 @@ Public Class ManagerJobsTests
             Assert.Equal("Total hrs   8", lo_Form.lblTotal.Text)
             Assert.Equal("Coding (Apollo)", lo_Form.udvDay.CalendarInfo.Appointments(0).Subject.Split(CChar(vbCr))(0))
             Assert.Equal(8.0, lo_Form.grdProjectSummary.Rows(0).Cells("TmdNoOfHours").Value)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RMMonthview_ShowsHoursLeaveAndRejectedDaysMonthByMonth()
+        Seed()
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First.AddDays(1), "yyyy-MM-dd"), 8)
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID,lvID,rlFromDate,rlToDate,rlStatus_syscID) VALUES(3,1,@p0,@p0,6)", Format(ld_First.AddDays(2), "yyyy-MM-dd"))
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,rlID) VALUES(@p0,3,1)", Format(ld_First.AddDays(2), "yyyy-MM-dd"))
+        Dim ll_Stm As Long = Submit(Format(ld_First.AddMonths(-1), "yyyy-MM-dd"), Format(ld_First.AddMonths(-1), "yyyy-MM-dd"))
+        AddDay(Format(ld_First.AddMonths(-1), "yyyy-MM-dd"), 6, ll_Stm)
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 5 WHERE stmID = @p0", ll_Stm)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmRMMonthview)
+            lo_Form.tvRMMonthview.SelectedNode = lo_Form.tvRMMonthview.Nodes(0).Nodes(0)
+            Dim lo_Look = lo_Form.UltraCalendarLook2
+            Assert.Equal(Format(ld_First.AddMonths(-1), "yyyy-MM-dd") & " 6 Hrs ;" & Format(ld_First.AddDays(1), "yyyy-MM-dd") & " 8 Hrs ", Appointments(lo_Form.UmvsMonthview.CalendarInfo))
+            ' The approved leave day is green and named.
+            Assert.Equal(Drawing.Color.Green, lo_Look.GetDayLook(ld_First.AddDays(2), True).Appearance.ForeColor)
+            Assert.Equal("Casual", lo_Look.GetDayLook(ld_First.AddDays(2), True).Tag)
+            ' Last month's rejected day is red.
+            lo_Form.btnPrev.PerformClick()
+            Assert.Equal(MonthName(ld_First.AddMonths(-1).Month, True) & " " & ld_First.AddMonths(-1).Year, lo_Form.lblMonth.Text)
+            Assert.Equal(Drawing.Color.Red, lo_Look.GetDayLook(ld_First.AddMonths(-1), True).Appearance.ForeColor)
+            lo_Form.btnNext.PerformClick()
+            lo_Form.btnNext.PerformClick()
+            Assert.Equal(MonthName(ld_First.AddMonths(1).Month, True) & " " & ld_First.AddMonths(1).Year, lo_Form.lblMonth.Text)
             Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
