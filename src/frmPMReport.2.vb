@@ -36,7 +36,8 @@ Partial Public Class frmPMReport
             wp_CheckRightsOnLoad()
 
             Select Case lg_Edition
-                Case clsAppInfo.Edition.Standard
+                ' Lite and Basic take Standard's tree, as they take its dashboard and wizard steps.
+                Case clsAppInfo.Edition.Standard, eEdition.Lite, eEdition.Basic
                     wp_FillPMTree_Standard()
                     tsmioptions.Visible = True
                 Case clsAppInfo.Edition.Enterprise

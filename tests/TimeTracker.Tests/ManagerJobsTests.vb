@@ -5,6 +5,7 @@
 ''' works; Rita's adhoc group holds Emil.
 ''' </summary>
 Public Class ManagerJobsTests
+    Implements IDisposable
 
     Private Shared Sub Seed()
         TestDatabase.Create()
@@ -23,10 +24,10 @@ Public Class ManagerJobsTests
         Next
     End Sub
 
-    ''' <summary>Emil's day: hours on Apollo/Coding, in a submitted period when StmID is above 0.</summary>
-    Private Shared Sub AddDay(ByVal Day As String, ByVal Hours As Double, Optional ByVal StmID As Long = 0)
+    ''' <summary>Emil's day: hours on Coding in Apollo (or the given project), in a submitted period when StmID is above 0.</summary>
+    Private Shared Sub AddDay(ByVal Day As String, ByVal Hours As Double, Optional ByVal StmID As Long = 0, Optional ByVal PMID As Long = 1)
         clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) VALUES(@p0,3,@p1,@p2,@p3)", Day, Hours, StmID, If(StmID > 0, 4, 0))
-        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID,PMID,tsID,tmdFromTime,tmdToTime,tmdNoOfHours) VALUES((SELECT MAX(tmID) FROM Timesheet),1,1,'09:00',@p0,@p1)", Format(9 + Hours, "00") & ":00", Hours)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID,PMID,tsID,tmdFromTime,tmdToTime,tmdNoOfHours) VALUES((SELECT MAX(tmID) FROM Timesheet),@p2,1,'09:00',@p0,@p1)", Format(9 + Hours, "00") & ":00", Hours, PMID)
     End Sub
 
     Private Shared Function Submit(ByVal FromDate As String, ByVal ToDate As String) As Long
@@ -182,6 +183,10 @@ Public Class ManagerJobsTests
         Assert.Equal("2024-03-11 2.0 1,2024-03-13 0.0 1", Status("SELECT tmDate || ' ' || tmNoOfHours || ' ' || rlID FROM Timesheet ORDER BY tmDate"))
     End Sub
 
+    Private Shared Function Rows(ByVal Grid As DataGridView) As String
+        Return String.Join(";", Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
+    End Function
+
     ''' <summary>The view's appointments, as "yyyy-MM-dd subject".</summary>
     Private Shared Function Appointments(ByVal Info As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo) As String
         Return String.Join(";", Enumerable.Range(0, Info.Appointments.Count).Select(Function(i) Format(Info.Appointments(i).StartDateTime, "yyyy-MM-dd") & " " & Info.Appointments(i).Subject))
@@ -238,5 +243,180 @@ Public Class ManagerJobsTests
             Assert.Equal(MonthName(ld_First.AddMonths(1).Month, True) & " " & ld_First.AddMonths(1).Year, lo_Form.lblMonth.Text)
             Assert.Empty(lo_Helper.Messages)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PMTimesheetDetails_ShowsAProjectMembersDay()
+        Seed()
+        AddDay("2024-03-04", 8)
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMTimesheetDetails)
+            Dim lo_Project As TreeNode = lo_Form.tvPMTimesheet.Nodes(0).Nodes(0)
+            Assert.Equal("Apollo (Paul)", lo_Project.Text)
+            lo_Form.tvPMTimesheet.SelectedNode = lo_Project.Nodes(0)
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal("Total hrs   8", lo_Form.lblTotal.Text)
+            Assert.Equal(8.0, lo_Form.grdTaskSummary.Rows(0).Cells("TmdNoOfHours").Value)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdhocTimesheet_ShowsAGroupMembersDay()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO AdhocProjectEmployee(empID,pmID) VALUES(2,1)")
+        AddDay("2024-03-04", 8)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmAdhocTimesheet)
+            Dim lo_Root As TreeNode = lo_Form.tvAdhocTimesheet.Nodes(0)
+            ' Emil is in the adhoc group, and on Apollo, the adhoc project.
+            Assert.Equal("Emil", lo_Root.Nodes(1).Nodes(0).Text)
+            lo_Form.tvAdhocTimesheet.SelectedNode = lo_Root.Nodes(0).Nodes(0).Nodes(0)
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal("Total hrs   8", lo_Form.lblTotal.Text)
+            Assert.Equal(8.0, lo_Form.grdProjectSummary.Rows(0).Cells("TmdNoOfHours").Value)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PMMonthview_ShowsAMembersHoursOnTheProjectOrOnAll()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO Project(PMID,PMName,empID,PMIsActive) VALUES(2,'Zeus',4,1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeProject(empID,pmID) VALUES(3,2)")
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 8)
+        AddDay(Format(ld_First.AddDays(1), "yyyy-MM-dd"), 3, 0, 2)
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMMonthview)
+            lo_Form.tvPMMonthview.SelectedNode = lo_Form.tvPMMonthview.Nodes(0).Nodes(0).Nodes(0)
+            Assert.Equal(Format(ld_First, "yyyy-MM-dd") & " 8 Hrs ", Appointments(lo_Form.UmvsMonthview.CalendarInfo))
+            lo_Form.chkShowProject.Checked = True
+            Assert.Equal(Format(ld_First, "yyyy-MM-dd") & " 8 Hrs ;" & Format(ld_First.AddDays(1), "yyyy-MM-dd") & " 3 Hrs ", Appointments(lo_Form.UmvsMonthview.CalendarInfo))
+            lo_Form.btnPrev.PerformClick()
+            Assert.Equal(MonthName(ld_First.AddMonths(-1).Month, True) & " " & ld_First.AddMonths(-1).Year, lo_Form.lblMonth.Text)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdhocMonthView_ShowsAGroupMembersHours()
+        Seed()
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 8)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmAdhocMonthView)
+            lo_Form.tvAdhocMonthView.SelectedNode = lo_Form.tvAdhocMonthView.Nodes(0).Nodes(1).Nodes(0)
+            Assert.Equal(Format(ld_First, "yyyy-MM-dd") & " 8 Hrs ", Appointments(lo_Form.UmvsMonthview.CalendarInfo))
+            lo_Form.btnNext.PerformClick()
+            Assert.Equal(MonthName(ld_First.AddMonths(1).Month, True) & " " & ld_First.AddMonths(1).Year, lo_Form.lblMonth.Text)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RMMIS_ChartsTheTeamsHoursByProject()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO Project(PMID,PMName,empID,PMIsActive) VALUES(2,'Zeus',4,1)")
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 6)
+        AddDay(Format(ld_First.AddDays(1), "yyyy-MM-dd"), 2, 0, 2)
+        AddDay(Format(ld_First.AddMonths(-1), "yyyy-MM-dd"), 5)
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmRMMIS)
+            lo_Form.tvRMMIS.SelectedNode = lo_Form.tvRMMIS.Nodes(0).Nodes(0).Nodes(0)
+            ' This month's hours of the team, by project, with their share.
+            Assert.Equal("Apollo,6,75;Zeus,2,25", Rows(lo_Form.grdRMMIS))
+            Assert.Equal("8", lo_Form.txtCount.Text)
+            Assert.Equal(2, CType(CType(lo_Form.Controls.Find("ucRMMIS", True)(0), Infragistics.Win.UltraWinChart.UltraChart).DataSource, DataTable).Rows.Count)
+            ' One project against the others, through the custom search.
+            lo_Form.tsmiCustom.PerformClick()
+            lo_Form.cboProject.SelectedValue = 2L
+            lo_Form.btnShow.PerformClick()
+            Assert.Equal("Zeus,2,25;Others,6,75", Rows(lo_Form.grdRMMIS))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PMMIS_ChartsTheProjectsHoursByTask()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID,tsName,tsIsActive,tsIncludeInWrkHrs) VALUES(2,'Testing',1,1)")
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 6)
+        AddDay(Format(ld_First.AddDays(1), "yyyy-MM-dd"), 2)
+        clsDataStore.Access.UpdateStatement("UPDATE TimesheetDetail SET tsID = 2 WHERE tmdNoOfHours = 2")
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMMIS)
+            lo_Form.tvPMMIS.SelectedNode = lo_Form.tvPMMIS.Nodes(0).Nodes(0).Nodes(1)
+            Assert.Equal("Coding,6,75;Testing,2,25", Rows(lo_Form.grdPMMIS))
+            lo_Form.tvPMMIS.SelectedNode = lo_Form.tvPMMIS.Nodes(0).Nodes(0).Nodes(0)
+            Assert.Equal("Apollo,8,100", Rows(lo_Form.grdPMMIS))
+            Assert.Equal("8", lo_Form.txtCount.Text)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    Private Shared Function ReportRows(ByVal Form As frmPMReport) As String
+        Return String.Join(";", CType(Form.grdReports.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) Format(r("Date"), "yyyy-MM-dd") & " " & r("Employee Name") & " " & r("Project") & " " & r("No of Hours Worked")))
+    End Function
+
+    <Fact>
+    Public Sub PMReport_ListsTheProjectsHoursForTheMonth()
+        Seed()
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 6)
+        AddDay(Format(ld_First.AddMonths(-1), "yyyy-MM-dd"), 5)
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMReport)
+            lo_Form.tvMyReports.SelectedNode = lo_Form.tvMyReports.Nodes(0).Nodes(0).Nodes(1)
+            Assert.Equal(Format(ld_First, "yyyy-MM-dd") & " Emil Apollo 6", ReportRows(lo_Form))
+            lo_Form.tsmiLastMonth.PerformClick()
+            Assert.Equal(Format(ld_First.AddMonths(-1), "yyyy-MM-dd") & " Emil Apollo 5", ReportRows(lo_Form))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>Closes the main window of the test, and with it its forms.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If ow_Main IsNot Nothing Then ow_Main.Close()
+        ow_Main = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub ApproveTimesheet_RejectNeedsAReasonAndApproveAllTicksEveryPeriod()
+        Seed()
+        For Each ls_Day As String In New String() {"2024-03-04", "2024-03-11"}
+            AddDay(ls_Day, 8, Submit(ls_Day, ls_Day))
+        Next
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveTimesheet)
+            ' The reason dialog refuses an empty reason and no day; closed without one, the tick goes.
+            Dim ls_Errors As String = ""
+            lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
+                                                        f.chkSelectAll.Checked = True
+                                                        f.chkSelectAll.Checked = False
+                                                        f.btnSave.PerformClick()
+                                                        ls_Errors = f.epRjRsn.GetError(f.txtRejectReason) & "/" & f.epRjRsn.GetError(f.clbRejectedDates)
+                                                        f.btnClose.PerformClick()
+                                                    End Sub)
+            ClickCell(lo_Form.grdApp, "Reject", 0)
+            Assert.Equal("Please enter the reject reason/Please select at least one date to reject", ls_Errors)
+            Assert.False(CBool(lo_Form.grdApp.Rows(0).Cells("Reject").Value))
+
+            lo_Form.chkAppAll.Checked = True
+            Assert.True(lo_Form.grdApp.Rows.Cast(Of DataGridViewRow).All(Function(r) CBool(r.Cells("Approve").Value)))
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal("6,6", Status("SELECT stmStatus_syscID FROM SubmitTimesheet"))
     End Sub
 End Class
