@@ -72,6 +72,31 @@ Public Class ManagerJobsTests
         Return String.Join(",", clsDataStore.Access.FillStatement(Sql, Values).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
     End Function
 
+    Private Shared Function Rows(ByVal Grid As DataGridView) As String
+        Return String.Join(";", Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
+    End Function
+
+    ''' <summary>The view's appointments, as "yyyy-MM-dd subject".</summary>
+    Private Shared Function Appointments(ByVal Info As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo) As String
+        Return String.Join(";", Enumerable.Range(0, Info.Appointments.Count).Select(Function(i) Format(Info.Appointments(i).StartDateTime, "yyyy-MM-dd") & " " & Info.Appointments(i).Subject))
+    End Function
+
+    ''' <summary>Clicks a day of a month view.</summary>
+    Private Shared Sub ClickDay(ByVal View As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti, ByVal Day As Date)
+        View.CalendarInfo.ActiveDay = View.CalendarInfo.GetDay(Day, True)
+        Raise(View, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function ReportRows(ByVal Form As frmPMReport) As String
+        Return String.Join(";", CType(Form.grdReports.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) Format(r("Date"), "yyyy-MM-dd") & " " & r("Employee Name") & " " & r("Project") & " " & r("No of Hours Worked")))
+    End Function
+
+    ''' <summary>Closes the main window of the test, and with it its forms.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If ow_Main IsNot Nothing Then ow_Main.Close()
+        ow_Main = Nothing
+    End Sub
+
     <Fact>
     Public Sub ApproveTimesheet_ApprovesOnePeriodAndRejectsDaysOfAnother()
         Seed()
@@ -102,6 +127,36 @@ Public Class ManagerJobsTests
         End Using
         Assert.Equal("5,Hours missing,2", Status("SELECT stmStatus_syscID || ',' || stmStatusReason || ',' || stmReportingMngr_empID FROM SubmitTimesheet WHERE stmID = @p0", ll_Reject))
         Assert.Equal("6,6,4,5", Status("SELECT tmStatus_syscID FROM Timesheet ORDER BY tmDate"))
+    End Sub
+
+    <Fact>
+    Public Sub ApproveTimesheet_RejectNeedsAReasonAndApproveAllTicksEveryPeriod()
+        Seed()
+        For Each ls_Day As String In New String() {"2024-03-04", "2024-03-11"}
+            AddDay(ls_Day, 8, Submit(ls_Day, ls_Day))
+        Next
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveTimesheet)
+            ' The reason dialog refuses an empty reason and no day; closed without one, the tick goes.
+            Dim ls_Errors As String = ""
+            lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
+                                                        f.chkSelectAll.Checked = True
+                                                        f.chkSelectAll.Checked = False
+                                                        f.btnSave.PerformClick()
+                                                        ls_Errors = f.epRjRsn.GetError(f.txtRejectReason) & "/" & f.epRjRsn.GetError(f.clbRejectedDates)
+                                                        f.btnClose.PerformClick()
+                                                    End Sub)
+            ClickCell(lo_Form.grdApp, "Reject", 0)
+            Assert.Equal("Please enter the reject reason/Please select at least one date to reject", ls_Errors)
+            Assert.False(CBool(lo_Form.grdApp.Rows(0).Cells("Reject").Value))
+
+            lo_Form.chkAppAll.Checked = True
+            Assert.True(lo_Form.grdApp.Rows.Cast(Of DataGridViewRow).All(Function(r) CBool(r.Cells("Approve").Value)))
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal("6,6", Status("SELECT stmStatus_syscID FROM SubmitTimesheet"))
     End Sub
 
     <Fact>
@@ -169,11 +224,16 @@ Public Class ManagerJobsTests
             Assert.Equal("Please give the status to the Timesheet", lo_Form.epAppLeave.GetError(lo_Form.grdAppLeave))
 
             ClickCell(lo_Form.grdAppLeave, "Approve", 0)
+            Dim ls_Error As String = Nothing
             lo_Helper.WhenShown(Of frmLeaveRejectReason)(Sub(f)
+                                                              ' No reason: refused, the dialog stays.
+                                                              f.btnSave.PerformClick()
+                                                              ls_Error = f.epRjRsn.GetError(f.txtRejectReason)
                                                               f.txtRejectReason.Text = "Audit week"
                                                               f.btnSave.PerformClick()
                                                           End Sub)
             ClickCell(lo_Form.grdAppLeave, "Reject", 1)
+            Assert.Equal("Please enter the reject reason", ls_Error)
             lo_Form.btnSave.PerformClick()
             Assert.Equal("Record Saved!", lo_Helper.LastMessage)
             Assert.Equal(0, lo_Form.grdAppLeave.Rows.Count)
@@ -181,21 +241,6 @@ Public Class ManagerJobsTests
         Assert.Equal("6,5 Audit week", Status("SELECT group_concat(rlStatus_syscID) || ' ' || max(rlStatusReason) FROM RequestLeave"))
         ' The holiday is no leave day; the day with hours keeps them.
         Assert.Equal("2024-03-11 2.0 1,2024-03-13 0.0 1", Status("SELECT tmDate || ' ' || tmNoOfHours || ' ' || rlID FROM Timesheet ORDER BY tmDate"))
-    End Sub
-
-    Private Shared Function Rows(ByVal Grid As DataGridView) As String
-        Return String.Join(";", Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
-    End Function
-
-    ''' <summary>The view's appointments, as "yyyy-MM-dd subject".</summary>
-    Private Shared Function Appointments(ByVal Info As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo) As String
-        Return String.Join(";", Enumerable.Range(0, Info.Appointments.Count).Select(Function(i) Format(Info.Appointments(i).StartDateTime, "yyyy-MM-dd") & " " & Info.Appointments(i).Subject))
-    End Function
-
-    ''' <summary>Clicks a day of a month view.</summary>
-    Private Shared Sub ClickDay(ByVal View As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti, ByVal Day As Date)
-        View.CalendarInfo.ActiveDay = View.CalendarInfo.GetDay(Day, True)
-        Raise(View, "OnClick", EventArgs.Empty)
     End Sub
 
     <Fact>
@@ -363,10 +408,6 @@ Public Class ManagerJobsTests
         End Using
     End Sub
 
-    Private Shared Function ReportRows(ByVal Form As frmPMReport) As String
-        Return String.Join(";", CType(Form.grdReports.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) Format(r("Date"), "yyyy-MM-dd") & " " & r("Employee Name") & " " & r("Project") & " " & r("No of Hours Worked")))
-    End Function
-
     <Fact>
     Public Sub PMReport_ListsTheProjectsHoursForTheMonth()
         Seed()
@@ -384,39 +425,4 @@ Public Class ManagerJobsTests
         End Using
     End Sub
 
-    ''' <summary>Closes the main window of the test, and with it its forms.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If ow_Main IsNot Nothing Then ow_Main.Close()
-        ow_Main = Nothing
-    End Sub
-
-    <Fact>
-    Public Sub ApproveTimesheet_RejectNeedsAReasonAndApproveAllTicksEveryPeriod()
-        Seed()
-        For Each ls_Day As String In New String() {"2024-03-04", "2024-03-11"}
-            AddDay(ls_Day, 8, Submit(ls_Day, ls_Day))
-        Next
-        SignIn(2)
-        Using lo_Helper As New FormTestHelper
-            Dim lo_Form = Open(New frmApproveTimesheet)
-            ' The reason dialog refuses an empty reason and no day; closed without one, the tick goes.
-            Dim ls_Errors As String = ""
-            lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
-                                                        f.chkSelectAll.Checked = True
-                                                        f.chkSelectAll.Checked = False
-                                                        f.btnSave.PerformClick()
-                                                        ls_Errors = f.epRjRsn.GetError(f.txtRejectReason) & "/" & f.epRjRsn.GetError(f.clbRejectedDates)
-                                                        f.btnClose.PerformClick()
-                                                    End Sub)
-            ClickCell(lo_Form.grdApp, "Reject", 0)
-            Assert.Equal("Please enter the reject reason/Please select at least one date to reject", ls_Errors)
-            Assert.False(CBool(lo_Form.grdApp.Rows(0).Cells("Reject").Value))
-
-            lo_Form.chkAppAll.Checked = True
-            Assert.True(lo_Form.grdApp.Rows.Cast(Of DataGridViewRow).All(Function(r) CBool(r.Cells("Approve").Value)))
-            lo_Form.btnSave.PerformClick()
-            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
-        End Using
-        Assert.Equal("6,6", Status("SELECT stmStatus_syscID FROM SubmitTimesheet"))
-    End Sub
 End Class
