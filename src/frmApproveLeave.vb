@@ -256,6 +256,8 @@ Public Class frmApproveLeave
                             End If
                         End If
                     Next
+                    ' A half-day request marks its day as a half-day leave (7), as the month views read it.
+                    objTran.UpdateStatement("UPDATE Timesheet SET lvType_syscID = @p0 WHERE rlID = @p1", objTran.GetSingleValue("SELECT rlType_syscID FROM RequestLeave WHERE rlID = @p0", dr("rlID")), dr("rlID"))
                 End If
             Next
             objTran.CommitTransaction()
