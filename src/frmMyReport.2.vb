@@ -148,7 +148,7 @@ Partial Public Class frmMyReport
 
     'Pre Week Click
     Private Sub tsmiPreWeek_Click(ByVal sender As System.Object, _
-                                 ByVal e As System.EventArgs)
+                                 ByVal e As System.EventArgs) Handles tsmiPreWeek.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtPreWeekFrmDate, dtPreWeekToDate As Date
         Try
@@ -170,7 +170,7 @@ Partial Public Class frmMyReport
 
     'Pre Month Click
     Private Sub tsmiPreMonth_Click(ByVal sender As System.Object, _
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles tsmiPreMonth.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtPreMonthFrmDate, dtPreMonthToDate As Date
         Try
@@ -188,7 +188,7 @@ Partial Public Class frmMyReport
 
     'Pre Year Click
     Private Sub tsmiPreYear_Click(ByVal sender As System.Object, _
-                                    ByVal e As System.EventArgs)
+                                    ByVal e As System.EventArgs) Handles tsmiPreYear.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtPreYrFrmDate, dtPreYrToDate As Date
         Try
@@ -206,7 +206,7 @@ Partial Public Class frmMyReport
 
     'Cur Today Click
     Private Sub tsmiCurToday_Click(ByVal sender As System.Object, _
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles tsmiCurToday.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtTodayFrmDate, dtTodayToDate As Date
         Try
@@ -224,7 +224,7 @@ Partial Public Class frmMyReport
 
     'Cur Week Click
     Private Sub tsmiCurWeek_Click(ByVal sender As System.Object, _
-                             ByVal e As System.EventArgs)
+                             ByVal e As System.EventArgs) Handles tsmiCurWeek.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtCurWeekFrmDate, dtCurWeekToDate As Date
         Try
@@ -242,7 +242,7 @@ Partial Public Class frmMyReport
 
     'Cur Month Click
     Private Sub tsmiCurMonth_Click(ByVal sender As System.Object, _
-                            ByVal e As System.EventArgs)
+                            ByVal e As System.EventArgs) Handles tsmiCurMonth.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtCurMonthFrmDate, dtCurMonthToDate As Date
         Try
@@ -260,7 +260,7 @@ Partial Public Class frmMyReport
 
     'Cur Year Click
     Private Sub tsmiCurYear_Click(ByVal sender As System.Object, _
-                                    ByVal e As System.EventArgs)
+                                    ByVal e As System.EventArgs) Handles tsmiCurYear.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtCurYearFrmDate, dtCurYearToDate As Date
         Try
@@ -278,7 +278,7 @@ Partial Public Class frmMyReport
 
     'Next Week Click
     Private Sub tsmiNextWeek_Click(ByVal sender As System.Object, _
-                             ByVal e As System.EventArgs)
+                             ByVal e As System.EventArgs) Handles tsmiNextWeek.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtNextWeekFrmDate, dtNextWeekToDate As Date
         Try
@@ -296,7 +296,7 @@ Partial Public Class frmMyReport
 
     'Next Month Click
     Private Sub tsmiNextMonth_Click(ByVal sender As System.Object, _
-                            ByVal e As System.EventArgs)
+                            ByVal e As System.EventArgs) Handles tsmiNextMonth.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtNextMonthFrmDate, dtNextMonthToDate As Date
         Try
@@ -314,7 +314,7 @@ Partial Public Class frmMyReport
 
     'Next Year Click
     Private Sub tsmiNextYear_Click(ByVal sender As System.Object, _
-                            ByVal e As System.EventArgs)
+                            ByVal e As System.EventArgs) Handles tsmiNextYear.Click
         Me.Cursor = Cursors.WaitCursor
         Dim dtNextYearFrmDate, dtNextYearToDate As Date
         Try
@@ -332,7 +332,7 @@ Partial Public Class frmMyReport
 
     'Date Filter All Click
     Private Sub tsmiDateFilteAll_Click(ByVal sender As System.Object, _
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles tsmiDateFilteAll.Click
         Try
             ' Unchecking both pickers removes the date range entirely, so the caption reads "All
             ' TimeSheets" or "All Expenses". There is no wait cursor here because wp_ShowReport
@@ -346,7 +346,7 @@ Partial Public Class frmMyReport
     End Sub
 
     'Show Report - Filter
-    Private Sub tsmiSRFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiSRFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiSRFilter.Click
         Try
             ' Only Checked and Unchecked are handled. An Indeterminate state leaves both the menu
             ' item and the grid as they are.
@@ -365,7 +365,7 @@ Partial Public Class frmMyReport
     End Sub
 
     'Show Report - Group
-    Private Sub tsmiSRGroup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiSRGroup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiSRGroup.Click
         Try
             ' Only Checked and Unchecked are handled. An Indeterminate state changes nothing.
             If tsmiSRGroup.CheckState = CheckState.Checked Then
@@ -383,7 +383,7 @@ Partial Public Class frmMyReport
     End Sub
 
     'Show Report - Aggregate
-    Private Sub tsmiSRAggregate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiSRAggregate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiSRAggregate.Click
         Try
             ' Only Checked and Unchecked are handled. An Indeterminate state changes nothing.
             If tsmiSRAggregate.CheckState = CheckState.Checked Then

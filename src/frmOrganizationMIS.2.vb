@@ -95,7 +95,7 @@ Partial Public Class frmOrganizationMIS
     ''' <param name="sender">The Base Object that fires the event</param>
     ''' <param name="e">The Event Arguments</param>
     ''' <remarks>This function clear previous values the form deafult status</remarks>
-    Private Sub btnSearchClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearchClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchClose.Click
         ' The cursor is reset after the Try block, so it is restored even when an exception is
         ' shown.
         Cursor = Cursors.WaitCursor
@@ -110,7 +110,7 @@ Partial Public Class frmOrganizationMIS
 #End Region
 
 #Region " Zoom Click "
-    Private Sub tsbZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbZoom.Click
         Cursor = Cursors.WaitCursor
         Dim wl_DataLoadType As String
         Dim frmDia As frmMISEnlarge
@@ -309,7 +309,7 @@ Partial Public Class frmOrganizationMIS
 #End Region
 
 #Region " Export to Png Method "
-    Private Sub tsbExportToPng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbExportToPng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportToPng.Click
         'save chart as png
         Cursor = Cursors.WaitCursor
         Try
@@ -486,7 +486,7 @@ Partial Public Class frmOrganizationMIS
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiCurWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCurWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCurWeek.Click
         Dim wln_FromDate As Date
         Dim wln_ToDate As Date
         Cursor = Cursors.WaitCursor

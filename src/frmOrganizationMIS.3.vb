@@ -13,7 +13,7 @@ Partial Public Class frmOrganizationMIS
     ''' supports date filtering. The next four handlers follow the same steps with a different
     ''' period.
     ''' </summary>
-    Private Sub tsmiCurMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCurMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCurMonth.Click
         ' Both dates start as DateTime.MinValue. If the period call leaves them unset, assigning
         ' that to a picker throws because it is below the picker's MinDate, and the Catch shows
         ' the message.
@@ -41,15 +41,11 @@ Partial Public Class frmOrganizationMIS
             End If
 
 
-            ' Only tags 0, 1000, 2000 and 3000 reach wp_ShowReport below. Any other tag gets the
-            ' message and no refresh, but the new range stays on the pickers.
+            ' The root and group tags 0, 1000, 2000 and 3000 get the message and no refresh, but
+            ' the new range stays on the pickers. Report tags go on to wp_ShowReport.
             Select Case tvOrgMIS.SelectedNode.Tag
 
-                ' This branch is empty on purpose: matching tags fall out of the Select and on to
-                ' wp_ShowReport.
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -63,7 +59,7 @@ Partial Public Class frmOrganizationMIS
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiCurYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCurYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCurYear.Click
 
         Dim startDate, endDate As DateTime
         Me.Cursor = Cursors.WaitCursor
@@ -82,8 +78,6 @@ Partial Public Class frmOrganizationMIS
             Select Case tvOrgMIS.SelectedNode.Tag
 
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -96,7 +90,7 @@ Partial Public Class frmOrganizationMIS
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiNextWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiNextWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiNextWeek.Click
 
         Dim startDate, endDate As DateTime
         Me.Cursor = Cursors.WaitCursor
@@ -115,8 +109,6 @@ Partial Public Class frmOrganizationMIS
             Select Case tvOrgMIS.SelectedNode.Tag
 
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -129,7 +121,7 @@ Partial Public Class frmOrganizationMIS
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiNextMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiNextMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiNextMonth.Click
         Dim startDate, endDate As DateTime
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -147,8 +139,6 @@ Partial Public Class frmOrganizationMIS
             Select Case tvOrgMIS.SelectedNode.Tag
 
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -162,7 +152,7 @@ Partial Public Class frmOrganizationMIS
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub tsmiNextYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiNextYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiNextYear.Click
 
         Dim startDate, endDate As DateTime
         Me.Cursor = Cursors.WaitCursor
@@ -181,8 +171,6 @@ Partial Public Class frmOrganizationMIS
             Select Case tvOrgMIS.SelectedNode.Tag
 
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -199,7 +187,7 @@ Partial Public Class frmOrganizationMIS
     ''' Clears both bounds instead of setting a range, then refreshes under the same report checks
     ''' as the period handlers above.
     ''' </summary>
-    Private Sub tsmiDateFilteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiDateFilteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiDateFilteAll.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             ' Unchecking the pickers is how the range is cleared; no dates are changed.
@@ -214,8 +202,6 @@ Partial Public Class frmOrganizationMIS
             Select Case tvOrgMIS.SelectedNode.Tag
 
                 Case 0, 1000, 2000, 3000
-
-                Case Else
                     MsgBox("Date Filter option is not available for selected report", MsgBoxStyle.Exclamation, "TimeTracker")
                     Exit Try
 
@@ -232,7 +218,7 @@ Partial Public Class frmOrganizationMIS
     ''' Shows or hides the custom search box on each click. The box is only expanded and placed when
     ''' it becomes visible.
     ''' </summary>
-    Private Sub tsmiCustom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCustom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCustom.Click
         Try
             uegbCustomSearch.Visible = Not uegbCustomSearch.Visible
 
