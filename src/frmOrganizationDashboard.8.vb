@@ -108,6 +108,18 @@ Partial Public Class frmOrganizationDashboard
         End Try
     End Sub
 
+    ' The heading names the tab shown, as in frmMyDashboard.
+    Private Sub utcOrgDashboard_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles utcOrgDashboard.SelectedTabChanged
+        Select Case utcOrgDashboard.SelectedTab.Key
+            Case "tbToday"
+                lblSelectedName.Text = "Today's Summary"
+            Case "tbThisMonth"
+                lblSelectedName.Text = "This Month's Summary"
+            Case "tbSummary"
+                lblSelectedName.Text = "Monthwise Summary"
+        End Select
+    End Sub
+
     ' A chart with nothing to draw says so in grey text.
     Private Sub wp_Chart_InvalidDataReceived(ByVal sender As Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles chtTimesheet.InvalidDataReceived, ucMnthPieChartProject.InvalidDataReceived, ucMnthPieChartTask.InvalidDataReceived, ucTdyPieChartTask.InvalidDataReceived, ucTdyPieChartProject.InvalidDataReceived
         Try

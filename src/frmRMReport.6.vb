@@ -41,26 +41,23 @@ Partial Public Class frmRMReport
     End Sub
 
     ''' <summary>
-    ''' Edition 4 has no leave, holiday, expense or employee master menus, so its tree keeps the
-    ''' timesheet and project reports.
+    ''' Editions 4 and 5 keep the timesheet, leave details and project reports, as the project
+    ''' manager's reports of these editions keep no expense or holiday reports; wp_HideGridColumn
+    ''' hides their columns these editions have no use for.
     ''' </summary>
     Private Sub wp_FillRMTree_Pro()
+        Dim ltn_Main As TreeNode
         Try
-            wp_FillRMTree_Project(wf_FillRMTree_Timesheet())
+            ltn_Main = wf_FillRMTree_Timesheet()
+            wf_AddNode(wf_AddNode(ltn_Main.Nodes, "Leave", 2000, True).Nodes, "Details", 21)
+            wp_FillRMTree_Project(ltn_Main)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Edition 5 has the reports of edition 4.
-    ''' </summary>
     Private Sub wp_FillRMTree_Prem()
-        Try
-            wp_FillRMTree_Project(wf_FillRMTree_Timesheet())
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
-        End Try
+        wp_FillRMTree_Pro()
     End Sub
 
     ' The root and its Timesheet group, which every edition has; returns the root.

@@ -328,4 +328,45 @@ Public Class ReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OrganizationMIS_DateFilterMenu_RedrawsAChartAndRefusesAGroup()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationMIS
+            Dim lo_Chart As UltraChart = wf_All(lo_Form).OfType(Of UltraChart)().First()
+            lo_Form.Show()
+            lo_Form.tvOrgMIS.SelectedNode = wf_Node(lo_Form.tvOrgMIS.Nodes, 2)
+            Assert.Equal(10, wf_Hours(lo_Chart, "Design"))
+            lo_Form.tsmiDateFilteAll.PerformClick()
+            Assert.Equal(20, wf_Hours(lo_Chart, "Design"))
+            Assert.Equal("All timesheet task summary", lo_Form.lblFilteredBy.Text)
+            ' A group has no chart to filter; the period is kept for the next chart.
+            lo_Form.tvOrgMIS.SelectedNode = wf_Node(lo_Form.tvOrgMIS.Nodes, 1000)
+            lo_Form.tsmiCurMonth.PerformClick()
+            Assert.Equal({"Date Filter option is not available for selected report"}, lo_Helper.Messages)
+            lo_Form.tvOrgMIS.SelectedNode = wf_Node(lo_Form.tvOrgMIS.Nodes, 2)
+            Assert.Equal(10, wf_Hours(lo_Chart, "Design"))
+            lo_Form.tsmiCurYear.PerformClick()
+            Assert.StartsWith("Timesheet date for the period", lo_Form.lblFilteredBy.Text)
+            Assert.Single(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationDashboard_WithoutTimesheets_ShowsNoHoursAndSaysChartsHaveNoData()
+        TestDatabase.Create()
+        lg_Edition = eEdition.Enterprise
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationDashboard
+            Dim ll_Said As New List(Of String)
+            lo_Form.Show()
+            Assert.Equal("0", lo_Form.lblTdyEmployeeCount.Text)
+            Assert.Equal("0 hours", lo_Form.lblMnthProjectHours.Text)
+            For Each lo_Chart As UltraChart In wf_All(lo_Form).OfType(Of UltraChart)().Where(Function(c) c.Parent Is lo_Form.utabpagetoday OrElse c.Parent Is lo_Form.utabpagethismonth OrElse c.Parent Is lo_Form.utabpagsummary)
+                AddHandler lo_Chart.InvalidDataReceived, Sub(s, e) ll_Said.Add(e.Text)
+                lo_Chart.Image.Dispose()
+            Next
+            Assert.Equal(Enumerable.Repeat("Chart Data Unavailable.", 5), ll_Said)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
 End Class
