@@ -43,7 +43,7 @@ Partial Public Class frmRMReport
     ''' <summary>
     ''' Editions 4 and 5 keep the timesheet, leave details and project reports, as the project
     ''' manager's reports of these editions keep no expense or holiday reports; wp_HideGridColumn
-    ''' hides their columns these editions have no use for.
+    ''' hides the columns these editions do without.
     ''' </summary>
     Private Sub wp_FillRMTree_Pro()
         Dim ltn_Main As TreeNode
