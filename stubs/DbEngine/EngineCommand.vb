@@ -111,7 +111,7 @@ Namespace DbEngine
         ''' A column read straight from a table keeps its declared type (REAL as Double). An expression
         ''' column has no declared type, and SQLite types each of its values on its own: it takes the
         ''' declared type of the table column of the same name (FieldIsNull(lvIncludeHoliday,'0') AS
-        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values.
+        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values; stored dates read as dates.
         ''' </summary>
         Private Function ReadTable(ByVal r As SqliteDataReader) As DataTable
             Dim n As Integer = r.FieldCount
@@ -174,6 +174,8 @@ Namespace DbEngine
                 End If
             Next
             If lo_Type Is Nothing Then lo_Type = GetType(Double)
+            ' Text that is all stored dates ('yyyy-MM-dd', e.g. MAX(seToDate) AS [Last Submitted]) reads as dates.
+            If lo_Type Is GetType(String) AndAlso rows.All(Function(v) v(i) Is DBNull.Value OrElse Text.RegularExpressions.Regex.IsMatch(CStr(v(i)), "^\d{4}-\d{2}-\d{2}$")) AndAlso ConvertAll(rows, i, GetType(DateTime)) Then Return GetType(DateTime)
             ConvertAll(rows, i, lo_Type)
             Return lo_Type
         End Function
