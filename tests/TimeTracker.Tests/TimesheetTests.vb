@@ -39,19 +39,14 @@ Public Class TimesheetTests
     ''' then Save. Check sees the dialog after Save, before it is closed if Save left it open.
     ''' </summary>
     Private Shared Sub EnterTime(ByVal Helper As FormTestHelper, ByVal FromTime As String, ByVal ToTime As String, ByVal TaskID As Object, Optional ByVal Check As Action(Of frmTimeDetails) = Nothing)
-        Helper.WhenShown(Of frmTimeDetails)(Sub(f) Later(f, Sub()
+        Helper.WhenShown(Of frmTimeDetails)(Sub(f)
                                                                 f.dtpFromTime.Value = Today.Add(TimeSpan.Parse(FromTime))
                                                                 f.dtpToTime.Value = Today.Add(TimeSpan.Parse(ToTime))
                                                                 If TaskID IsNot Nothing Then Pick(f.cboTask, TaskID)
                                                                 f.btnSave.PerformClick()
                                                                 If Check IsNot Nothing Then Check(f)
                                                                 If f.Visible Then f.Close()
-                                                            End Sub))
-    End Sub
-
-    ''' <summary>Runs the steps after the helper's turn, so that a message box on the way is answered.</summary>
-    Private Shared Sub Later(ByVal Form As Form, ByVal Steps As Action)
-        Form.BeginInvoke(Steps)
+                                                            End Sub)
     End Sub
 
     ''' <summary>Chooses a value in a list as the user does, which commits the choice.</summary>
@@ -120,6 +115,10 @@ Public Class TimesheetTests
     Public Sub Timesheet_ShowsTheDayPickedWithTheArrows()
         clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES(@p0, @p1, 3)", Today.AddDays(-1).ToString("yyyy-MM-dd"), gl_EmpID)
         clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours, tmdtNotes) VALUES(1, @p0, '10:00', '13:00', 3, '')", wl_TaskID)
+        clsDataStore.Access.InsertStatement("INSERT INTO Holiday(hlName, hlIsActive) VALUES('Office', @p0)", True)
+        clsDataStore.Access.InsertStatement("INSERT INTO HolidayList(hlID, hllDate, hllName) VALUES(1, @p0, 'Founders Day')", Today.AddMonths(1).ToString("yyyy-MM-dd"))
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET hlID = 1 WHERE empID = @p0", gl_EmpID)
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID) VALUES(@p0, @p1)", Today.AddMonths(1).AddDays(1).ToString("yyyy-MM-dd"), gl_EmpID)
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
             Assert.Equal("Total hrs   0", lo_Form.lblTotal.Text)
@@ -130,6 +129,11 @@ Public Class TimesheetTests
             Assert.Equal(1, lo_Form.udvDay.CalendarInfo.Appointments.Count)
             lo_Form.btnNext.PerformClick()
             Assert.Equal("Total hrs   0", lo_Form.lblTotal.Text)
+            ' The next month (a month with entries) shows its holidays: orange, named on the day.
+            lo_Form.btnNxtMnth.PerformClick()
+            Assert.Equal(Today.AddMonths(1), lo_Form.umvmMonth.CalendarInfo.ActiveDay.Date)
+            Assert.Equal(Drawing.Color.Orange, lo_Form.UltraCalendarLook1.GetDayLook(Today.AddMonths(1), True).Appearance.ForeColor)
+            Assert.Equal("Founders Day", lo_Form.lblHoliday.Text)
             Assert.Empty(lo_Helper.Messages)
             lo_Form.Close()
         End Using
@@ -232,7 +236,7 @@ Public Class TimesheetTests
         LinkEnable = True
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
-            lo_Helper.WhenShown(Of frmTimeDetails)(Sub(f) Later(f, Sub()
+            lo_Helper.WhenShown(Of frmTimeDetails)(Sub(f)
                                                                      lo_Helper.WhenShown(Of frmLinkTimesheetDetail)(Sub(l)
                                                                                                                         l.txtFileName.Text = "/srv/specs/plan.odt"
                                                                                                                         l.btnOK.PerformClick()
@@ -240,7 +244,7 @@ Public Class TimesheetTests
                                                                      f.tsmiLinkAdd.PerformClick()
                                                                      Pick(f.cboTask, wl_TaskID)
                                                                      f.btnSave.PerformClick()
-                                                                 End Sub))
+                                                                 End Sub)
             lo_Form.tsmAdd.PerformClick()
             Assert.Empty(lo_Helper.Messages)
             Assert.Equal("plan.odt", clsDataStore.Access.GetSingleValue("SELECT ltmdFileName FROM LinkTimesheetDetail WHERE tmdID = (SELECT MAX(tmdID) FROM TimesheetDetail)"))
@@ -261,14 +265,14 @@ Public Class TimesheetTests
             Assert.Equal("OT hrs      1", lo_Form.llOtHrs.Text)
 
             ' More hours than the overtime are refused; the overtime itself is taken.
-            lo_Helper.WhenShown(Of frmOTReason)(Sub(f) Later(f, Sub()
+            lo_Helper.WhenShown(Of frmOTReason)(Sub(f)
                                                                   Pick(f.cboOTReason, 1L)
                                                                   f.txtHrsSpent.Text = "2"
                                                                   f.btnSave.PerformClick()
                                                                   ls_Refused = f.epOTReason.GetError(f.txtHrsSpent)
                                                                   f.txtHrsSpent.Text = "1"
                                                                   f.btnSave.PerformClick()
-                                                              End Sub))
+                                                              End Sub)
             GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Form.llOtHrs, New Object() {New LinkLabelLinkClickedEventArgs(lo_Form.llOtHrs.Links(0))})
             Assert.Equal("Hours spent exceed the OT hours 1", ls_Refused)
             Assert.Equal(1.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT ortHours FROM OTReasonTimesheet WHERE ortReason_usrcID = 1")))
