@@ -284,6 +284,26 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub Timesheet_QuickLinksOpenTheExpenseLeaveAndSubmitScreens()
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            lo_Form.tsmiQlExpDet.PerformClick()
+            Assert.True(ObjectForm.objfrmExpense.Visible)
+            Assert.Equal(CLng(eModules.My_Expense_Detail), ObjectForm.objfrmExpense.LoadExpDetail)
+            lo_Form.tsmiRequestQl.PerformClick()
+            Dim lo_Leave As frmRequestLeave = Application.OpenForms.OfType(Of frmRequestLeave)().Single()
+            Assert.Equal(3L, lo_Leave.LoadRequestLeave)
+            lo_Form.tsmiQlSubmit.PerformClick()
+            Assert.True(ObjectForm.objfrmSubmitTimesheet.Visible)
+            Assert.Empty(lo_Helper.Messages)
+            ObjectForm.objfrmSubmitTimesheet.Close()
+            lo_Leave.Close()
+            ObjectForm.objfrmExpense.Close()
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FTPTimesheet_RecordsNothingWhenTheUploadFails()
         Dim ls_File As String = IO.Path.Combine(IO.Path.GetDirectoryName(sl_INIPath), "plan.txt")
         IO.File.WriteAllText(ls_File, "plan")
