@@ -18,7 +18,9 @@ Module modMain
             Product_LicenseType = [Enum].GetName(GetType(eLicenseType), lg_LicenseType)
             gp_SetMdiEdition()
 
-            If New frmLogin().ShowDialog() <> DialogResult.OK Then Exit Sub
+            Using lo_Login As New frmLogin
+                If lo_Login.ShowDialog() <> DialogResult.OK Then Exit Sub
+            End Using
             gdt_SQLDate = CDate(clsDataStore.Access.GetSingleValue("SELECT " & ClsValueParser.GetdbDate()))
             wp_LoadSystemSettings()
 
