@@ -19,7 +19,12 @@ Namespace Infragistics.Win.Misc
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>The box takes the colours its appearances set (the content area's last).</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each lo_Look As Appearance In New Appearance() {Appearance, ContentAreaAppearance}
+                If Not lo_Look.BackColor.IsEmpty Then BackColor = lo_Look.BackColor
+                If Not lo_Look.ForeColor.IsEmpty Then ForeColor = lo_Look.ForeColor
+            Next
         End Sub
     End Class
 
