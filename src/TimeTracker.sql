@@ -48,6 +48,14 @@ CREATE TABLE DataVersion (
 CREATE TABLE LicensedTo (
   licEdition INTEGER
 );
+-- Registration and UserSettings: only the Access to SQL Server migration names them (it copies every
+-- column); nothing else in the program reads or writes them.
+CREATE TABLE Registration (
+  regID INTEGER PRIMARY KEY AUTOINCREMENT
+);
+CREATE TABLE UserSettings (
+  usID INTEGER PRIMARY KEY AUTOINCREMENT
+);
 
 -- ------------------------------------------------------------------ security
 CREATE TABLE Profile (
@@ -367,8 +375,9 @@ INSERT INTO UsrParent(usrpID, usrpName) VALUES
 
 -- eSystemSettingsParent, one settings row each (sscID = sspID); the forms update them by sspID.
 INSERT INTO SystemSettingsParent(sspID, sspName) VALUES
-  (1, 'DMS'), (2, 'Attachment'), (3, 'AttachmentS'), (4, 'Link'), (5, 'Backup');
-INSERT INTO SystemSettingsChild(sscID, sspID) VALUES (1, 1), (2, 2), (3, 3), (4, 4), (5, 5);
+  (1, 'DMS'), (2, 'Attachment'), (3, 'AttachmentS'), (4, 'Link'), (5, 'Backup'), (6, 'Mail'), (7, 'SMS'),
+  (8, 'Financial Year');
+INSERT INTO SystemSettingsChild(sscID, sspID) VALUES (1, 1), (2, 2), (3, 3), (4, 4), (5, 5), (6, 6), (7, 7), (8, 8);
 
 -- Profiles: 1 the organization's administrator; 8, 9 and 10 are the ones the setup wizard gives to
 -- employees, project managers and reporting managers.

@@ -195,8 +195,7 @@ Partial Public Class clsApp
                 Dim ls_sqlStatement As String
 
                 Try
-                    MsgBox("-Add SystemSettingChild in Next Line of Code", MsgBoxStyle.Critical, "TimeTracker")
-                    ls_sqlStatement = "SELECT sscNumber1,sscNumber2,sscYesNo1 FROM SystemSettingsChild WHERE sscID = "
+                    ls_sqlStatement = "SELECT sscNumber1,sscNumber2,sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsParent.FinancialYear
                     ldt_Record = clsDataStore.Access.FillStatement(ls_sqlStatement)
 
                     ' When the flag is null, wl_DD and wl_MM stay 0. The date string built from
@@ -520,8 +519,7 @@ Partial Public Class clsApp
                 Public Sub New()
                     Dim ls_sqlStatement As String
                     Dim ldt_ConfigData As New DataTable
-                    MsgBox("-Add SystemSettingChild in Next Line of Code", MsgBoxStyle.Critical, "TimeTracker")
-                    ls_sqlStatement = "SELECT sscText1,sscText2,sscText3,sscNumber1,sscText4,sscYesNo1,sscYesNo2 FROM SystemSettingsChild WHERE sscID = "
+                    ls_sqlStatement = "SELECT sscText1,sscText2,sscText3,sscNumber1,sscText4,sscYesNo1,sscYesNo2 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsParent.Mail
                     ldt_ConfigData = clsDataStore.Access.FillStatement(ls_sqlStatement)
                     ' There is no Try in this constructor. A failed query or an empty result
                     ' (Rows(0)) throws to whoever creates the object.
@@ -760,8 +758,7 @@ Partial Public Class clsApp
                     Dim PW_key As String = "@pwd@"
                     Dim SI_key As String = "@sID@"
 
-                    MsgBox("-Add SystemSettingChild in Next Line of Code", MsgBoxStyle.Critical, "TimeTracker")
-                    ls_sqlStatement = "SELECT sscText1, sscText2, sscText3 , sscText4 , sscYesNo1 FROM SystemSettingsChild WHERE sscID = "
+                    ls_sqlStatement = "SELECT sscText1, sscText2, sscText3 , sscText4 , sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsParent.SMS
                     ldt_ConfigData = clsDataStore.Access.FillStatement(ls_sqlStatement)
                     ' There is no Try in this constructor. A failed query or an empty result
                     ' (Rows(0)) throws to whoever creates the object.
@@ -945,8 +942,7 @@ Partial Public Class clsApp
             Dim ls_sqlStatement As String
 
             Try
-                MsgBox("-Add SystemSettingChild in Next Line of Code", MsgBoxStyle.Critical, "TimeTracker")
-                ls_sqlStatement = "SELECT sscText1 FROM SystemSettingsChild WHERE sscID = "
+                ls_sqlStatement = "SELECT sscText1 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsParent.Backup
                 ' Appending "" turns a missing value into an empty string. Backup then finds no
                 ' such directory and reports the path as not set.
                 Me.ws_BackupPath = clsDataStore.Access.GetSingleValue(ls_sqlStatement) & ""

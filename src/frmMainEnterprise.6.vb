@@ -134,6 +134,14 @@ Partial Public Class frmMainEnterprise
         End Try
     End Function
 
+    ''' <summary>
+    ''' Puts back what wp_BackUp wrote, through clsApp.Data.
+    ''' </summary>
+    Private Sub wp_Restore()
+        Dim lo_Data As New clsApp.Data
+        lo_Data.Restore()
+    End Sub
+
     Private Sub wp_SqlBackup(ByVal BackupPath As String)
         Try
 

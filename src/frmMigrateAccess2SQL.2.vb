@@ -141,7 +141,7 @@ Partial Public Class frmMigrateAccess2SQL
             Application.DoEvents()
             wp_AdhocProjectEmployee()
             Application.DoEvents()
-            wp_AdhocProjectEmployee()
+            wp_AttachmentExpense()
             Application.DoEvents()
             wp_AttachmentTimesheet()
             Application.DoEvents()

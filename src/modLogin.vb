@@ -1000,6 +1000,9 @@ Module modLogin
         AttachmentS = 3
         Link = 4
         Backup = 5
+        Mail = 6
+        SMS = 7
+        FinancialYear = 8
     End Enum
 
     ''' <summary>

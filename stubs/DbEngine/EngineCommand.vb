@@ -73,8 +73,22 @@ Namespace DbEngine
             wo_Inner.Cancel()
         End Sub
 
-        ''' <summary>Dates are kept as 'yyyy-MM-dd' text (with the time only when it has one).</summary>
+        Private Shared ReadOnly CreateDatabase As New Text.RegularExpressions.Regex("^\s*CREATE\s+DATABASE\s+\[?([^\];]+?)\]?\s*;?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+
+        ''' <summary>
+        ''' Dates are kept as 'yyyy-MM-dd' text (with the time only when it has one). CREATE DATABASE name
+        ''' makes the empty database file name.sqldb in the server's folder.
+        ''' </summary>
         Private Function Ready() As SqliteCommand
+            Dim m As Text.RegularExpressions.Match = CreateDatabase.Match(CommandText)
+            If m.Success Then
+                If wo_Connection.ServerFolder Is Nothing Then Throw New NotSupportedException("CREATE DATABASE needs a SQL Server connection.")
+                Dim ls_File As String = IO.Path.Combine(wo_Connection.ServerFolder, m.Groups(1).Value & ".sqldb")
+                If IO.File.Exists(ls_File) Then Throw New InvalidOperationException("Database '" & m.Groups(1).Value & "' already exists.")
+                IO.File.WriteAllBytes(ls_File, New Byte() {})
+                wo_Inner.CommandText = "SELECT 0"
+                Return wo_Inner
+            End If
             wo_Inner.CommandText = SqlDialect.Rewrite(CommandText)
             For Each p As SqliteParameter In wo_Inner.Parameters
                 If TypeOf p.Value Is DateTime Then

@@ -43,6 +43,7 @@ Namespace DbEngine
         Friend ReadOnly Inner As New SqliteConnection()
         Private ws_ConnectionString As String = ""
         Private ws_Database As String = ""
+        Friend ServerFolder As String
         Friend HintVersion As Long = -1
         Friend Hints As Dictionary(Of String, String)
 
@@ -68,12 +69,14 @@ Namespace DbEngine
                 Dim ls_File As String
                 If csb.ContainsKey("Database") Then
                     ws_Database = CStr(csb("Database"))
-                    ls_File = Path.Combine(CStr(If(csb.ContainsKey("Server"), csb("Server"), ".")), ws_Database & ".sqldb")
+                    ServerFolder = CStr(If(csb.ContainsKey("Server"), csb("Server"), ".")).Replace("\"c, Path.DirectorySeparatorChar)
+                    ' The server's master database holds nothing here: it is where CREATE DATABASE runs.
+                    ls_File = If(String.Equals(ws_Database, "master", StringComparison.OrdinalIgnoreCase), ":memory:", Path.Combine(ServerFolder, ws_Database & ".sqldb"))
                 Else
                     ls_File = CStr(If(csb.ContainsKey("Data Source"), csb("Data Source"), ""))
                     ws_Database = Path.GetFileNameWithoutExtension(ls_File)
                 End If
-                Dim lb_Fail As Boolean = Not csb.ContainsKey("FailIfMissing") OrElse CBool(csb("FailIfMissing"))
+                Dim lb_Fail As Boolean = ls_File <> ":memory:" AndAlso (Not csb.ContainsKey("FailIfMissing") OrElse CBool(csb("FailIfMissing")))
                 Dim inner_csb As New SqliteConnectionStringBuilder()
                 inner_csb.DataSource = ls_File.Replace("\"c, Path.DirectorySeparatorChar)
                 inner_csb.FailIfMissing = lb_Fail

@@ -15,7 +15,8 @@ Namespace DbEngine
         Private Const Lit As String = "\x01\d+\x03"
 
         ' In order: N'unicode' literals; @@IDENTITY; BACKUP DATABASE ... TO DISK = 'file' as a copy of the
-        ' database file; TRUNCATE TABLE; SET IDENTITY_INSERT (SQLite takes explicit keys anyway); bare date
+        ' database file; TRUNCATE TABLE; SET IDENTITY_INSERT (SQLite takes explicit keys anyway); ALTER TABLE ...
+        ' ALTER COLUMN (a column's declared type doesn't bind the values SQLite stores in it); bare date
         ' parts (DATEDIFF(day, ...) -> DATEDIFF('day', ...)); CONVERT(VARCHAR(5), ...) type names; ISNULL(,
         ' LEFT( and RIGHT( (keywords in SQLite: quoted, they call the functions of SqlFunctions); '+' next to
         ' a string literal, which joins strings.
@@ -25,6 +26,7 @@ Namespace DbEngine
             (New Regex("^\s*BACKUP\s+DATABASE\b.*?\bTO\s+DISK\s*=\s*(" & Lit & ").*$", Opts), "VACUUM INTO $1"),
             (New Regex("^\s*TRUNCATE\s+TABLE\b", Opts), "DELETE FROM"),
             (New Regex("^\s*SET\s+IDENTITY_INSERT\b.*$", Opts), "SELECT 0"),
+            (New Regex("^\s*ALTER\s+TABLE\s+\w+\s+ALTER\s+COLUMN\b.*$", Opts), "SELECT 0"),
             (New Regex("\b(DATEDIFF|DATEADD|DATEPART|DATENAME)\s*\(\s*(year|yyyy|yy|month|mm|m|day|dd|d)\s*,", Opts), "$1('$2',"),
             (New Regex("\bCONVERT\s*\(\s*(\w+\s*(?:\(\s*\d+\s*\))?)\s*,", Opts), "CONVERT('$1',"),
             (New Regex("\b(ISNULL|LEFT|RIGHT)\s*\(", Opts), """$1""("),

@@ -48,6 +48,14 @@ Namespace SpinsoKey
             Return 0
         End Function
 
+        ''' <summary>
+        ''' Checks a licence key against the licence records and registers it when one matches; there
+        ''' are none, so every key is refused.
+        ''' </summary>
+        Public Function Activate(ByVal LicenseKey As String) As Boolean
+            Return False
+        End Function
+
         ''' <summary>A new unique id for this sign-in.</summary>
         Public Function GetSessionID() As String
             Return Guid.NewGuid().ToString()
