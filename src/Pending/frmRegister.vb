@@ -1,4 +1,0 @@
-' Compile-only placeholder until the issue that writes this form lands; that issue deletes it.
-Public Class frmRegister
-    Inherits System.Windows.Forms.Form
-End Class
