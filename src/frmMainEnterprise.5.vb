@@ -364,10 +364,6 @@ Partial Public Class frmMainEnterprise
             Else
                 Me.utmMenu.Tools("mnuSysadmin").SharedProps.Visible = False
             End If
-            ' Attachment is hidden here for every edition and licence type. Making it visible for
-            ' any edition needs this line changed, not just the Cases above.
-            Me.utmMenu.Tools("mnuAdminAttachment").SharedProps.Visible = False
-
             ' An ASP licence also hides data administration. These steps run after the edition
             ' Cases, so no edition can bring these entries back.
             If modLogin.lg_LicenseType = modLogin.eLicenseType.ASP Then

@@ -87,7 +87,7 @@ Partial Class frmRunScript
         Me.lblFile.Name = "lblFile"
         Me.lblFile.Size = New System.Drawing.Size(0, 13)
         Me.lblFile.TabIndex = 1
-        Me.lblFile.Text = ""
+        Me.lblFile.UseMnemonic = False
         '
         'txtScript
         '
@@ -115,6 +115,7 @@ Partial Class frmRunScript
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "frmRunScript"
         Me.Text = "Run Script"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.TlStrip.ResumeLayout(False)
         Me.TlStrip.PerformLayout()
         Me.ResumeLayout(False)

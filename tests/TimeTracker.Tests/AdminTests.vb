@@ -212,6 +212,7 @@ Public Class AdminTests
     <Fact>
     Public Sub AttachmentBackupAndRestore_RoundTripAFile()
         Dim ls_Folder As String = TestDatabase.Create()
+        DMSEnable = True
         DMSPath = ls_Folder
         BackupEnable = True
         BackupPath = NewFolder()
@@ -219,6 +220,8 @@ Public Class AdminTests
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(ls_File))
         IO.File.WriteAllText(ls_File, "8 hours")
         Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(1)
+            ' With attachments kept (DMS), the menu offers their backup and restore.
+            Assert.True(lo_Main.utmMenu.Tools("mnuAdminAttachment").SharedProps.Visible And lo_Main.utmMenu.Tools("mnuAdminAttachment").SharedProps.Enabled)
             ClickTool("mnuAdminAttachmentBackup")
             Dim ls_Archive As String = FileNamed(lo_Helper.LastMessage)
             IO.Directory.Delete(IO.Path.Combine(ls_Folder, "TimeTracker_DMS"), True)
