@@ -21,7 +21,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>The look of one date; it keeps its appearance and tag until DaysOfYearLook.Reset.</summary>
+        ''' <summary>The look of one date; it keeps its appearance and tag.</summary>
         Public Function GetDayLook(d As Date, create As Boolean) As DayLook
             OnChanged()
             Return FindDayLook(d, create)
@@ -35,11 +35,6 @@ Namespace Infragistics.Win.UltraWinSchedule
             End If
             Return result
         End Function
-
-        Friend Sub ClearDayLooks()
-            dayLooks.Clear()
-            OnChanged()
-        End Sub
 
         Public ReadOnly Property DaysOfYearLook As DaysOfYearLookCollection
         Public ReadOnly Property DaysOfWeekLook As New DaysOfWeekLookCollection()
@@ -97,10 +92,10 @@ Namespace Infragistics.Win.UltraWinSchedule
             Return result
         End Function
 
-        ''' <summary>Drops every per-date look (these and the day looks), so all days paint plain again.</summary>
+        ''' <summary>Drops the day-of-year looks; the looks of single dates (GetDayLook) stay.</summary>
         Public Sub Reset()
             looks.Clear()
-            owner.ClearDayLooks()
+            owner.OnChanged()
         End Sub
     End Class
 
