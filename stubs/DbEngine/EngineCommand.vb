@@ -73,8 +73,22 @@ Namespace DbEngine
             wo_Inner.Cancel()
         End Sub
 
-        ''' <summary>Dates are kept as 'yyyy-MM-dd' text (with the time only when it has one).</summary>
+        Private Shared ReadOnly CreateDatabase As New Text.RegularExpressions.Regex("^\s*CREATE\s+DATABASE\s+\[?([^\];]+?)\]?\s*;?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+
+        ''' <summary>
+        ''' Dates are kept as 'yyyy-MM-dd' text (with the time only when it has one). CREATE DATABASE name
+        ''' makes the empty database file name.sqldb in the server's folder.
+        ''' </summary>
         Private Function Ready() As SqliteCommand
+            Dim m As Text.RegularExpressions.Match = CreateDatabase.Match(CommandText)
+            If m.Success Then
+                If wo_Connection.ServerFolder Is Nothing Then Throw New NotSupportedException("CREATE DATABASE needs a SQL Server connection.")
+                Dim ls_File As String = IO.Path.Combine(wo_Connection.ServerFolder, m.Groups(1).Value & ".sqldb")
+                If IO.File.Exists(ls_File) Then Throw New InvalidOperationException("Database '" & m.Groups(1).Value & "' already exists.")
+                IO.File.WriteAllBytes(ls_File, New Byte() {})
+                wo_Inner.CommandText = "SELECT 0"
+                Return wo_Inner
+            End If
             wo_Inner.CommandText = SqlDialect.Rewrite(CommandText)
             For Each p As SqliteParameter In wo_Inner.Parameters
                 If TypeOf p.Value Is DateTime Then
@@ -111,7 +125,7 @@ Namespace DbEngine
         ''' A column read straight from a table keeps its declared type (REAL as Double). An expression
         ''' column has no declared type, and SQLite types each of its values on its own: it takes the
         ''' declared type of the table column of the same name (FieldIsNull(lvIncludeHoliday,'0') AS
-        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values.
+        ''' lvIncludeHoliday is a Boolean), else the widest type among all its values; stored dates read as dates.
         ''' </summary>
         Private Function ReadTable(ByVal r As SqliteDataReader) As DataTable
             Dim n As Integer = r.FieldCount
@@ -174,6 +188,8 @@ Namespace DbEngine
                 End If
             Next
             If lo_Type Is Nothing Then lo_Type = GetType(Double)
+            ' Text that is all stored dates ('yyyy-MM-dd', e.g. MAX(seToDate) AS [Last Submitted]) reads as dates.
+            If lo_Type Is GetType(String) AndAlso rows.All(Function(v) v(i) Is DBNull.Value OrElse Text.RegularExpressions.Regex.IsMatch(CStr(v(i)), "^\d{4}-\d{2}-\d{2}$")) AndAlso ConvertAll(rows, i, GetType(DateTime)) Then Return GetType(DateTime)
             ConvertAll(rows, i, lo_Type)
             Return lo_Type
         End Function
