@@ -315,7 +315,7 @@ Partial Public Class frmMyReport
                 IO.Directory.CreateDirectory(ls_File)
                 ls_File = IO.Path.Combine(ls_File, wf_ExportFileName())
                 ExportExcel.Export(grdReports, ls_File)
-                wp_OpenExcelDocument(ls_File)
+                gp_ProcessInfo(ls_File)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -341,17 +341,6 @@ Partial Public Class frmMyReport
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
         Me.Cursor = Cursors.Arrow
-    End Sub
-
-    ''' <summary>
-    ''' Opens the file with the program the system gives its extension.
-    ''' </summary>
-    Private Sub wp_OpenExcelDocument(ByVal File As String)
-        Try
-            Process.Start(New ProcessStartInfo(File) With {.UseShellExecute = True, .WindowStyle = ProcessWindowStyle.Maximized})
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
-        End Try
     End Sub
 
 #End Region

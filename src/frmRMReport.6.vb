@@ -191,11 +191,7 @@ Partial Public Class frmRMReport
     ''' Opens the file with the program the system gives its extension.
     ''' </summary>
     Private Sub wp_OpenExcelDocument(ByVal FileName As String)
-        Try
-            Process.Start(New ProcessStartInfo(FileName) With {.UseShellExecute = True, .WindowStyle = ProcessWindowStyle.Maximized})
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
-        End Try
+        gp_ProcessInfo(FileName)
     End Sub
 
 #End Region
