@@ -134,9 +134,4 @@ Partial Public Class frmOrganizationDashboard
         End Try
     End Sub
 
-    ' Clicks on the charts and the tool strip, and the painting of the month's tab, call for
-    ' nothing more than the controls do themselves, as in the other dashboards.
-    Private Sub wp_NoAction(ByVal sender As Object, ByVal e As System.EventArgs) Handles chtTimesheet.ChartDataClicked, ucMnthPieChartProject.ChartDataClicked, ucMnthPieChartTask.ChartDataClicked, ucTdyPieChartTask.ChartDataClicked, tsOrgMIS.ItemClicked, utabpagethismonth.Paint
-    End Sub
-
 End Class
