@@ -125,7 +125,7 @@ Public Class frmOTReason
     ''' The reasons are the active OT reasons of the parameter master.
     ''' </summary>
     Private Sub wp_Fill() Implements IMaster.wp_Fill
-        cboOTReason.DataSource = clsDataStore.Access.FillStatement("SELECT usrcID,usrcName FROM usrChild WHERE usrpID = @p0 AND usrcIsActive = " & ClsValueParser.BooleanValue(True), eUserParent.OTReason)
+        cboOTReason.DataSource = clsDataStore.Access.FillStatement("SELECT usrcID,usrcName FROM usrChild WHERE usrpID = @p0 AND usrcIsActive = @p1", eUserParent.OTReason, True)
         cboOTReason.DisplayMember = "usrcName"
         cboOTReason.ValueMember = "usrcID"
         cboOTReason.SelectedIndex = -1
