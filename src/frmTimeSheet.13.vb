@@ -152,13 +152,15 @@ Partial Public Class frmTimeSheet
     ''' Shows the day's overtime reason, and fills the reasons grid with the hours they account for.
     ''' </summary>
     Private Sub wp_GetOTReason()
-        Dim lo_Value As Object
+        Dim ldt_Reason As DataTable
+        Dim lo_Value As Object = ""
         Try
-            lo_Value = clsDataStore.Access.GetSingleValue("SELECT usrChild.usrcName FROM OTReasonTimesheet LEFT JOIN usrChild ON OTReasonTimesheet.ortReason_usrcID = usrChild.usrcID WHERE tmID = @p0", wl_TmID)
+            wp_FillOTReason()
+            ldt_Reason = CType(grdOTReason.DataSource, DataTable)
+            If ldt_Reason.Rows.Count > 0 Then lo_Value = ldt_Reason.Rows(0)("usrcName")
             lblOvertimeReason.Text = "OT Reason : " & lo_Value & ""
             lblOvertimeReason.Visible = (lo_Value & "") <> ""
-            wp_FillOTReason()
-            lo_Value = CType(grdOTReason.DataSource, DataTable).Compute("SUM(ortHours)", "")
+            lo_Value = ldt_Reason.Compute("SUM(ortHours)", "")
             wd_TotsptHrs = IIf(IsDBNull(lo_Value), 0, lo_Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
