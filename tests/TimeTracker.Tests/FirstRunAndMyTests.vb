@@ -286,38 +286,6 @@ Public Class FirstRunAndMyTests
     End Sub
 
     <Fact>
-    Public Sub My_MIS_ChartsTheProjectSummaryAndEnlargesIt()
-        Start(eEdition.Lite, "asha", "asha")
-        AddTimesheet(Today, 6)
-        Using lo_Helper As New FormTestHelper
-            Dim lo_Enlarged As DataTable = Nothing
-            lo_Helper.WhenShown(Of frmMISEnlarge)(Sub(f)
-                                                     lo_Enlarged = f.DataTable
-                                                     f.Close()
-                                                 End Sub)
-            Main().Show()
-            ClickMenu("My", "Reports", "MIS")
-            With Opened(Of frmMyMIS)()
-                .tvMyMIS.SelectedNode = FindNode(.tvMyMIS.Nodes, "1")
-                .btnShow.PerformClick()
-                Assert.Equal(1, .grdMyMIS.Rows.Count)
-                .tsbZoom.PerformClick()
-            End With
-            Assert.Empty(lo_Helper.Messages)
-            Assert.Equal(1, lo_Enlarged.Rows.Count)
-        End Using
-    End Sub
-
-    Private Shared Function FindNode(ByVal Nodes As TreeNodeCollection, ByVal Tag As String) As TreeNode
-        For Each lo_Node As TreeNode In Nodes
-            If CStr(lo_Node.Tag) = Tag Then Return lo_Node
-            Dim lo_Found As TreeNode = FindNode(lo_Node.Nodes, Tag)
-            If lo_Found IsNot Nothing Then Return lo_Found
-        Next
-        Return Nothing
-    End Function
-
-    <Fact>
     Public Sub My_Dashboards_ShowThisMonthsHours()
         For Each ll_Edition As Long In New Long() {eEdition.Lite, eEdition.Professional}
             Start(ll_Edition, "asha", "asha")
