@@ -209,11 +209,7 @@ Partial Public Class frmTimeDetails
     Sub wp_Add() Implements ITransaction.wp_Add
         Dim lo_Trans As New clsDataStore.Access.Transaction
         Try
-            ' The free trial's entry cap holds for every edition but Lite.
-            If lg_Edition <> eEdition.Lite And lg_LicenseType = eLicenseType.FreeTrial AndAlso wf_IsFreeTrialExpired() Then
-                MsgBox("The free trial's limit of " & gl_DataLock & " entries has been reached.", MsgBoxStyle.Critical, "TimeTracker")
-                Exit Sub
-            End If
+            If wf_TrialCapReached() Then Exit Sub
             lo_Trans.BeginTransaction()
             wl_TmID = lo_Trans.InsertStatement("INSERT INTO Timesheet(tmDate,empID) VALUES(@p0,@p1)", Format(o_MonthView.CalendarInfo.ActiveDay.Date, "yyyy-MM-dd"), wl_EmpID)
             lo_Trans.CommitTransaction()

@@ -331,13 +331,10 @@ Partial Public Class frmTimeSheet
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click, btnNotes.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            If wf_IsLocked() = False Then
-                If wl_TmID = 0 And lg_Edition <> eEdition.Lite And lg_LicenseType = eLicenseType.FreeTrial AndAlso wf_IsFreeTrialExpired() Then
-                    MsgBox("The free trial's limit of " & gl_DataLock & " entries has been reached.", MsgBoxStyle.Critical, "TimeTracker")
-                Else
-                    wp_Save()
-                    wp_Appearance()
-                End If
+            ' A day without a timesheet is a new entry, which the free trial's cap may refuse.
+            If wf_IsLocked() = False AndAlso (wl_TmID <> 0 OrElse wf_TrialCapReached() = False) Then
+                wp_Save()
+                wp_Appearance()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")

@@ -24,13 +24,7 @@ Module modMain
             gdt_SQLDate = CDate(clsDataStore.Access.GetSingleValue("SELECT " & ClsValueParser.GetdbDate()))
             wp_LoadSystemSettings()
 
-            ' The free trial's entry cap holds for every edition but Lite, which has no cap.
-            If lg_Edition <> eEdition.Lite And lg_LicenseType = eLicenseType.FreeTrial Then
-                If wf_IsFreeTrialExpired() = True Then
-                    MsgBox("The free trial's limit of " & gl_DataLock & " entries has been reached.", MsgBoxStyle.Critical, "TimeTracker")
-                    Exit Sub
-                End If
-            End If
+            If wf_TrialCapReached() Then Exit Sub
 
             AddHandler Application.Idle, AddressOf wp_ExitWithLastForm
             If lg_LicenseType <> eLicenseType.FreeTrial AndAlso og_License.GetExpiryDays() <= 30 Then
@@ -43,6 +37,17 @@ Module modMain
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The free trial's entry cap, which holds for every edition but Lite: True, once the user has
+    ''' been told, when the cap is reached.
+    ''' </summary>
+    Public Function wf_TrialCapReached() As Boolean
+        If lg_Edition = eEdition.Lite Or lg_LicenseType <> eLicenseType.FreeTrial Then Return False
+        If wf_IsFreeTrialExpired() = False Then Return False
+        MsgBox("The free trial's limit of " & gl_DataLock & " entries has been reached.", MsgBoxStyle.Critical, "TimeTracker")
+        Return True
+    End Function
 
     ''' <summary>
     ''' Reads the attachment, FTP, link and backup settings into the properties of BasCommon.
