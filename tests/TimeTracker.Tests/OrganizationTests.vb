@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The organization's masters and views: projects with their team, tasks, subtasks, holiday lists,
-''' leave types, the organization's timesheets, month view, report and the Lite dashboard.
+''' leave types, the organization's timesheets and month view (the report and the Lite dashboard are in
+''' ReportTests).
 ''' </summary>
 Public Class OrganizationTests
 
@@ -394,51 +395,6 @@ Public Class OrganizationTests
             Assert.Equal(#3/4/2024#, lo_Appointment.StartDateTime.Date)
             lo_Form.btnPrev.PerformClick()
             Assert.Equal(MonthName(Today.AddMonths(-1).Month, True) & " " & Today.AddMonths(-1).Year, lo_Form.lblMonth.Text)
-            Assert.Empty(lo_Helper.Messages)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub OrganizationReport_ShowsTheChosenReportForTheChosenDates()
-        wf_Setup(eEdition.Enterprise)
-        wp_AddTimesheet()
-        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationReport
-            lo_Form.Show()
-            lo_Form.tvOrgReports.SelectedNode = lo_Form.tvOrgReports.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Tag = TreeNodeType.Report_Timesheet_ProjectSummary)
-            ' Chosen, the report shows this month; the custom date filter shows March 2024.
-            lo_Form.tsmiCustom.PerformClick()
-            lo_Form.dtpFromDate.Value = #3/1/2024#
-            lo_Form.dtpToDate.Value = #3/31/2024#
-            lo_Form.btnShow.PerformClick()
-            Dim lo_Report As DataTable = lo_Form.grdReports.DataSource
-            ' Bina's 5 hours on Alpha at 10 an hour.
-            Assert.Equal("Bina|Alpha|5|50", String.Join("|", lo_Report.Rows.Cast(Of DataRow).Select(Function(r) r("Employee Name") & "|" & r("Project") & "|" & r("No of Hours Worked") & "|" & r("Cost"))))
-            Assert.Equal("Timesheet - Project Summary", lo_Form.lblText.Text)
-
-            ' A to date before the from date finds nothing.
-            lo_Form.dtpToDate.Value = #2/1/2024#
-            lo_Form.btnShow.PerformClick()
-            Assert.Equal(0, CType(lo_Form.grdReports.DataSource, DataTable).Rows.Count)
-            Assert.Empty(lo_Helper.Messages)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub LiteDashboard_ShowsThisMonthsProjectsAndHours()
-        wf_Setup(eEdition.Lite)
-        wp_AddTimesheet(Format(Today, "yyyy-MM-dd"))
-        Using lo_Helper As New FormTestHelper, lo_Form As New frmLiteDashboard
-            lo_Form.Show()
-            Assert.Equal("1", lo_Form.lblMnthProjectCount.Text)
-            Assert.Equal("5 hours", lo_Form.lblMnthProjectHours.Text)
-            ' The charts are private to the form: found by name, read late-bound.
-            Dim lo_Chart As Object = lo_Form.Controls.Find("ucMnthPieChartTask", True)(0)
-            Dim lo_Tasks As DataTable = lo_Chart.DataSource
-            Assert.Equal("Build 2|Design 3", String.Join("|", lo_Tasks.Rows.Cast(Of DataRow).Select(Function(r) r("Task") & " " & r("Hours"))))
-            lo_Chart = lo_Form.Controls.Find("chtTimesheet", True)(0)
-            Dim lo_Months As DataTable = lo_Chart.DataSource
-            Assert.Equal(13, lo_Months.Rows.Count)
-            Assert.Equal(5L, lo_Months.Rows(12)("Hours"))
             Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub

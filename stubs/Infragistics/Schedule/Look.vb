@@ -21,9 +21,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>The look of one date; it keeps its appearance and tag until the caller changes them
-        ''' (DaysOfYearLook.Reset leaves it: the program's views give their coloured days back their plain
-        ''' colour themselves).</summary>
+        ''' <summary>The look of one date; it keeps its appearance and tag.</summary>
         Public Function GetDayLook(d As Date, create As Boolean) As DayLook
             OnChanged()
             Return FindDayLook(d, create)
@@ -94,7 +92,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             Return result
         End Function
 
-        ''' <summary>Drops every day-of-year look, so those days paint plain again.</summary>
+        ''' <summary>Drops the day-of-year looks; the looks of single dates (GetDayLook) stay.</summary>
         Public Sub Reset()
             looks.Clear()
             owner.OnChanged()
