@@ -42,7 +42,7 @@ Public Class SettingsTests
         Dim ls_Other As String = IO.Path.Combine(ls_Folder, "Other", "TimeTracker.mdb")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(ls_Other))
         IO.File.Copy(ls_DBPath, ls_Other)
-        Using lo_Helper As New FormTestHelper, lo_Form As frmINISettings = wf_OpenDbSettings(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As frmINISettings = wf_OpenDbSettings(eEdition.Basic)
             Assert.Equal(ls_DBPath, lo_Form.txtDBPath.Text)
             Assert.False(lo_Form.tsbSave.Enabled)
 
