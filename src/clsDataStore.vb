@@ -49,12 +49,12 @@ Public Class clsDataStore
 
         ''' <summary>
         ''' Each statement counts the rows that refer to the row to be deleted. False when any count
-        ''' is above 0.
+        ''' is above 0. The values, when given, fill the parameters of every statement.
         ''' </summary>
-        Public Shared Function CanDeleteStatements(ByVal Statements As Collection) As Boolean
+        Public Shared Function CanDeleteStatements(ByVal Statements As Collection, ByVal ParamArray Values() As Object) As Boolean
             Return wf_Run(Function(lo_Db)
                               For Each ls_SQL As String In Statements
-                                  If CLng(lo_Db.GetSingleValue(ls_SQL)) > 0 Then Return False
+                                  If CLng(lo_Db.GetSingleValue(ls_SQL, Values)) > 0 Then Return False
                               Next
                               Return True
                           End Function)

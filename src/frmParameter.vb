@@ -70,11 +70,11 @@ Public Class frmParameter
                 Exit Sub
             End If
             If MessageBox.Show("Are you sure you want to Delete this Parameter ?", "About to Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                lcol_Statements.Add("SELECT COUNT(1) FROM Employee WHERE empDesig_usrcID = " & wl_ParaID & " OR empLeaveReason_usrcID = " & wl_ParaID)
-                lcol_Statements.Add("SELECT COUNT(1) FROM [Work] WHERE WMType_usrcID = " & wl_ParaID)
-                lcol_Statements.Add("SELECT COUNT(1) FROM ExpenseDetail WHERE exdType_usrcID = " & wl_ParaID)
-                lcol_Statements.Add("SELECT COUNT(1) FROM OTReasonTimesheet WHERE ortReason_usrcID = " & wl_ParaID)
-                If clsDataStore.Access.CanDeleteStatements(lcol_Statements) Then
+                lcol_Statements.Add("SELECT COUNT(1) FROM Employee WHERE empDesig_usrcID = @p0 OR empLeaveReason_usrcID = @p0")
+                lcol_Statements.Add("SELECT COUNT(1) FROM [Work] WHERE WMType_usrcID = @p0")
+                lcol_Statements.Add("SELECT COUNT(1) FROM ExpenseDetail WHERE exdType_usrcID = @p0")
+                lcol_Statements.Add("SELECT COUNT(1) FROM OTReasonTimesheet WHERE ortReason_usrcID = @p0")
+                If clsDataStore.Access.CanDeleteStatements(lcol_Statements, wl_ParaID) Then
                     clsDataStore.Access.DeleteStatement("DELETE FROM usrChild WHERE usrcID = @p0", wl_ParaID)
                     wp_Clear()
                     wp_Fill()

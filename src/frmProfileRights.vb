@@ -92,8 +92,8 @@ Public Class frmProfileRights
                 Exit Sub
             End If
             If MessageBox.Show("Are you sure you want to Delete this Profile ?", "About to Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                lcol_Statements.Add("SELECT COUNT(1) FROM Employee WHERE profID = " & wl_ProfileID)
-                If clsDataStore.Access.CanDeleteStatements(lcol_Statements) Then
+                lcol_Statements.Add("SELECT COUNT(1) FROM Employee WHERE profID = @p0")
+                If clsDataStore.Access.CanDeleteStatements(lcol_Statements, wl_ProfileID) Then
                     lt_DataAccess.BeginTransaction()
                     lt_DataAccess.DeleteStatement("DELETE FROM ProfileRights WHERE profID = @p0", wl_ProfileID)
                     lt_DataAccess.DeleteStatement("DELETE FROM Profile WHERE profID = @p0", wl_ProfileID)

@@ -88,9 +88,9 @@ Public Class frmWork
                 Exit Sub
             End If
             If MessageBox.Show("Are you sure you want to Delete this Work ?", "About to Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                lcol_Statements.Add("SELECT COUNT(1) FROM TimesheetDetail WHERE WMID = " & wl_WorkID)
-                lcol_Statements.Add("SELECT COUNT(1) FROM Expense WHERE wmID = " & wl_WorkID)
-                If clsDataStore.Access.CanDeleteStatements(lcol_Statements) Then
+                lcol_Statements.Add("SELECT COUNT(1) FROM TimesheetDetail WHERE WMID = @p0")
+                lcol_Statements.Add("SELECT COUNT(1) FROM Expense WHERE wmID = @p0")
+                If clsDataStore.Access.CanDeleteStatements(lcol_Statements, wl_WorkID) Then
                     clsDataStore.Access.DeleteStatement("DELETE FROM [Work] WHERE WMID = @p0", wl_WorkID)
                     wp_Clear()
                     wp_Fill()
