@@ -67,12 +67,8 @@ Public Class frmApproveForgotTimesheet
                           "FROM ForgotTimesheetRequest LEFT JOIN Employee ON ForgotTimesheetRequest.empID = Employee.empID " & _
                           "WHERE ForgotTimesheetRequest.ftrStatus_syscID = @p0 AND Employee.empReportingMngr_empID = @p1 ORDER BY ForgotTimesheetRequest.ftrTimesheetDate", _
                           CLng(eSysChild.Submitted), gl_EmpID)
-            odt_Approve.Columns.Add("Approve", GetType(Boolean)).DefaultValue = False
-            odt_Approve.Columns.Add("Reject", GetType(Boolean)).DefaultValue = False
-            For Each dr As DataRow In odt_Approve.Rows
-                dr("Approve") = False
-                dr("Reject") = False
-            Next
+            odt_Approve.Columns.Add(New DataColumn("Approve", GetType(Boolean)) With {.DefaultValue = False})
+            odt_Approve.Columns.Add(New DataColumn("Reject", GetType(Boolean)) With {.DefaultValue = False})
             grdAppFrgtTms.DataSource = odt_Approve
             grdAppFrgtTms.Columns("ftrID").Visible = False
             For Each dc As DataGridViewColumn In grdAppFrgtTms.Columns
