@@ -18,7 +18,6 @@ Partial Public Class frmExpense
             For Each lo_Menu As ContextMenuStrip In New ContextMenuStrip() {cmsExpenseDetails, cmsLink, cmsAttachment, cmsAttachmentS}
                 lo_Menu.Renderer = New ClsToolbarRenderer
             Next
-            wb_FTP_Enable = FTPEnable
             ' The manager and organization views show whose expense is open.
             lblEmployee.Visible = wl_ModID <> eModules.My_Expense_Detail
             txtEmpName.Visible = lblEmployee.Visible
