@@ -46,13 +46,8 @@ Public Class frmCpNew
             lo_Transaction.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @p0, sscText2 = @p1, sscText3 = @p2, sscText4 = @p3, sscYesNo1 = @p4 WHERE sspID = @p5", txtSMSURL.Text, txtSMSUserID.Text, wf_Encrypt(txtSMSPassword.Text), txtSMSSenderID.Text, chkSMS.Checked, eSystemSettingsParent.SMS)
             lo_Transaction.UpdateStatement("UPDATE SystemSettingsChild SET sscNumber1 = @p0, sscNumber2 = @p1, sscYesNo1 = @p2 WHERE sspID = @p3", CLng(nudFYDay.Value), CLng(nudFYMonth.Value), chkFinancialYear.Checked, eSystemSettingsParent.FinancialYear)
             lo_Transaction.CommitTransaction()
-            ' The running program takes the new values as the start would read them.
-            DMSPath = txtDMSPath.Text
-            FTPURL = txtFTPURL.Text
-            FTPUserID = txtFTPUserID.Text
-            FTPPassword = txtFTPPassword.Text
-            BackupPath = txtBackupPath.Text
-            BackupEnable = chkBackup.Checked
+            ' The running program takes the new values as the start reads them.
+            wp_LoadSystemSettings()
             MsgBox("Settings saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             lo_Transaction.RollbackTransaction()

@@ -45,9 +45,10 @@ Module modMain
     End Sub
 
     ''' <summary>
-    ''' Reads the attachment, FTP, link and backup settings into the properties of BasCommon.
+    ''' Reads the attachment, FTP, link and backup settings into the properties of BasCommon; the
+    ''' control panel reads them again after its save.
     ''' </summary>
-    Private Sub wp_LoadSystemSettings()
+    Friend Sub wp_LoadSystemSettings()
         Dim ldt_Settings As DataTable
         Dim ll_Parent As Long
 
