@@ -298,7 +298,7 @@ Partial Public Class frmExpense
         cboSubtask.SelectedIndex = -1
     End Sub
 
-    Private Sub cboProject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProject.SelectedIndexChanged, cboProject.SelectionChangeCommitted
+    Private Sub cboProject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProject.SelectedIndexChanged
         Try
             wp_FillCboWork()
         Catch ex As Exception
