@@ -18,7 +18,6 @@ Partial Public Class frmExpense
             For Each lo_Menu As ContextMenuStrip In New ContextMenuStrip() {cmsExpenseDetails, cmsLink, cmsAttachment, cmsAttachmentS}
                 lo_Menu.Renderer = New ClsToolbarRenderer
             Next
-            wb_FTP_Enable = FTPEnable
             ' The manager and organization views show whose expense is open.
             lblEmployee.Visible = wl_ModID <> eModules.My_Expense_Detail
             txtEmpName.Visible = lblEmployee.Visible
@@ -299,7 +298,7 @@ Partial Public Class frmExpense
         cboSubtask.SelectedIndex = -1
     End Sub
 
-    Private Sub cboProject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProject.SelectedIndexChanged, cboProject.SelectionChangeCommitted
+    Private Sub cboProject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProject.SelectedIndexChanged
         Try
             wp_FillCboWork()
         Catch ex As Exception
