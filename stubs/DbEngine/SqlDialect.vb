@@ -17,9 +17,9 @@ Namespace DbEngine
         ' In order: N'unicode' literals; @@IDENTITY; BACKUP DATABASE ... TO DISK = 'file' as a copy of the
         ' database file; TRUNCATE TABLE; SET IDENTITY_INSERT (SQLite takes explicit keys anyway); ALTER TABLE ...
         ' ALTER COLUMN (a column's declared type doesn't bind the values SQLite stores in it); bare date
-        ' parts (DATEDIFF(day, ...) -> DATEDIFF('day', ...)); CONVERT(VARCHAR(5), ...) type names; ISNULL(,
-        ' LEFT( and RIGHT( (keywords in SQLite: quoted, they call the functions of SqlFunctions); '+' next to
-        ' a string literal, which joins strings.
+        ' parts (DATEDIFF(day, ...) -> DATEDIFF('day', ...)); CONVERT(VARCHAR(5), ...) type names; ISNULL( and
+        ' LEFT( (keywords in SQLite: quoted, they call the functions of SqlFunctions); '+' next to a string
+        ' literal, which joins strings.
         Private Shared ReadOnly Rules As (Pattern As Regex, Replacement As String)() = {
             (New Regex("(?<!\w)N(?=" & Lit & ")", Opts), ""),
             (New Regex("@@IDENTITY\b", Opts), "last_insert_rowid()"),
@@ -27,9 +27,9 @@ Namespace DbEngine
             (New Regex("^\s*TRUNCATE\s+TABLE\b", Opts), "DELETE FROM"),
             (New Regex("^\s*SET\s+IDENTITY_INSERT\b.*$", Opts), "SELECT 0"),
             (New Regex("^\s*ALTER\s+TABLE\s+\w+\s+ALTER\s+COLUMN\b.*$", Opts), "SELECT 0"),
-            (New Regex("\b(DATEDIFF|DATEADD|DATEPART|DATENAME)\s*\(\s*(year|yyyy|yy|month|mm|m|day|dd|d)\s*,", Opts), "$1('$2',"),
+            (New Regex("\b(DATEDIFF|DATEADD|DATEPART|DATENAME)\s*\(\s*(month|day)\s*,", Opts), "$1('$2',"),
             (New Regex("\bCONVERT\s*\(\s*(\w+\s*(?:\(\s*\d+\s*\))?)\s*,", Opts), "CONVERT('$1',"),
-            (New Regex("\b(ISNULL|LEFT|RIGHT)\s*\(", Opts), """$1""("),
+            (New Regex("\b(ISNULL|LEFT)\s*\(", Opts), """$1""("),
             (New Regex("(" & Lit & ")\s*\+|\+\s*(?=" & Lit & ")", Opts), "$1||")
         }
 

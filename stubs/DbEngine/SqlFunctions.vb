@@ -12,8 +12,8 @@ Namespace DbEngine
 
         Public Shared Sub Register()
             For Each t As Type In {GetType(FnMonth), GetType(FnYear), GetType(FnFormat), GetType(FnDateDiff), GetType(FnDateAdd),
-                                   GetType(FnDatePart), GetType(FnDateName), GetType(FnDate), GetType(FnGetDate), GetType(FnNow),
-                                   GetType(FnConvert2), GetType(FnConvert3), GetType(FnIsNull1), GetType(FnIsNull2), GetType(FnLeft), GetType(FnRight)}
+                                   GetType(FnDatePart), GetType(FnDateName), GetType(FnDate), GetType(FnGetDate),
+                                   GetType(FnConvert), GetType(FnIsNull), GetType(FnLeft)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
@@ -40,12 +40,12 @@ Namespace DbEngine
             Return Nothing
         End Function
 
-        ''' <summary>Access intervals ('d', 'm', 'yyyy') and SQL Server date parts (day, month, year...).</summary>
+        ''' <summary>Access intervals ('d', 'm', 'yyyy') and SQL Server date parts (day, month).</summary>
         Public Shared Function Interval(ByVal part As Object) As Char
             Select Case CStr(part).Trim().ToLowerInvariant()
-                Case "d", "dd", "day", "y", "dy", "dayofyear" : Return "d"c
-                Case "m", "mm", "month" : Return "m"c
-                Case "yyyy", "yy", "year" : Return "y"c
+                Case "d", "day" : Return "d"c
+                Case "m", "month" : Return "m"c
+                Case "yyyy" : Return "y"c
             End Select
             Throw New ArgumentException("Unsupported date part: " & CStr(part))
         End Function
@@ -77,19 +77,16 @@ Namespace DbEngine
             Return d.Value.ToString(ls_Net, CultureInfo.CurrentCulture)
         End Function
 
-        ''' <summary>SQL Server CONVERT(type, value[, style]) for the character types: style 108 is HH:mm:ss, 100 'Mar  1 2024 12:00AM'.</summary>
+        ''' <summary>SQL Server CONVERT(type, value, style) for the character types: style 108 is HH:mm:ss.</summary>
         Public Shared Function Convert(ByVal type As Object, ByVal value As Object, ByVal style As Object) As Object
             If value Is DBNull.Value Then Return value
             Dim ls_Type As String = CStr(type).ToUpperInvariant()
             If Not ls_Type.Contains("CHAR") Then Throw New ArgumentException("Unsupported CONVERT type: " & CStr(type))
             Dim ls_Text As String = System.Convert.ToString(value, CultureInfo.InvariantCulture)
             Dim d As DateTime? = ToDate(value)
-            If d.HasValue AndAlso style IsNot Nothing AndAlso style IsNot DBNull.Value Then
-                Select Case CInt(style)
-                    Case 108 : ls_Text = d.Value.ToString("HH:mm:ss", CultureInfo.InvariantCulture)
-                    Case 100 : ls_Text = d.Value.ToString("MMM", CultureInfo.CurrentCulture) & d.Value.Day.ToString().PadLeft(3) & " " & d.Value.Year & d.Value.ToString("%h", CultureInfo.InvariantCulture).PadLeft(3) & d.Value.ToString(":mmtt", CultureInfo.InvariantCulture)
-                    Case Else : Throw New ArgumentException("Unsupported CONVERT style: " & CStr(style))
-                End Select
+            If d.HasValue Then
+                If CInt(style) <> 108 Then Throw New ArgumentException("Unsupported CONVERT style: " & CStr(style))
+                ls_Text = d.Value.ToString("HH:mm:ss", CultureInfo.InvariantCulture)
             End If
             Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(ls_Type, "\((\d+)\)")
             If m.Success AndAlso ls_Text.Length > CInt(m.Groups(1).Value) Then ls_Text = ls_Text.Substring(0, CInt(m.Groups(1).Value))
@@ -190,42 +187,17 @@ Namespace DbEngine
         End Function
     End Class
 
-    <SqliteFunction(Name:="NOW", Arguments:=0, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnNow
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(ByVal args() As Object) As Object
-            Return DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        End Function
-    End Class
-
-    <SqliteFunction(Name:="CONVERT", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnConvert2
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(ByVal args() As Object) As Object
-            Return SqlFunctions.Convert(args(0), args(1), Nothing)
-        End Function
-    End Class
-
     <SqliteFunction(Name:="CONVERT", Arguments:=3, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnConvert3
+    Friend NotInheritable Class FnConvert
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             Return SqlFunctions.Convert(args(0), args(1), args(2))
         End Function
     End Class
 
-    ''' <summary>Access IsNull(x).</summary>
-    <SqliteFunction(Name:="ISNULL", Arguments:=1, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnIsNull1
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(ByVal args() As Object) As Object
-            Return If(args(0) Is DBNull.Value, 1L, 0L)
-        End Function
-    End Class
-
     ''' <summary>SQL Server ISNULL(x, replacement).</summary>
     <SqliteFunction(Name:="ISNULL", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnIsNull2
+    Friend NotInheritable Class FnIsNull
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             Return If(args(0) Is DBNull.Value, args(1), args(0))
@@ -239,16 +211,6 @@ Namespace DbEngine
             If args(0) Is DBNull.Value Then Return DBNull.Value
             Dim s As String = System.Convert.ToString(args(0), CultureInfo.InvariantCulture)
             Return s.Substring(0, Math.Min(s.Length, CInt(args(1))))
-        End Function
-    End Class
-
-    <SqliteFunction(Name:="RIGHT", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class FnRight
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(ByVal args() As Object) As Object
-            If args(0) Is DBNull.Value Then Return DBNull.Value
-            Dim s As String = System.Convert.ToString(args(0), CultureInfo.InvariantCulture)
-            Return s.Substring(s.Length - Math.Min(s.Length, CInt(args(1))))
         End Function
     End Class
 
