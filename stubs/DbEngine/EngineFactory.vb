@@ -33,9 +33,8 @@ Namespace DbEngine
     End Class
 
     ''' <summary>
-    ''' Access form "Provider=...;Data Source=file" opens the file itself (which must exist, as with Jet,
-    ''' unless FailIfMissing=False is given); SQL Server form "Server=folder;Database=name" opens
-    ''' folder/name.sqldb.
+    ''' Access form "Provider=...;Data Source=file" opens the file itself (which must exist, as with Jet);
+    ''' SQL Server form "Server=folder;Database=name" opens folder/name.sqldb.
     ''' </summary>
     Public NotInheritable Class EngineConnection
         Inherits DbConnection
@@ -49,13 +48,6 @@ Namespace DbEngine
 
         Shared Sub New()
             SqlFunctions.Register()
-        End Sub
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal connectionString As String)
-            Me.ConnectionString = connectionString
         End Sub
 
         Public Overrides Property ConnectionString As String
@@ -76,10 +68,9 @@ Namespace DbEngine
                     ls_File = CStr(If(csb.ContainsKey("Data Source"), csb("Data Source"), ""))
                     ws_Database = Path.GetFileNameWithoutExtension(ls_File)
                 End If
-                Dim lb_Fail As Boolean = ls_File <> ":memory:" AndAlso (Not csb.ContainsKey("FailIfMissing") OrElse CBool(csb("FailIfMissing")))
                 Dim inner_csb As New SqliteConnectionStringBuilder()
                 inner_csb.DataSource = ls_File.Replace("\"c, Path.DirectorySeparatorChar)
-                inner_csb.FailIfMissing = lb_Fail
+                inner_csb.FailIfMissing = ls_File <> ":memory:"
                 Inner.ConnectionString = inner_csb.ConnectionString
             End Set
         End Property
@@ -142,9 +133,9 @@ Namespace DbEngine
         Private ReadOnly wo_Connection As EngineConnection
         Friend ReadOnly Inner As SqliteTransaction
 
-        Friend Sub New(ByVal connection As EngineConnection, ByVal inner As DbTransaction)
+        Friend Sub New(ByVal connection As EngineConnection, ByVal inner As SqliteTransaction)
             wo_Connection = connection
-            Me.Inner = DirectCast(inner, SqliteTransaction)
+            Me.Inner = inner
         End Sub
 
         Protected Overrides ReadOnly Property DbConnection As DbConnection
