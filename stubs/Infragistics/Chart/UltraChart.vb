@@ -160,27 +160,10 @@ Namespace Infragistics.Win.UltraWinChart
             Return If(anyValue, data, Nothing)
         End Function
 
+        ' The number types run from SByte to Decimal in TypeCode.
         Private Shared Function IsNumericColumn(col As DataColumn) As Boolean
-            Select Case Type.GetTypeCode(col.DataType)
-                Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32,
-                     TypeCode.Int64, TypeCode.UInt64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
-                    Return True
-                Case TypeCode.Object
-                    ' An untyped column counts when every value in it is a number.
-                    Dim found As Boolean = False
-                    For Each row As DataRow In col.Table.Rows
-                        If row.IsNull(col) Then Continue For
-                        Select Case Type.GetTypeCode(row(col).GetType())
-                            Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32,
-                                 TypeCode.Int64, TypeCode.UInt64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
-                                found = True
-                            Case Else
-                                Return False
-                        End Select
-                    Next
-                    Return found
-            End Select
-            Return False
+            Dim code As TypeCode = Type.GetTypeCode(col.DataType)
+            Return code >= TypeCode.SByte AndAlso code <= TypeCode.Decimal
         End Function
 
         Private Function IsPie() As Boolean
