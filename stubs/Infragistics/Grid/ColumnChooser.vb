@@ -76,8 +76,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnItemCheck(e As ItemCheckEventArgs)
             MyBase.OnItemCheck(e)
             If filling Then Return
-            Dim shown = If(band, grid.DisplayLayout.Bands(0))
-            Dim column = shown.Columns.Bound.FirstOrDefault(Function(c) c.Key = CStr(Items(e.Index)))
+            Dim column = watched.Bound.FirstOrDefault(Function(c) c.Key = CStr(Items(e.Index)))
             If column IsNot Nothing Then column.Hidden = e.NewValue = CheckState.Unchecked
         End Sub
     End Class
