@@ -9,20 +9,17 @@ Namespace SpinsoKey
             Access
         End Enum
 
-        Private ws_LicenseType As String = ""
-
         Public Sub New(ByVal ServerName As String, ByVal DatabaseName As String, ByVal UserID As String,
                        ByVal Password As String, ByVal DBType As edbtype, ByVal ProductKey As String)
         End Sub
 
         ''' <summary>Looks for the licence record; there is none, so LicenseType stays empty.</summary>
         Public Sub LoadValues()
-            ws_LicenseType = ""
         End Sub
 
         Public ReadOnly Property LicenseType() As String
             Get
-                Return ws_LicenseType
+                Return ""
             End Get
         End Property
 
