@@ -323,7 +323,6 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Enum AllowAddNew
-        [Default]
         No
     End Enum
 
@@ -333,7 +332,6 @@ Namespace Infragistics.Win.UltraWinGrid
     End Enum
 
     Public Enum CellClickAction
-        [Default]
         EditAndSelectText
         RowSelect
     End Enum
@@ -343,13 +341,11 @@ Namespace Infragistics.Win.UltraWinGrid
     End Enum
 
     Public Enum FilterUIType
-        [Default]
         FilterRow
         HeaderIcons
     End Enum
 
     Public Enum HeaderClickAction
-        [Default]
         SortMulti
     End Enum
 
@@ -359,12 +355,10 @@ Namespace Infragistics.Win.UltraWinGrid
     End Enum
 
     Public Enum ScrollBounds
-        [Default]
         ScrollToFill
     End Enum
 
     Public Enum ScrollStyle
-        [Default]
         Immediate
     End Enum
 

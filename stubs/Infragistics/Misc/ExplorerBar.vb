@@ -147,7 +147,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Enum GroupStyle
-        [Default]
         ControlContainer
         ExplorerBarWindowsXP
         ListView
@@ -155,7 +154,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Enum
 
     Public Enum UltraExplorerBarStyle
-        [Default]
         ExplorerBar
     End Enum
 

@@ -143,7 +143,6 @@ Namespace Infragistics.Win.Misc
     End Class
 
     Public Enum GroupBoxBorderStyle
-        [Default]
         None
         Etched
         Flat
@@ -165,7 +164,6 @@ Namespace Infragistics.Win.Misc
     End Enum
 
     Public Enum GroupBoxExpansionIndicator
-        [Default]
         Button
         CheckBox
         Far
@@ -173,13 +171,11 @@ Namespace Infragistics.Win.Misc
     End Enum
 
     Public Enum GroupBoxHeaderClickAction
-        [Default]
         Toggle
         ToggleExpansion
     End Enum
 
     Public Enum GroupBoxHeaderPosition
-        [Default]
         BottomLeft
         BottomRight
         CenterBottom
@@ -195,7 +191,6 @@ Namespace Infragistics.Win.Misc
     End Enum
 
     Public Enum GroupBoxViewStyle
-        [Default]
         Analog
         Enhanced
         Office2003

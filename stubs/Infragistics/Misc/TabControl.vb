@@ -213,14 +213,12 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Enum UltraTabControlStyle
-        [Default]
         Excel2007Ribbon
         FlatThin
         VisualStudio2005
     End Enum
 
     Public Enum ViewStyle
-        [Default]
         Office2007
         VisualStudio2005
     End Enum

@@ -101,10 +101,8 @@ Namespace Infragistics.Win.UltraWinSchedule
 
     Public Class DayOfWeekLook
         Public Sub New(dayOfWeek As DayOfWeek)
-            Me.DayOfWeek = dayOfWeek
         End Sub
 
-        Public ReadOnly Property DayOfWeek As DayOfWeek
         Public Property HeaderAppearance As New Appearance()
     End Class
 

@@ -138,10 +138,8 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     Public Class UltraToolbar
         Public Sub New(key As String)
-            Me.Key = key
         End Sub
 
-        Public ReadOnly Property Key As String
         Public Property DockedColumn As Integer
         Public Property DockedRow As Integer
         Public Property FloatingLocation As Point

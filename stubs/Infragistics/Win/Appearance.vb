@@ -46,10 +46,7 @@ Namespace Infragistics.Win
 
     Public Class DefaultableInteger
         Public Sub New(value As Integer)
-            Me.Value = value
         End Sub
-
-        Public ReadOnly Property Value As Integer
     End Class
 
 End Namespace

@@ -8,14 +8,12 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum Alpha
-        [Default]
         Opaque
         Transparent
         UseAlphaLevel
     End Enum
 
     Public Enum BackHatchStyle
-        [Default]
         None
         ForwardDiagonal
         LightUpwardDiagonal
@@ -23,7 +21,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum EmbeddableElementDisplayStyle
-        [Default]
         Office2007
     End Enum
 
@@ -35,7 +32,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum GradientStyle
-        [Default]
         None
         Vertical
         Horizontal
@@ -52,19 +48,16 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum HeaderStyle
-        [Default]
         WindowsVista
         WindowsXPCommand
     End Enum
 
     Public Enum TextTrimming
-        [Default]
         EllipsisCharacter
         Word
     End Enum
 
     Public Enum UIElementBorderStyle
-        [Default]
         None
         Solid
         Dotted
@@ -86,7 +79,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum UIElementButtonStyle
-        [Default]
         Button3D
         ButtonSoft
         FlatBorderless
@@ -105,14 +97,12 @@ End Namespace
 Namespace Infragistics.Win.UltraWinTabs
 
     Public Enum TabOrientation
-        [Default]
         TopLeft
         LeftTop
         VerticalLeftFacingLeft
     End Enum
 
     Public Enum TabStyle
-        [Default]
         Flat
         ExcelHybrid
         Office2003
@@ -122,7 +112,6 @@ Namespace Infragistics.Win.UltraWinTabs
     End Enum
 
     Public Enum TextOrientation
-        [Default]
         Horizontal
         VerticalLeftFacingLeft
     End Enum

@@ -11,7 +11,6 @@ Namespace Infragistics.Win.UltraWinScrollBar
     End Class
 
     Public Enum ScrollBarViewStyle
-        [Default]
         Flat
         Office2003
         Office2007
