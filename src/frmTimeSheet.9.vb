@@ -498,7 +498,7 @@ Partial Public Class frmTimeSheet
     '****************************************************************************************************
 
     Private Function wf_GetLocalFilePath(ByVal ls_FileName As String) As String
-        Dim ls_Base As String = System.IO.Path.GetFullPath("C:\Temp\TimeTracker_DMS")
+        Dim ls_Base As String = System.IO.Path.GetFullPath("C:\Temp\TimeTracker_DMS".Replace("\"c, System.IO.Path.DirectorySeparatorChar))
         Dim ls_Path As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(ls_Base, ls_FileName))
         ' GetFullPath resolves ".." and rooted names before this prefix test, so only names that
         ' land inside the cache folder pass. Example: "a.pdf" gives C:\Temp\TimeTracker_DMS\a.pdf
@@ -530,8 +530,8 @@ Partial Public Class frmTimeSheet
 
                 ls_LocalFile = wf_GetLocalFilePath(ls_ViewFileName)
                 ' The cache folder is created only after the name has passed the path check.
-                If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(ls_LocalFile)) = False Then
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(ls_LocalFile))
                 End If
                 ' The local copy is keyed by file name only. An existing file is opened as it is,
                 ' without downloading again, and two timesheets with the same file name share one
