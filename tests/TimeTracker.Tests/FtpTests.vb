@@ -50,6 +50,8 @@ Public Class FtpTests
     Public Sub Dispose() Implements IDisposable.Dispose
         wo_Server.Kill()
         wo_Server.WaitForExit()
+        ' The program's FTP switch is one for the whole test run: the tests after these find it off.
+        FTPEnable = False
     End Sub
 
     Private Function wf_OnServer(ByVal ParamArray Folders() As String) As String

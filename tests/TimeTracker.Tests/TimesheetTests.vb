@@ -19,6 +19,7 @@ Public Class TimesheetTests
         gdt_SQLDate = Today
         lg_Edition = eEdition.Lite
         DMSEnable = False
+        FTPEnable = False
         LinkEnable = False
         clsDataStore.Access.InsertStatement("INSERT INTO Task(tsName, tsIsActive, tsIncludeInWrkHrs, tsFwdCapture) VALUES('Design', @p0, @p0, @p1)", True, False)
         wl_TaskID = CLng(clsDataStore.Access.GetSingleValue("SELECT MAX(tsID) FROM Task"))
