@@ -111,8 +111,9 @@ Namespace DbEngine
             Throw New NotSupportedException("ChangeDatabase")
         End Sub
 
+        ''' <summary>Unspecified begins deferred, as Jet and SQL Server do: nothing is locked before the first write.</summary>
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As DbTransaction
-            Return New EngineTransaction(Me, If(isolationLevel = IsolationLevel.Unspecified, Inner.BeginTransaction(), Inner.BeginTransaction(isolationLevel)))
+            Return New EngineTransaction(Me, If(isolationLevel = IsolationLevel.Unspecified, Inner.BeginTransaction(True), Inner.BeginTransaction(isolationLevel)))
         End Function
 
         Protected Overrides Function CreateDbCommand() As DbCommand

@@ -475,4 +475,25 @@ Public Class MastersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Task_RefusedDeleteLeavesTheDatabaseUsable()
+        SignInAdmin()
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsName, tsIsActive) VALUES('Testing', @p0)", True)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID) VALUES(1, @p0)", Count("SELECT tsID FROM Task"))
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As New frmTask
+            lo_Form.Show()
+            lo_Helper.Answer = DialogResult.Yes
+            ClickRow(lo_Form.grdTask, 0)
+            lo_Form.btnDelete.PerformClick()
+            Assert.StartsWith("Task cannot be deleted", lo_Helper.LastMessage)
+            lo_Form.btnNew.PerformClick()
+            lo_Form.txtTask.Text = "Review"
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record saved!", lo_Helper.LastMessage)
+            Assert.Equal(1L, Count("SELECT COUNT(1) FROM Task WHERE tsName = 'Review'"))
+            lo_Form.Close()
+        End Using
+    End Sub
+
 End Class
