@@ -92,6 +92,7 @@ Partial Class frmPopup
         Me.tsRjSub.GripMargin = New System.Windows.Forms.Padding(0)
         Me.tsRjSub.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.tsRjSub.ImageScalingSize = New System.Drawing.Size(22, 22)
+        Me.tsRjSub.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnNew, Me.tssNew, Me.btnSave, Me.tssSave, Me.btnDelete, Me.tssDelete, Me.btnClose, Me.tsptitle, Me.tsmioptions})
         Me.tsRjSub.Location = New System.Drawing.Point(0, 0)
         Me.tsRjSub.Name = "tsRjSub"
         Me.tsRjSub.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
