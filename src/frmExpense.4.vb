@@ -107,6 +107,11 @@ Partial Public Class frmExpense
             With ldt_Expense.Rows(0)
                 dtpExpDate.Value = CDate(.Item("expDate"))
                 txtNote.Text = .Item("expDescription") & ""
+                ' The views of other people's expenses list the expense's own project and task.
+                If wl_ModID <> eModules.My_Expense_Detail Then
+                    cboProject.DataSource = clsDataStore.Access.FillStatement("SELECT PMID, PMName FROM Project WHERE PMID = @p0", .Item("pmID"))
+                    cboTask.DataSource = clsDataStore.Access.FillStatement("SELECT tsID, tsName FROM Task WHERE tsID = @p0", .Item("tsID"))
+                End If
                 ' Choosing the project fills the work list, and the task the subtask list.
                 cboProject.SelectedValue = .Item("pmID")
                 cboWork.SelectedValue = .Item("wmID")

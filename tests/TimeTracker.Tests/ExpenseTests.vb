@@ -190,6 +190,27 @@ Public Class ExpenseTests
     End Sub
 
     <Fact>
+    Public Sub ManagerAndOrganizationViews_ShowTheExpensesProjectAndTask_InAnEditionOfAssignedProjects()
+        wf_Setup()
+        lg_Edition = eEdition.Professional
+        clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID, tsName, tsIsActive) VALUES (1, 'Design', 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeProject(empID, pmID) VALUES (3, 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO EmployeeTask(empID, tsID) VALUES (3, 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID, pmID, tsID) VALUES ('2024-03-04', 20, 3, 1, 1)")
+        ' The manager has no project or task of his own.
+        wp_SignIn(2, 10)
+        Using lo_Helper As New FormTestHelper
+            For Each ll_ModID As eModules In {eModules.ReportingManager_Expense_Details, eModules.ProjectManager_Expense_Details, eModules.Organization_Expense_Details}
+                Using lo_Form As frmExpense = wf_OpenExpenses(ll_ModID)
+                    wp_Raise(lo_Form.grdExpense, "OnCellClick", 1, 0)
+                    Assert.Equal("Worker: Alpha, Design", lo_Form.txtEmpName.Text & ": " & lo_Form.cboProject.Text & ", " & lo_Form.cboTask.Text)
+                End Using
+            Next
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Delete_RemovesAnOpenExpense_ButNotASubmittedOne()
         wf_Setup()
         clsDataStore.Access.InsertStatement("INSERT INTO Expense(expID, expDate, expTotalAmount, empID, expStatus_syscID) VALUES (1, '2024-03-04', 20, 3, 0), (2, '2024-03-05', 7, 3, 4)")
