@@ -425,4 +425,22 @@ Public Class ManagerJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RMEmployee_ANewEmployeeReportsToTheManager()
+        Seed()
+        SignIn(2, eEdition.Professional)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmEmployee With {.LoadEmployee = eModules.ReportingManager_Master_Employee})
+            lo_Form.btnNew.PerformClick()
+            lo_Form.txtEmpName.Text = "Nora"
+            lo_Form.txtLogin.Text = "nora"
+            lo_Form.txtPassword.Text = "nora"
+            lo_Form.cboProfile.SelectedValue = 8L
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("2", Status("SELECT empReportingMngr_empID FROM Employee WHERE empLoginID = 'nora'"))
+            Assert.Equal("Emil,Nora,Paul", String.Join(",", lo_Form.grdEmployee.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("empName").Value).OrderBy(Function(n) n)))
+        End Using
+    End Sub
+
 End Class
