@@ -18,6 +18,7 @@ Partial Public Class frmTimeSheet
             Me.lblMonth.Text = MonthName(umvmMonth.CalendarInfo.ActiveDay.Date.Month, True) & " " & umvmMonth.CalendarInfo.ActiveDay.Date.Year
             wl_StaticID = 0
             wd_OThrs = 0
+            uteNotes.ReadOnly = True
             picLock.Visible = umvmMonth.CalendarInfo.ActiveDay.Date < wdt_BackDate
             wp_retriveheder()
             wp_GetHolID()
@@ -326,15 +327,20 @@ Partial Public Class frmTimeSheet
     End Sub
 
     ''' <summary>
-    ''' Saves the day with its notes; a day without a timesheet gets one.
+    ''' Saves the day with its notes; a day without a timesheet gets one. Edit Notes first opens
+    ''' the read-only notes for typing, on a day that is not locked; clicked again, it saves them.
+    ''' A day without a timesheet is a new entry, which the free trial's cap may refuse.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click, btnNotes.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            ' A day without a timesheet is a new entry, which the free trial's cap may refuse.
-            If wf_IsLocked() = False AndAlso (wl_TmID <> 0 OrElse wf_TrialCapReached() = False) Then
+            If sender Is btnNotes AndAlso uteNotes.ReadOnly Then
+                uteNotes.ReadOnly = wf_IsLocked()
+                uteNotes.Focus()
+            ElseIf wf_IsLocked() = False AndAlso (wl_TmID <> 0 OrElse wf_TrialCapReached() = False) Then
                 wp_Save()
                 wp_Appearance()
+                uteNotes.ReadOnly = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")

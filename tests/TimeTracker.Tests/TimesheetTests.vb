@@ -67,6 +67,14 @@ Public Class TimesheetTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Timesheet.udvDay, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Types into a box as the keyboard does, a key press for each character (vbCr is Enter).</summary>
+    Private Shared Sub TypeKeys(ByVal Box As Control, ByVal Text As String)
+        Dim lo_WndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each lc_Char As Char In Text
+            lo_WndProc.Invoke(Box, New Object() {Message.Create(Box.Handle, &H102, New IntPtr(AscW(lc_Char)), IntPtr.Zero)})
+        Next
+    End Sub
+
     Private Shared Function DayValue(ByVal Column As String, Optional ByVal Day As Integer = 0) As Object
         Return clsDataStore.Access.GetSingleValue("SELECT " & Column & " FROM Timesheet WHERE empID = @p0 AND tmDate = @p1", gl_EmpID, Today.AddDays(Day).ToString("yyyy-MM-dd"))
     End Function
@@ -136,6 +144,25 @@ Public Class TimesheetTests
             Assert.Equal(Drawing.Color.Orange, lo_Form.UltraCalendarLook1.GetDayLook(Today.AddMonths(1), True).Appearance.ForeColor)
             Assert.Equal("Founders Day", lo_Form.lblHoliday.Text)
             Assert.Empty(lo_Helper.Messages)
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Timesheet_EditNotesSavesTheNotesTypedForTheDay()
+        ' Lite and the other small editions hide the notes; Online Standard shows them.
+        lg_Edition = eEdition.Online_Standard
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            EnterTime(lo_Helper, "09:00", "10:00", wl_TaskID)
+            lo_Form.tsmAdd.PerformClick()
+            ' Edit Notes, two lines typed, Edit Notes again saves them (the toolbar's Save is hidden).
+            lo_Form.btnNotes.PerformClick()
+            TypeKeys(lo_Form.uteNotes, "Met the client" & vbCr & "Sent the plan")
+            lo_Form.btnNotes.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Met the client" & Environment.NewLine & "Sent the plan", DayValue("tmNotes"))
+            Assert.True(lo_Form.uteNotes.ReadOnly)
             lo_Form.Close()
         End Using
     End Sub
