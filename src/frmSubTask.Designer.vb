@@ -114,7 +114,7 @@ Partial Class frmSubTask
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(237, Byte), Integer))
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
         Me.grdSubTask.RowsDefaultCellStyle = DataGridViewCellStyle1
-        Me.grdSubTask.RowTemplate.Height = 18
+        Me.grdSubTask.RowTemplate.Height = 20
         Me.grdSubTask.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdSubTask.Size = New System.Drawing.Size(980, 228)
         Me.grdSubTask.TabIndex = 0
