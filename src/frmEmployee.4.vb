@@ -474,6 +474,13 @@ Partial Public Class frmEmployee
         End Try
 
     End Sub
+    ''' <summary>
+    ''' Under Mono a grid makes its columns anew at each binding (as when the list is filled again
+    ''' after a delete), so the grids get their column styles again once the form's tables exist.
+    ''' </summary>
+    Private Sub grdEmployee_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdEmployee.DataBindingComplete, grdPMOf.DataBindingComplete
+        If odt_EmpLeave IsNot Nothing Then wp_AddTableStyles()
+    End Sub
 
 #End Region
 

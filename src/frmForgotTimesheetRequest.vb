@@ -352,6 +352,13 @@ Public Class frmForgotTimesheetRequest
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again.
+    ''' </summary>
+    Private Sub grdReqFrgtTms_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdReqFrgtTms.DataBindingComplete
+        wp_AddTblStyles()
+    End Sub
 
     Private Sub wp_CheckRightsOnLoad()
         Try

@@ -488,6 +488,13 @@ Public Class frmSubmitExpense
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again.
+    ''' </summary>
+    Private Sub grdSubExpense_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdSubExpense.DataBindingComplete
+        wp_AddTblStyle()
+    End Sub
 
     Private Sub wp_CheckRightsOnLoad()
         Try

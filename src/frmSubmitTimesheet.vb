@@ -1158,6 +1158,13 @@ Public Class frmSubmitTimesheet
         End Try
 
     End Sub
+    ''' <summary>
+    ''' Under Mono the grid makes its columns anew at each binding, so each refill of the list gets
+    ''' its column styles again.
+    ''' </summary>
+    Private Sub grdSubTms_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdSubTms.DataBindingComplete
+        wp_AddTblStyles()
+    End Sub
 
 
 #End Region

@@ -342,6 +342,13 @@ Partial Public Class frmTimeSheet
         End Try
         Cursor = Cursors.Arrow
     End Sub
+    ''' <summary>
+    ''' Under Mono a grid makes its columns anew at each binding, so the attachment, FTP and link
+    ''' lists get their column styles again once all the day's grids are bound.
+    ''' </summary>
+    Private Sub grdAttachment_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles grdAttachment.DataBindingComplete, grdFTP.DataBindingComplete, grdLink.DataBindingComplete
+        If grdExpense.DataSource IsNot Nothing Then wp_AddTableStyles()
+    End Sub
 
     Private Sub pbAttachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAttachment.Click, lblAtt.Click
         Cursor = Cursors.WaitCursor
