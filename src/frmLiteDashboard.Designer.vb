@@ -761,7 +761,7 @@ Partial Class frmLiteDashboard
         Me.lblMnthProjectCount.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.lblMnthProjectCount.Location = New System.Drawing.Point(3, 53)
         Me.lblMnthProjectCount.Name = "lblMnthProjectCount"
-        Me.lblMnthProjectCount.Size = New System.Drawing.Size(149, 40)
+        Me.lblMnthProjectCount.Size = New System.Drawing.Size(149, 44)
         Me.lblMnthProjectCount.TabIndex = 42
         Me.lblMnthProjectCount.Text = "9999"
         Me.lblMnthProjectCount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
