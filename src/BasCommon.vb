@@ -58,7 +58,8 @@ Module BasCommon
             osprocess.StartInfo = ostartinfo
 
             'start process
-            Process.Start(ostartinfo)
+            Dim oStarted As Process = Process.Start(ostartinfo)
+            If oStarted IsNot Nothing Then oStarted.Dispose()
 
             osprocess.Dispose()
             ostartinfo = Nothing
