@@ -146,6 +146,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
             ' The holiday marks are undone the same way, through odt_Holiday, before that table is
@@ -182,6 +184,7 @@ Public Class frmAdhocMonthView
                 wl_EmpID = lvIsNumeric
                 wp_Fill()
                 odt_alltable.Clear()
+                UmvsMonthview.CalendarLook.DaysOfYearLook.Reset()
                 wl_Year = Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Year
                 wi_Month = Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month
                 ' Holidays must be painted before the leave loop below, because that loop tells a
@@ -296,6 +299,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
 
@@ -386,6 +391,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
 
