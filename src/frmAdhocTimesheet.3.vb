@@ -320,7 +320,7 @@ Partial Public Class frmAdhocTimesheet
             tvAdhocTimesheet.Nodes(0).ExpandAll()
             wp_SetIcon()
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, "TimeTracker")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
 
     End Sub
