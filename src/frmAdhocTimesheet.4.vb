@@ -196,10 +196,10 @@ Partial Public Class frmAdhocTimesheet
                 tvn_AdhocEmployeeNode.Tag = dr1.Item("empID")
             Next
             ''===================================================================
-            tvAdhocTimesheet.EndUpdate()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
+            tvAdhocTimesheet.EndUpdate()
             dr = Nothing
             dr1 = Nothing
             ls_sql = Nothing
