@@ -261,6 +261,10 @@ Partial Public Class frmAdhocTimesheet
 
             ' Rows.Find needs a primary key on odt_DayTable and returns Nothing when no row
             ' matches. IndexOf(Nothing) gives -1.
+            If CType(odt_DayTable.Rows.Count, Integer) = 0 Then
+                MsgBox("Their is no Task!", MsgBoxStyle.Information, "TimeTracker")
+            End If
+
             odr_Row = odt_DayTable.Rows.Find(wl_StaticID)
 
             ll_Index = odt_DayTable.Rows.IndexOf(odr_Row)
@@ -270,10 +274,6 @@ Partial Public Class frmAdhocTimesheet
             Else
                 ' Leaves the Try block only. The cursor reset after End Try still runs.
                 Exit Try
-            End If
-
-            If CType(odt_DayTable.Rows.Count, Integer) = 0 Then
-                MsgBox("Their is no Task!", MsgBoxStyle.Information, "TimeTracker")
             End If
 
         Catch ex As Exception
@@ -347,15 +347,15 @@ Partial Public Class frmAdhocTimesheet
                     ' Both paths go through wf_GetPathInFolder before any file is touched, so a
                     ' bad atmFileName throws before the copy or the launch.
                     ls_FilePath = wf_GetPathInFolder(ls_DMSPath & "\TimeTracker_DMS\Timesheet\" & wl_TmID, ls_AttFileName)
-                    ls_LocalFile = wf_GetPathInFolder("C:\Temp\TimeTracker_DMS", ls_AttFileName)
+                    ls_LocalFile = wf_GetPathInFolder("C:\Temp\TimeTracker_DMS\Timesheet\" & wl_TmID, ls_AttFileName)
 
 
                     ' File.Copy does not create the target folder, so it must exist first.
-                    If Not Directory.Exists("C:\Temp\TimeTracker_DMS") Then
-                        Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                    If Not Directory.Exists(Path.GetDirectoryName(ls_LocalFile)) Then
+                        Directory.CreateDirectory(Path.GetDirectoryName(ls_LocalFile))
                     End If
 
-                    ' The local folder is shared by every timesheet. If a file with the same name
+                    ' The local folder is kept per timesheet. If a file with the same name
                     ' is already there, it is opened as it is and not copied again.
                     If System.IO.File.Exists(ls_LocalFile) Then
                         Process.Start(ls_LocalFile)
@@ -508,6 +508,8 @@ Partial Public Class frmAdhocTimesheet
         Dim File As System.IO.Stream = Nothing
         Dim wStream As System.IO.FileStream = Nothing
         Dim sr As System.IO.StreamReader = Nothing
+        Dim oFTPResponse As FtpWebResponse = Nothing
+        Dim lb_Downloaded As Boolean = False
 
         Try
 
@@ -536,7 +538,7 @@ Partial Public Class frmAdhocTimesheet
 
                     oFTPRequest.Credentials = New NetworkCredential(ls_FTPUserID, ls_FTPPwd)
 
-                    Dim oFTPResponse As FtpWebResponse = oFTPRequest.GetResponse
+                    oFTPResponse = oFTPRequest.GetResponse
                     File = oFTPResponse.GetResponseStream
 
                     wStream = System.IO.File.Create(ls_LocalFile)
@@ -554,6 +556,7 @@ Partial Public Class frmAdhocTimesheet
                     ' it.
                     wStream.Flush()
                     wStream.Close()
+                    lb_Downloaded = True
                     Process.Start(ls_LocalFile)
                 End If
             Else
@@ -574,8 +577,15 @@ Partial Public Class frmAdhocTimesheet
             End If
 
             ' Runs on every path. Closing a FileStream that is already closed has no effect.
+            If (oFTPResponse IsNot Nothing) Then
+                oFTPResponse.Close()
+            End If
+
             If (wStream IsNot Nothing) Then
                 wStream.Close()
+                If Not lb_Downloaded Then
+                    System.IO.File.Delete(ls_LocalFile)
+                End If
             End If
         End Try
 
