@@ -8,6 +8,7 @@ Public Class frmApproveTimesheet
     Dim wb_Add As Boolean
     Dim wb_Modify As Boolean
     Dim wb_Delete As Boolean
+    Dim wb_Saved As Boolean
     Dim odt_Approve As DataTable
     Dim odt_Date As New DataTable
     Dim wl_StaticID As Long
@@ -122,6 +123,7 @@ Public Class frmApproveTimesheet
         Dim ll_Status As Long
         Try
 
+            wb_Saved = False
             ls_Date = "'" & Format(Today(), "yyyy-MM-dd") & "'"
 
             ' All updates share one transaction, so a failure on any row rolls back every row.
@@ -161,6 +163,7 @@ Public Class frmApproveTimesheet
                 If ll_Status = eSysChild.Reject Then
                     If odt_Date.Rows.Count > 0 Then
                         For Each lo_Child In odt_Date.Rows()
+                            If lo_Child("StaticID") <> lo_DataRow("AppStaticID") Then Continue For
                             If lo_Child("IsUnApproved") = False Then
                                 lc_Cond = New ClsConditionBuilder()
                                 ls_Sql = "UPDATE Timesheet SET tmStatus_syscID = " & eSysChild.Submit & ""
@@ -191,6 +194,7 @@ Public Class frmApproveTimesheet
                 End If
             Next
             lo_Tran.CommitTransaction()
+            wb_Saved = True
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
@@ -345,6 +349,7 @@ Public Class frmApproveTimesheet
             ' Rebuilds the pending list from the database, dropping any unsaved ticks.
             wp_Clear()
             wp_Fill()
+            wp_RowCount()
             grdApp.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
@@ -353,13 +358,15 @@ Public Class frmApproveTimesheet
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If grdApp.Rows.Count > 0 Then
-                ' Validate, save, then clear and refill. Approved or rejected periods leave the
+                ' Validate, save, then on success clear and refill. Approved or rejected periods leave the
                 ' pending list, and the row count is taken again for Approve All.
                 If wf_Isvalid() = True Then
                     wp_Edit()
-                    wp_Clear()
-                    wp_Fill()
-                    wp_RowCount()
+                    If wb_Saved = True Then
+                        wp_Clear()
+                        wp_Fill()
+                        wp_RowCount()
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -420,17 +427,17 @@ Public Class frmApproveTimesheet
                 lo_DataRow = odt_Approve.Rows.Find(wl_StaticID)
                 ll_Count = odt_Approve.Rows.IndexOf(lo_DataRow)
                 ' Approve and Reject are kept mutually exclusive by making the other cell
-                ' read-only while one is ticked. ll_Count is a table index used as a grid row
-                ' index, which holds only while the grid shows rows in table order.
+                ' read-only while one is ticked. ll_Count is a table index; the locks are set
+                ' on the grid's current row.
                 If odt_Approve.Rows(ll_Count)("Approve") = True Then
-                    grdApp.Rows(ll_Count).Cells("Reject").ReadOnly = True
+                    grdApp.CurrentRow.Cells("Reject").ReadOnly = True
                 ElseIf odt_Approve.Rows(ll_Count)("Approve") = False Then
-                    grdApp.Rows(ll_Count).Cells("Reject").ReadOnly = False
+                    grdApp.CurrentRow.Cells("Reject").ReadOnly = False
                 End If
                 If odt_Approve.Rows(ll_Count)("Reject") = True Then
-                    grdApp.Rows(ll_Count).Cells("Approve").ReadOnly = True
+                    grdApp.CurrentRow.Cells("Approve").ReadOnly = True
                 ElseIf odt_Approve.Rows(ll_Count)("Reject") = False Then
-                    grdApp.Rows(ll_Count).Cells("Approve").ReadOnly = False
+                    grdApp.CurrentRow.Cells("Approve").ReadOnly = False
                 End If
                 If odt_Approve.Rows(ll_Count)("Reject") = True And _
                      grdApp.Columns(grdApp.CurrentCell.ColumnIndex).HeaderText = "Reject" Then
