@@ -82,10 +82,10 @@ Public Class frmAttachmentTimesheetDetail
             'Validate for duplicate filename
             If (odt_AttDetail.Rows.Count > 0) Then
                 ws_FileName = Path.GetFileName(txtFileName.Text)
-                ' Single quotes are doubled because the Select filter wraps the name in quotes, so
-                ' O'Brien.txt becomes 'O''Brien.txt'. Only rows not marked deleted count, and
-                ' names are compared without their folder.
-                wrArr_Row = odt_AttDetail.Select("atmdFileName = '" & ws_FileName.Replace("'", "''") & "' AND IsDeleted = FALSE")
+                ' Stored names have single quotes doubled, and the Select filter wraps the name in
+                ' quotes and doubles them again, so O'Brien.txt becomes 'O''''Brien.txt'. Only rows
+                ' not marked deleted count, and names are compared without their folder.
+                wrArr_Row = odt_AttDetail.Select("atmdFileName = '" & ws_FileName.Replace("'", "''''") & "' AND IsDeleted = FALSE")
                 If wrArr_Row.Length > 0 Then
                     MsgBox(txtFileName.Text & " is already added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
                     Exit Sub
@@ -179,14 +179,15 @@ Public Class frmAttachmentTimesheetDetail
     Private Sub btnOpenDialogBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpenDialogBox.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim loFileDialog As OpenFileDialog = New OpenFileDialog()
-            loFileDialog.Filter = "All files(*.*)|*.*"
-            loFileDialog.ShowDialog()
-            ' The ShowDialog result is not checked; a cancelled dialog leaves FileName empty, so
-            ' the earlier selection is kept.
-            If Not loFileDialog.FileName = "" Then
-                txtFileName.Text = loFileDialog.FileName.ToString()
-            End If
+            Using loFileDialog As OpenFileDialog = New OpenFileDialog()
+                loFileDialog.Filter = "All files(*.*)|*.*"
+                loFileDialog.ShowDialog()
+                ' The ShowDialog result is not checked; a cancelled dialog leaves FileName empty, so
+                ' the earlier selection is kept.
+                If Not loFileDialog.FileName = "" Then
+                    txtFileName.Text = loFileDialog.FileName.ToString()
+                End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
         End Try
