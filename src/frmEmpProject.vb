@@ -101,6 +101,7 @@ Public Class frmEmpProject
             End If
 
         Catch ex As Exception
+            wf_Isvalid = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
             Exit Try
         End Try
