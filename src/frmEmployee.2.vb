@@ -277,8 +277,8 @@ Partial Public Class frmEmployee
                             "empReportingMngr_empID,hlID,empLeaveEffectiveDate,empOTCostPerHr,empIsActive) " & _
                             "VALUES ('" & ls_empName & "','" & ls_empAddress & "','" & ls_empTelNo & "','" & ls_empMobileNo & "','" & ls_empEmail & "'," & _
                             ll_empDesig & "," & ls_empJoinDate & "," & ls_empLeaveDate & "," & ll_empLeaveReason & ",'" & ls_empNotes & "','" & ls_empLoginID & _
-                            "','" & ls_empPassword & "'," & ll_profID & "," & ldbl_empCostPerHr & ",'" & ls_LOB & "','" & ls_LOC & "','" & ls_CC & "'," & ldbl_empBaseHrs & "," & _
-                            ll_empBackdtEntyDays & "," & ll_empReportingMngr & "," & ll_hlID & "," & ls_empEffectiveDate & "," & ldbl_empOTCostPerHr & ",'" & chkIsActive.CheckState & "')")
+                            "','" & ls_empPassword & "'," & ll_profID & "," & ldbl_empCostPerHr.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & ls_LOB & "','" & ls_LOC & "','" & ls_CC & "'," & ldbl_empBaseHrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                            ll_empBackdtEntyDays & "," & ll_empReportingMngr & "," & ll_hlID & "," & ls_empEffectiveDate & "," & ldbl_empOTCostPerHr.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & chkIsActive.CheckState & "')")
 
             For Each lr_Row In odt_Project.Rows
                 If lr_Row("IsDeleted") = False Then                  'if a record is just inserted and deleted right after, reject
