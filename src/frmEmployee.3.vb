@@ -127,6 +127,7 @@ Partial Public Class frmEmployee
                     MsgBox("Data Deleted Succesfully", MsgBoxStyle.Information, Me.Text)
 
                 Else
+                    wl_Transaction.RollbackTransaction()
                     MsgBox("Employee cannot be deleted " & vbCrLf & _
                            "Employee already used in " & vbCrLf & _
                            "Timesheet " & vbCrLf & _
