@@ -362,6 +362,7 @@ Partial Class frmEmployee
         Finally
             ls_SQL = Nothing
             lo_Search = Nothing
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 
