@@ -9,6 +9,7 @@ Partial Public Class frmEmployee
     Implements ITransaction
 
     Private odt_PMOf As New DataTable
+    Private wpt_SearchDown As Point
 #Region "Windows Form Designer generated code"
     ''' <summary>
     ''' Hides or moves fields to suit the licensed edition in lg_Edition. Any value with no Case
@@ -303,8 +304,8 @@ Partial Public Class frmEmployee
         Me.Cursor = Cursors.WaitCursor
         Try
             ' While the left button is held, the panel moves by the pointer's position inside it,
-            ' measured from the panel's own top-left corner.
-            If e.Button = Windows.Forms.MouseButtons.Left Then grpsearch.Location += e.Location - New Point
+            ' measured from where the left button went down.
+            If e.Button = Windows.Forms.MouseButtons.Left Then grpsearch.Location += e.Location - wpt_SearchDown
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -315,7 +316,7 @@ Partial Public Class frmEmployee
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim pt As Point = New Point
-            If e.Button = Windows.Forms.MouseButtons.Left Then pt = e.Location
+            If e.Button = Windows.Forms.MouseButtons.Left Then wpt_SearchDown = e.Location
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -527,7 +528,8 @@ Partial Public Class frmEmployee
             objLeave.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
-
+        Finally
+            objLeave.Dispose()
         End Try
     End Sub
 
@@ -548,6 +550,8 @@ Partial Public Class frmEmployee
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            objLeave.Dispose()
         End Try
     End Sub
 
