@@ -52,7 +52,7 @@ Partial Public Class frmExpense
 
             owl_ConBuidler.BaseQuery = ls_SQL
             owl_ConBuidler.Add("tmDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, ldt_Date, Nothing, True)
-            ls_SQL = owl_ConBuidler.GetQuery
+            ls_SQL = owl_ConBuidler.GetQuery & " AND empID = " & ObjectForm.gl_EmpID
 
             owl_Trans.UpdateStatement(ls_SQL)
 
