@@ -115,7 +115,7 @@ Public Class frmExpenseRejectReason
             If Trim(txtRejectReason.Text) <> "" Then
                 'Validations Are Done
                 IMaster_wp_Edit()
-                Me.Close()
+                If odt_SubExp.Rows.Find(wl_StaID) IsNot Nothing Then Me.Close()
             Else
                 epRjRsn.SetError(txtRejectReason, "Please enter reject reason")
             End If
