@@ -96,7 +96,7 @@ Partial Public Class frmExpense
                          " VALUES(" & wl_ExpID & ",'" & ls_FtpFileName.Replace("'", "''") & "'," & _
                          "'" & CStr(wdt_Dr_ftp("fexNotes") & "").Replace("'", "''") & "'," & CLng(wdt_Dr_ftp("fexFilesize")) & ")"
                     owl_Trans.InsertStatement(ls_SQL)
-                    ls_FtpFileName = CType(wdt_Dr_ftp("fexFileName"), String)
+                    ls_FtpFileName = CType(wdt_Dr_ftp("fexFilePath"), String)
                     wp_Upload_File_On_FTP(ls_FtpFileName)
                 End If
             Next

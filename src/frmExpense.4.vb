@@ -78,7 +78,7 @@ Partial Public Class frmExpense
                 If IsDBNull(ldr_Row("fexID")) AndAlso ldr_Row("IsDeleted") = False Then
                     owl_Trans.InsertStatement("INSERT INTO FtpExpense(expID,fexFileName,fexNotes,fexFilesize) VALUES(@p0,@p1,@p2,@p3)",
                                               wl_ExpID, Path.GetFileName(ldr_Row("fexFileName")), ldr_Row("fexNotes"), ldr_Row("fexFilesize"))
-                    wp_Upload_File_On_FTP(ldr_Row("fexFileName"))
+                    wp_Upload_File_On_FTP(ldr_Row("fexFilePath"))
                 ElseIf Not IsDBNull(ldr_Row("fexID")) AndAlso ldr_Row("IsDeleted") = True Then
                     owl_Trans.DeleteStatement("DELETE FROM FtpExpense WHERE fexID = @p0", ldr_Row("fexID"))
                     wp_FtpRequest(wf_FtpFolder() & "/" & ldr_Row("fexFileName"), WebRequestMethods.Ftp.DeleteFile)

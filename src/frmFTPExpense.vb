@@ -55,7 +55,7 @@ Public Class frmFTPExpense
         loRow = odt_ExpFTP.NewRow()
         Try
             ls_TextFilePath = txtFileName.Text
-            ls_TextFileName = ls_TextFilePath
+            ls_TextFileName = Path.GetFileName(ls_TextFilePath)
             ' This call must come before fexFilesize is set, because it fills wd_Size. If the file
             ' has gone, FileInfo.Length throws, the catch below shows the message, no row is added
             ' and the dialog stays open.
