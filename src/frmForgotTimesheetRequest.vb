@@ -14,6 +14,7 @@ Public Class frmForgotTimesheetRequest
     Private wb_Add As Boolean
     Private wb_Modify As Boolean
     Private wb_Delete As Boolean
+    Private wb_SaveFailed As Boolean
     Private dragStartPoint As Point = New Point(0, 0)
 #End Region
 
@@ -81,6 +82,7 @@ Public Class frmForgotTimesheetRequest
             wf_Isvalid = False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wf_Isvalid = False
         End Try
     End Function
 
@@ -104,6 +106,7 @@ Public Class frmForgotTimesheetRequest
             clsDataStore.Access.InsertStatement(ls_Query)
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
+            wb_SaveFailed = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -148,6 +151,7 @@ Public Class frmForgotTimesheetRequest
             clsDataStore.Access.UpdateStatement(ls_Query)
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
+            wb_SaveFailed = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -244,12 +248,16 @@ Public Class frmForgotTimesheetRequest
         Try
             If wf_Isvalid() Then
                 ' wl_FtrID 0 means no row is loaded, so the request is inserted. wp_Add and
-                ' wp_Edit catch their own errors, so the form is cleared and refilled even when
-                ' the write failed.
+                ' wp_Edit catch their own errors, so the form is kept as typed when the write
+                ' failed.
+                wb_SaveFailed = False
                 If wl_FtrID = 0 Then
                     wp_Add()
                 Else
                     wp_Edit()
+                End If
+                If wb_SaveFailed Then
+                    Exit Sub
                 End If
                 wp_Clear()
                 wp_Fill()
