@@ -7,6 +7,8 @@ Partial Public Class frmHoliday
     Private odt_Holiday As DataTable
     Private odt_Employee As DataTable
     Private wl_HlID As Long
+    Private wb_Saved As Boolean
+    Private wpt_SearchClick As Point
     Private OAccessTrans As New clsDataStore.Access.Transaction
 #End Region
 
@@ -77,7 +79,7 @@ Partial Public Class frmHoliday
             Dim ls_Sql As String = "INSERT INTO Holiday(hlName,hlDescription,hlIsActive) " & _
                                    "VALUES('" & ls_hlName & "','" & ls_hlDescription & "','" & chkIsActive.CheckState & "')"
             ' The returned value is used below as the hlID of every HolidayList row and employee.
-            ' It also stays in wl_HlID until the form is cleared.
+            ' It also stays in wl_HlID until the form is cleared, or until the save fails.
             wl_HlID = OAccessTrans.InsertStatement(ls_Sql)
 
             Dim ls_hllDate As String
@@ -123,10 +125,12 @@ Partial Public Class frmHoliday
                 End If
             Next dr
             OAccessTrans.CommitTransaction()
+            wb_Saved = True
             MsgBox("Record Saved !", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
 
         Catch ex As Exception
             OAccessTrans.RollbackTransaction()
+            wl_HlID = 0
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -326,6 +330,7 @@ Partial Public Class frmHoliday
                 End If
             Next dr
             OAccessTrans.CommitTransaction()
+            wb_Saved = True
             MsgBox("Record Saved !", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
 
         Catch ex As Exception
@@ -473,6 +478,7 @@ Partial Public Class frmHoliday
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If wf_Isvalid() Then
+                wb_Saved = False
                 ' wl_HlID 0 means no stored calendar is loaded, so the save is an insert.
                 ' Otherwise the loaded calendar is updated.
                 If wl_HlID = 0 Then
@@ -492,9 +498,11 @@ Partial Public Class frmHoliday
                     wp_Edit()
                 End If
                 ' wp_Add and wp_Edit catch and report their own errors. This refresh and clear
-                ' therefore also run after a rolled-back save, and the entered data is cleared.
-                wp_Fill()
-                wp_Clear()
+                ' run only after a committed save, so a rolled-back save keeps the entered data.
+                If wb_Saved Then
+                    wp_Fill()
+                    wp_Clear()
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -536,6 +544,7 @@ Partial Public Class frmHoliday
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
+            objfrmHolidayList.Dispose()
             objfrmHolidayList = Nothing
         End Try
     End Sub
@@ -557,6 +566,8 @@ Partial Public Class frmHoliday
             ofrmHoliday.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            ofrmHoliday.Dispose()
         End Try
     End Sub
 #End Region
@@ -678,6 +689,7 @@ Partial Public Class frmHoliday
             Dim ofrmWeeklyOff As New frmWeeklyOff
             ofrmWeeklyOff.Holiday = odt_Holiday
             ofrmWeeklyOff.ShowDialog()
+            ofrmWeeklyOff.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -963,10 +975,9 @@ Partial Public Class frmHoliday
 #Region " Move the Search Panel with the Mouse "
     Private Sub grpsearch_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grpsearch.MouseDown
         Me.Cursor = Cursors.WaitCursor
-        Dim ClickPoint As New Point
         Try
             If (e.Button = Windows.Forms.MouseButtons.Left) Then
-                ClickPoint = e.Location
+                wpt_SearchClick = e.Location
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -978,10 +989,9 @@ Partial Public Class frmHoliday
         Me.Cursor = Cursors.WaitCursor
         Try
             If (e.Button = Windows.Forms.MouseButtons.Left) Then
-                ' Subtracting the empty Point turns e.Location into a Size that can be added to
-                ' Location. Each move shifts the box by the pointer's position inside it. A
-                ' pointer at (30, 8) moves the box 30 right and 8 down.
-                grpsearch.Location = grpsearch.Location + (e.Location - New Point())
+                ' Each move shifts the box by the pointer's offset from the point first clicked,
+                ' so that point stays under the pointer.
+                grpsearch.Location = New Point(grpsearch.Left + e.X - wpt_SearchClick.X, grpsearch.Top + e.Y - wpt_SearchClick.Y)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
