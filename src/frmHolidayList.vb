@@ -60,8 +60,8 @@ Public Class frmHolidayList
             For Each dr_HolidayList In odt_HolidayList.Rows
                 ' Only new entries are checked for a duplicate date, and the flag used is IsEdit,
                 ' not StaticID, so a caller editing an entry must set both. The first match exits,
-                ' so that date error stays set.
-                If dr_HolidayList("hllDate") = Me.dtpHolidayDate.Value.Date And wb_IsEdit = False Then
+                ' so that date error stays set. A row without a date matches no date.
+                If Not IsDBNull(dr_HolidayList("hllDate")) AndAlso dr_HolidayList("hllDate") = Me.dtpHolidayDate.Value.Date And wb_IsEdit = False Then
                     wf_Isvalid = False
                     epHolidayList.SetError(Me.dtpHolidayDate, "Holiday already added of this date")
                     Exit For
@@ -76,6 +76,7 @@ Public Class frmHolidayList
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wf_Isvalid = False
         End Try
     End Function
 
