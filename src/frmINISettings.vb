@@ -225,7 +225,7 @@ Public Class frmINISettings
 
     Private Sub btnverify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnverify.Click
         Try
-            Call wp_verify()
+            tsbSave.Enabled = wp_verify()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, " btnverify_Click()")
         End Try
