@@ -6,6 +6,8 @@ Public Class frmLeave
     Dim wb_Modify As Boolean
     Dim wb_Delete As Boolean
     Dim wl_LeaveID As Long
+    Dim wb_Saved As Boolean
+    Dim pStartPos As New Point
 #End Region
 
     Private Function wf_Isvalid() As Boolean Implements ITransaction.wf_Isvalid
@@ -57,8 +59,9 @@ Public Class frmLeave
             Else
                 ld_noOfDays = CDbl(txtNoOfDays.Text)
             End If
-            ls_Sql = "INSERT INTO Leave(lvName,lvNotes,lvNeedsApproval,lvNoOfDays,lvIncludeHoliday,lvIsActive) VALUES('" & ls_Name & "','" & ls_Notes & "','" & chkNeedApproval.CheckState & "'," & ld_noOfDays & ",'" & chkIncludeHoliday.CheckState & "','" & chkIsActive.CheckState & "') "
+            ls_Sql = "INSERT INTO Leave(lvName,lvNotes,lvNeedsApproval,lvNoOfDays,lvIncludeHoliday,lvIsActive) VALUES('" & ls_Name & "','" & ls_Notes & "','" & chkNeedApproval.CheckState & "'," & ld_noOfDays.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & chkIncludeHoliday.CheckState & "','" & chkIsActive.CheckState & "') "
             clsDataStore.Access.InsertStatement(ls_Sql)
+            wb_Saved = True
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -140,9 +143,10 @@ Public Class frmLeave
             Else
                 ld_noOfDays = CDbl(txtNoOfDays.Text)
             End If
-            ls_Sql = "UPDATE Leave SET lvName = '" & ls_Name & "', lvNotes= '" & ls_Notes & "',lvNeedsApproval = '" & chkNeedApproval.CheckState & "', lvNoOfDays = " & ld_noOfDays & ", lvIncludeHoliday ='" & chkIncludeHoliday.CheckState & "', lvIsActive = '" & chkIsActive.CheckState & "' WHERE lvID = " & wl_LeaveID
+            ls_Sql = "UPDATE Leave SET lvName = '" & ls_Name & "', lvNotes= '" & ls_Notes & "',lvNeedsApproval = '" & chkNeedApproval.CheckState & "', lvNoOfDays = " & ld_noOfDays.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", lvIncludeHoliday ='" & chkIncludeHoliday.CheckState & "', lvIsActive = '" & chkIsActive.CheckState & "' WHERE lvID = " & wl_LeaveID
 
             clsDataStore.Access.UpdateStatement(ls_Sql)
+            wb_Saved = True
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -253,13 +257,16 @@ Public Class frmLeave
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If wf_Isvalid() Then
+                wb_Saved = False
                 If wl_LeaveID = 0 Then
                     wp_Add()
                 Else
                     wp_Edit()
                 End If
-                wp_Clear()
-                wp_Fill()
+                If wb_Saved Then
+                    wp_Clear()
+                    wp_Fill()
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -433,7 +440,6 @@ Public Class frmLeave
 
     Private Sub grpsearch_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grpsearch.MouseDown
         Me.Cursor = Cursors.WaitCursor
-        Dim pStartPos As New Point
 
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -449,7 +455,7 @@ Public Class frmLeave
         Me.Cursor = Cursors.WaitCursor
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                grpsearch.Location += e.Location - New Point()
+                grpsearch.Location += e.Location - pStartPos
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
