@@ -8,6 +8,7 @@ Public Class frmLeaveRejectReason
     Private wl_StaID As Long
     Private odt_SubLeave As DataTable
     Private wl_RLID As Long
+    Private wb_Saved As Boolean
 
     Property RLID() As Long
         Get
@@ -54,6 +55,7 @@ Public Class frmLeaveRejectReason
     End Sub
 
     Private Sub wp_Edit() Implements IMaster.wp_Edit
+        wb_Saved = False
         Try
             Dim odr_Row As DataRow
             Dim li_Index As Long
@@ -70,6 +72,7 @@ Public Class frmLeaveRejectReason
                 li_Index = odt_SubLeave.Rows.IndexOf(odr_Row)
                 odt_SubLeave.Rows(CInt(li_Index)).Item("rlStatusReason") = Trim(txtRejectReason.Text)
             End If
+            wb_Saved = True
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -131,7 +134,7 @@ Public Class frmLeaveRejectReason
             ' Trimming makes a reason of only spaces count as empty.
             If Trim(txtRejectReason.Text) <> "" Then
                 wp_Edit()
-                Me.Close()
+                If wb_Saved Then Me.Close()
             Else
                 epRjRsn.SetError(txtRejectReason, "Please enter the reject reason")
             End If
