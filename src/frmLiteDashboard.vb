@@ -136,6 +136,7 @@ Public Class frmLiteDashboard
             If dtResults.Rows.Count > 0 Then
                 ucMnthPieChartTask.DataSource = dtResults
             Else
+                ucMnthPieChartTask.DataSource = Nothing
                 ucMnthPieChartTask.EmptyChartText = "chart data  unavailable"
             End If
             dtResults = Nothing
@@ -167,6 +168,7 @@ Public Class frmLiteDashboard
             If dtResults.Rows.Count > 0 Then
                 ucMnthPieChartProject.DataSource = dtResults
             Else
+                ucMnthPieChartProject.DataSource = Nothing
                 ucMnthPieChartProject.EmptyChartText = "chart data  unavailable"
             End If
             dtResults = Nothing
