@@ -150,13 +150,14 @@ Public Class frmMISEnlarge
             ' Cancelling the dialog saves nothing. Any save error is shown, and the file is then
             ' not opened.
             If sfd_MIS.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                Dim MyBMP As Bitmap = CType(ucMIS.Image.Clone, Bitmap)
-                ' Work on a copy so that making white transparent does not change the image the
-                ' chart itself shows.
-                MyBMP.MakeTransparent(Color.White)
-                ' MakeTransparent clears every pure white pixel, including white inside the plot,
-                ' not only the background.
-                MyBMP.Save(sfd_MIS.FileName, Imaging.ImageFormat.Png)
+                Using MyBMP As Bitmap = CType(ucMIS.Image.Clone, Bitmap)
+                    ' Work on a copy so that making white transparent does not change the image the
+                    ' chart itself shows.
+                    MyBMP.MakeTransparent(Color.White)
+                    ' MakeTransparent clears every pure white pixel, including white inside the plot,
+                    ' not only the background.
+                    MyBMP.Save(sfd_MIS.FileName, Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information, "TimeTracker")
                 wp_openimage(sfd_MIS.FileName)
             End If
