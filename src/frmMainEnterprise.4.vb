@@ -128,7 +128,8 @@ Partial Public Class frmMainEnterprise
             lo_ProcessInfo.UseShellExecute = True
             lo_ProcessInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Maximized
             lo_Process.StartInfo = lo_ProcessInfo
-            System.Diagnostics.Process.Start(lo_ProcessInfo)
+            Using lo_Started As System.Diagnostics.Process = System.Diagnostics.Process.Start(lo_ProcessInfo)
+            End Using
             lo_Process.Dispose()
             lo_ProcessInfo = Nothing
         Catch ex As Exception
@@ -193,7 +194,7 @@ Partial Public Class frmMainEnterprise
                     " LEFT JOIN Employee ON ForgotTimesheetRequest.empID = Employee.empID) LEFT JOIN Employee AS E ON e.empID = Employee.empReportingMngr_empID " & _
                     " WHERE Employee.empReportingMngr_empID = " & gl_EmpID & " AND ftrStatus_syscID = " & 4 & " " & _
                     "UNION ALL  " & _
-                    "SELECT Employee.empName AS [From],e.empName AS [To],'Forgot Tiimesheet' AS [Approval For],ftrTimesheetDate AS [From Date], ftrTimesheetDate AS [To Date]" & _
+                    "SELECT Employee.empName AS [From],e.empName AS [To],'Forgot Timesheet' AS [Approval For],ftrTimesheetDate AS [From Date], ftrTimesheetDate AS [To Date]" & _
                     ",sysChild.syscName AS [Status] " & _
                     "FROM ((ForgotTimesheetRequest LEFT JOIN sysChild ON ForgotTimesheetRequest.ftrStatus_syscID = Syschild.syscID) " & _
                     "LEFT JOIN Employee ON ForgotTimesheetRequest.empID = Employee.empID) LEFT JOIN Employee AS E on e.empID = Employee.empReportingMngr_empID " & _
