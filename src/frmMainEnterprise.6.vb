@@ -115,6 +115,7 @@ Partial Public Class frmMainEnterprise
                             Call wp_BackUp(BackupPath)
 
                         End If
+                        Return True
                     Else
                         MsgBox("Please set the Backup Path.", MsgBoxStyle.Exclamation, "Invalid Folder Selection")
                         Return False
@@ -158,9 +159,10 @@ Partial Public Class frmMainEnterprise
             ' bracketed identifier, and doubling quotes keeps the path and name inside their
             ' string literals. NOINIT adds to an existing file instead of overwriting it, and
             ' STATS = 10 reports progress every ten percent.
-            SQl = "Backup Database[" & Replace(Name, "]", "]]") & "] TO DISK = N'" & Replace(BackupPath, "'", "''") & "\" & Replace(Name, "'", "''") & "_" + Format(Now, "yyyyMMMdd_hhmmss") & ".bak' WITH NOFORMAT, NOINIT, NAME = N'" & Replace(Name, "'", "''") & "-Full Database Backup', SKIP, NOREWIND, NOUNLOAD, STATS = 10"
+            Dim lc_Stamp As String = Format(Now, "yyyyMMMdd_hhmmss")
+            SQl = "Backup Database[" & Replace(Name, "]", "]]") & "] TO DISK = N'" & Replace(BackupPath, "'", "''") & "\" & Replace(Name, "'", "''") & "_" + lc_Stamp & ".bak' WITH NOFORMAT, NOINIT, NAME = N'" & Replace(Name, "'", "''") & "-Full Database Backup', SKIP, NOREWIND, NOUNLOAD, STATS = 10"
             clsDataStore.Access.UpdateStatement(SQl)
-            MsgBox("Backup done Successfully ! " & vbCrLf & "File Name: " & BackupPath & "\" & Name & "_" + Format(Now, "yyyyMMMdd_hhmmss") & ".bak", vbInformation, "Backup Successful")
+            MsgBox("Backup done Successfully ! " & vbCrLf & "File Name: " & BackupPath & "\" & Name & "_" + lc_Stamp & ".bak", vbInformation, "Backup Successful")
         Catch ex As Exception
             ' Err.Number reflects the caught exception. Code 5 is reported as a backup attempted
             ' away from the server, and any other code is shown as a bare number.
