@@ -378,10 +378,10 @@ Partial Public Class frmMainEnterprise
                         ElseIf DVID = 2 Then
                             MsgBox("Data version 2 is already updated.", MsgBoxStyle.Exclamation, "TimeTracker")
                         End If
-                        Me.Cursor = Cursors.Arrow
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
                     End Try
+                    Me.Cursor = Cursors.Arrow
 
                 Case "mnuHelpGettingstarted"
                     Dim ls_FileName As String = String.Empty
