@@ -69,8 +69,12 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert LinkTimesheet off")
             End If
         Catch ex As Exception
-            ' Any error ends the loop, so rows after the failing one are not copied and the off
-            ' statement is skipped. Only the message text is shown.
+            ' Any error ends the loop, so rows after the failing one are not copied. The off
+            ' statement is still sent here. Only the message text is shown.
+            Try
+                ow_SQL.UpdateStatement("set identity_insert LinkTimesheet off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -177,7 +181,7 @@ Partial Public Class frmMigrateAccess2SQL
                     ' is inserted unquoted as a number.
                     ml_ortHours = CDbl(dt_DT.Rows(i)("ortHours"))
 
-                    ms_str = "INSERT INTO OTReasonTimesheet(ortID,tmID,ortReason_usrcID,ortDescription, ortHours) VALUES(" & ml_ID & "," & ml_tmID & "," & ml_ortReason & ",'" & ms_ortDescription & "', " & ml_ortHours & ")"
+                    ms_str = "INSERT INTO OTReasonTimesheet(ortID,tmID,ortReason_usrcID,ortDescription, ortHours) VALUES(" & ml_ID & "," & ml_tmID & "," & ml_ortReason & ",'" & ms_ortDescription & "', " & ml_ortHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                     ow_SQL.UpdateStatement(ms_str)
 
                 Next
