@@ -117,7 +117,7 @@ Public Class frmMonthView
             liCount = InStr(1, lblMonth.Text, "-")
 
             lblMonth.Text = lblMonth.Text.Substring(liCount + 1) & " - " & lstr_year
-            lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & lstr_year
+            lblMonth.Text = MonthName(wd_Date.Month, True) & " " & lstr_year
             lblDate.Text = CStr(wd_Date)
 
         Catch ex As Exception
