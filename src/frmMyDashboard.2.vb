@@ -34,11 +34,12 @@ Partial Public Class frmMyDashboard
                 If dt.Rows(0).IsNull("Project") Then dt.Rows(0).Item("Project") = " - NONE - "
             End If
 
-            ' The chart gets a DataSource only when there are rows. Otherwise just the empty-chart
-            ' text is set.
+            ' The chart gets a DataSource only when there are rows. Otherwise the DataSource is
+            ' cleared and the empty-chart text is set.
             If dt.Rows.Count > 0 Then
                 ucTdyPieChartProject.DataSource = dt
             Else
+                ucTdyPieChartProject.DataSource = Nothing
                 ucTdyPieChartProject.EmptyChartText = "chart data  unavailable"
             End If
 
@@ -213,6 +214,7 @@ Partial Public Class frmMyDashboard
             If dt.Rows.Count > 0 Then
                 ucMnthPieChartProject.DataSource = dt
             Else
+                ucMnthPieChartProject.DataSource = Nothing
                 ucMnthPieChartProject.EmptyChartText = "chart data  unavailable"
             End If
 
@@ -243,7 +245,7 @@ Partial Public Class frmMyDashboard
             dt.Columns.Add("TimesheetMonth", GetType(String))
             dt.Columns.Add("TimesheetYear", GetType(String))
             dt.Columns.Add("TimesheetMonthYear", GetType(String))
-            dt.Columns.Add("Hours", GetType(Long))
+            dt.Columns.Add("Hours", GetType(Double))
 
             Dim dtFrom As Date = Today.AddMonths(-12)
             Dim mon As Integer = dtFrom.Month
@@ -309,7 +311,7 @@ Partial Public Class frmMyDashboard
             chtTimesheet.DataBind()
             ' There are always thirteen rows, so SUM has values to add. A total of 0 means no
             ' hours at all in the period.
-            Dim tothrs As Long = CLng(dt.Compute("SUM(Hours)", ""))
+            Dim tothrs As Double = CDbl(dt.Compute("SUM(Hours)", ""))
             ' Clearing the DataSource lets the chart show its empty state instead of thirteen zero
             ' bars.
             If tothrs = 0 Then Me.chtTimesheet.DataSource = Nothing
