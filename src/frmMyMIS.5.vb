@@ -35,6 +35,7 @@ Partial Public Class frmMyMIS
                 ' The dialog is modal, so the wait cursor stays on this form until the dialog
                 ' closes.
                 lfrmMISEnlarge.ShowDialog()
+                lfrmMISEnlarge.Dispose()
 
             End If
         Catch ex As Exception
