@@ -268,12 +268,16 @@ Partial Public Class frmMyMIS
                 ' The image is cloned so that MakeTransparent changes only the exported copy, not
                 ' the image the chart is showing.
                 bmp = CType(Me.ucMyMIS.Image.Clone, Bitmap)
-                ' Every pure white pixel becomes transparent. This includes white inside the plot,
-                ' such as white series, text or fills, not just the background.
-                bmp.MakeTransparent(Color.White)
-                ' Save replaces any existing file at that path. If it fails, control goes to the
-                ' Catch, so the success message and opening are skipped.
-                bmp.Save(Me.sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                Try
+                    ' Every pure white pixel becomes transparent. This includes white inside the plot,
+                    ' such as white series, text or fills, not just the background.
+                    bmp.MakeTransparent(Color.White)
+                    ' Save replaces any existing file at that path. If it fails, control goes to the
+                    ' Catch, so the success message and opening are skipped.
+                    bmp.Save(Me.sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                Finally
+                    bmp.Dispose()
+                End Try
                 Dim message As String
                 message = "MIS Save Sucessfully! FileName : - " & Me.sfd_MIS.FileName
                 MsgBox(message, MsgBoxStyle.Information, "TimeTracker")
