@@ -438,9 +438,7 @@ Partial Public Class frmMyReport
                     & " LEFT JOIN [Work] ON Expense.WMID = Work.WMID)" _
                     & " LEFT JOIN Task ON Expense.tsID = Task.tsID)" _
                     & " LEFT JOIN Subtask ON Expense.stsID = Subtask.stsID" _
-                    & " GROUP BY expDate,empName,PMName,WMName,tsName,stsName,expDescription," _
-                    & " usrcName, exdAmount, exdDescription, Employee.empID" _
-                    & " HAVING employee.empID = " & ObjectForm.gl_EmpID _
+                    & " WHERE employee.empID = " & ObjectForm.gl_EmpID _
                     & " ) A, Employee " _
                     & " WHERE employee.empID = " & ObjectForm.gl_EmpID
 
