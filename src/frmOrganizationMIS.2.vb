@@ -138,6 +138,7 @@ Partial Public Class frmOrganizationMIS
                     frmDia.Tags = wl_DataLoadType
                     ' Modal, so this form stays blocked until the enlarged view is closed.
                     frmDia.ShowDialog()
+                    frmDia.Dispose()
 
             End Select
 
@@ -328,11 +329,12 @@ Partial Public Class frmOrganizationMIS
             ' Cancelling the dialog writes nothing and opens nothing.
             If sfd_MIS.ShowDialog(Me) = DialogResult.OK Then
                 'this is must
-                Dim odn_Bitmap As Bitmap = ucOrgMIS.Image.Clone()
-                'make transparent
-                odn_Bitmap.MakeTransparent(Color.White)
-                'save as png
-                odn_Bitmap.Save(sfd_MIS.FileName, ImageFormat.Png)
+                Using odn_Bitmap As Bitmap = ucOrgMIS.Image.Clone()
+                    'make transparent
+                    odn_Bitmap.MakeTransparent(Color.White)
+                    'save as png
+                    odn_Bitmap.Save(sfd_MIS.FileName, ImageFormat.Png)
+                End Using
 
                 ' Only reached when Save succeeds; any failure goes to the catch and the viewer is
                 ' not opened.
@@ -357,7 +359,8 @@ Partial Public Class frmOrganizationMIS
             wl_StartInfo.UseShellExecute = True
             wl_StartInfo.WindowStyle = ProcessWindowStyle.Maximized
             wl_Process.StartInfo = wl_StartInfo
-            Process.Start(wl_StartInfo)
+            Using wl_Started As Process = Process.Start(wl_StartInfo)
+            End Using
             wl_Process.Dispose()
             wl_StartInfo = Nothing
             GC.Collect()
