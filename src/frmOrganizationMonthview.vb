@@ -69,6 +69,7 @@ Public Class frmOrganizationMonthview
             ' has to run before the tables are cleared, because it finds the days through the
             ' previous rows' dates.
             For Each DR As DataRow In odt_alltable.Rows
+                UltraCalendarLook2.DaysOfYearLook.Item(CDate(DR("TmDate"))).Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.Default
                 If UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.Green Then
 
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
