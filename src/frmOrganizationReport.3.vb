@@ -83,6 +83,7 @@ Partial Public Class frmOrganizationReport
             Me.Cursor = Cursors.Arrow
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -111,7 +112,7 @@ Partial Public Class frmOrganizationReport
             'Assign the ProcessStartInfo to PSI
             P.StartInfo = PSI
             'Start the Document using Start Method by Passing PSI Parameters
-            Process.Start(PSI)
+            P.Start()
             'Dispose the Process
             P.Dispose()
             'Clear the Instance
