@@ -51,7 +51,7 @@ Partial Public Class frmOrganizationReport
                     lo_CBuld.BaseQuery = ws_Query
                     ' A value of 0 means "all", so no employee condition is added.
                     If Me.cboEmployee.SelectedValue <> 0 Then
-                        lo_CBuld.Add("Timesheet.empID", ClsConditionBuilder.ComparisionOperator.Equals,
+                        lo_CBuld.Add("A.empID", ClsConditionBuilder.ComparisionOperator.Equals,
                                      ClsConditionBuilder.DataType.NumericType, Me.cboEmployee.SelectedValue, Nothing, True)
                     End If
                     ' The three date checks are mutually exclusive. With neither box checked, no
