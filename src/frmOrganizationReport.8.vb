@@ -226,8 +226,8 @@ Partial Public Class frmOrganizationReport
                 ' These reports get no date wording in the filter label.
                 Case 7, 8, 22, 41, 51, 52, 53, 54, 55, 56, 57, 58, 61, 62, 9000, 9001
                     lblFilteredBy.Text = ""
-                ' Report types in neither list, such as 1, 2, 10 and 11, leave the label text
-                ' unchanged before the " + " step.
+                ' Report types in neither list, such as 1, 2, 10 and 11, clear the label text
+                ' before the " + " step.
                 Case Else
                     Select Case strReportType
 
@@ -255,6 +255,8 @@ Partial Public Class frmOrganizationReport
                             Else
                                 lblFilteredBy.Text = "All Expenses"
                             End If
+                        Case Else
+                            lblFilteredBy.Text = ""
 
                     End Select
 
