@@ -36,10 +36,11 @@ Partial Public Class frmOrganizationTimesheet
                 ' File.Copy does not create missing folders, so the temp folder is created first.
                 If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
 
-                ' An existing temp file with this name is opened as is, and the store copy is not
-                ' read again. Attachment and FTP views share this temp folder.
+                ' An existing temp file with this name is replaced by a fresh copy from the store
+                ' before it is opened. Attachment and FTP views share this temp folder.
                 If System.IO.File.Exists(ls_TempPath) Then
 
+                    System.IO.File.Copy(ls_FilePath, ls_TempPath, True)
                     Process.Start(ls_TempPath)
 
                 Else
@@ -166,6 +167,8 @@ Partial Public Class frmOrganizationTimesheet
         Dim ftpStream As Stream = Nothing
         Dim outputStream As FileStream = Nothing
         Dim readStream As StreamReader = Nothing
+        Dim ls_PartTempPath As String = Nothing
+        Dim lb_Complete As Boolean = False
 
         Try
             Dim ls_FTPUrlName, ls_FTPUserID, ls_FTPPassWord As String
@@ -195,6 +198,7 @@ Partial Public Class frmOrganizationTimesheet
 
                     ftpStream = response.GetResponseStream()
                     outputStream = File.Create(ls_TempPath)
+                    ls_PartTempPath = ls_TempPath
 
                     ' VB array bounds are inclusive, so this buffer holds 1025 bytes.
                     Dim buffer(1024) As Byte
@@ -209,6 +213,7 @@ Partial Public Class frmOrganizationTimesheet
                     ' whole file without a sharing lock.
                     outputStream.Flush()
                     outputStream.Close()
+                    lb_Complete = True
 
                     Process.Start(ls_TempPath)
                 End If
@@ -236,6 +241,9 @@ Partial Public Class frmOrganizationTimesheet
             End If
             If Not outputStream Is Nothing Then
                 outputStream.Close()
+            End If
+            If Not lb_Complete AndAlso Not ls_PartTempPath Is Nothing Then
+                File.Delete(ls_PartTempPath)
             End If
         End Try
     End Sub
