@@ -113,7 +113,7 @@ Partial Public Class frmOrganizationTimesheet
             End If
 
             For Each dr In odt_DayTable.Rows
-                Dim app As New Infragistics.Win.UltraWinSchedule.Appointment(dr("FromTime"), dr("ToTime"))
+                Dim app As New Infragistics.Win.UltraWinSchedule.Appointment(umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(dr("FromTime")).TimeOfDay), umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(dr("ToTime")).TimeOfDay))
 
                 If IsDBNull(dr("ProjectName")) Then
                     app.Subject = dr("TaskName") & vbCrLf & dr("SubTaskName") & vbCrLf & dr("WorkName")
