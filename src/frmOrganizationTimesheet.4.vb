@@ -93,9 +93,10 @@ Partial Public Class frmOrganizationTimesheet
                 ltn_Depth2.Text = ldr_Temp("empName")
                 ltn_Depth2.Tag = ldr_Temp("empID")
             Next
-            tvOrgTimesheet.EndUpdate()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            tvOrgTimesheet.EndUpdate()
         End Try
 
     End Sub
