@@ -440,6 +440,8 @@ Partial Public Class frmOrganizationTimesheet
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            ofrmTimeDetails.Dispose()
         End Try
 
     End Sub
