@@ -234,13 +234,14 @@ Partial Public Class frmPMMIS
             ' Tag 0 is the root node, which has no report to enlarge. If no node is selected, this
             ' throws and the error is shown below.
             If tag <> 0 Then
-                Dim frm As New frmMISEnlarge
-                frm.LoadType = "My"
-                frm.DataTable = odt_Table
-                ' The enlarged form gets the same tag value the tree uses, so it can tell which
-                ' report it is showing.
-                frm.Tags = tag
-                frm.ShowDialog()
+                Using frm As New frmMISEnlarge
+                    frm.LoadType = "My"
+                    frm.DataTable = odt_Table
+                    ' The enlarged form gets the same tag value the tree uses, so it can tell which
+                    ' report it is showing.
+                    frm.Tags = tag
+                    frm.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
