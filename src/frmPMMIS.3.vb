@@ -117,7 +117,7 @@ Partial Public Class frmPMMIS
                    " LEFT JOIN EmployeeProject ON Employee.empID = EmployeeProject.empID) " & _
                    " LEFT JOIN Project ON EmployeeProject.PMID = Project.PMID" & _
                    " WHERE Project.empID = " & ObjectForm.gl_EmpID & _
-                   " UNION  SELECT '0','<<All>>' FROM Employee UNION ALL " & _
+                   " UNION  SELECT '0','<<All>>' FROM Employee UNION " & _
                    " SELECT Employee.empID,empName FROM Employee WHERE empID = " & ObjectForm.gl_EmpID & _
                    " ORDER BY empName"
             Me.cboEmployee.DataSource = clsDataStore.Access.FillStatement(sSQL)
