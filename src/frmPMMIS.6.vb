@@ -216,14 +216,15 @@ Partial Class frmPMMIS
             ' With no node selected this throws. The Catch reports it and no enlarged chart opens.
             tags = tvPMMIS.SelectedNode.Tag
             If tags = 0 Then Exit Try
-            Dim frmChart As New frmMISEnlarge
-            frmChart.LoadType = "My"
-            ' The enlarged chart may export only when export is enabled on this screen.
-            frmChart.pCanExportToPng = Me.tsbExportToPng.Enabled
-            frmChart.pTitle = Me.lblGrdName.Text
-            frmChart.DataTable = odt_Table
-            frmChart.Tags = tags
-            frmChart.ShowDialog()
+            Using frmChart As New frmMISEnlarge
+                frmChart.LoadType = "My"
+                ' The enlarged chart may export only when export is enabled on this screen.
+                frmChart.pCanExportToPng = Me.tsbExportToPng.Enabled
+                frmChart.pTitle = Me.lblGrdName.Text
+                frmChart.DataTable = odt_Table
+                frmChart.Tags = tags
+                frmChart.ShowDialog()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -250,14 +251,15 @@ Partial Class frmPMMIS
                 ' Works on a clone so that MakeTransparent below does not alter the image the
                 ' chart is showing. The cast only works when the chart image is a Bitmap.
                 var = Me.ucPMMIS.Image.Clone
-                Dim bmp As Bitmap = CType(var, Bitmap)
-                ' Every pure white pixel becomes transparent, including any white inside the plot,
-                ' not only the background.
-                bmp.MakeTransparent(Color.White)
+                Using bmp As Bitmap = CType(var, Bitmap)
+                    ' Every pure white pixel becomes transparent, including any white inside the plot,
+                    ' not only the background.
+                    bmp.MakeTransparent(Color.White)
 
-                ' PNG keeps the alpha channel, so the transparency survives. The data is always
-                ' written as PNG, whatever extension the typed name has.
-                bmp.Save(Me.sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                    ' PNG keeps the alpha channel, so the transparency survives. The data is always
+                    ' written as PNG, whatever extension the typed name has.
+                    bmp.Save(Me.sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & Me.sfd_MIS.FileName, MsgBoxStyle.Information, "TimeTracker")
                 ' Runs only after a successful save, so the file exists when it is opened.
                 Call wp_openimage(Me.sfd_MIS.FileName)
