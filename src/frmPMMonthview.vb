@@ -188,6 +188,8 @@ Public Class frmPMMonthview
                 End If
                 If Me.UltraCalendarLook2.GetDayLook(drrow("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.BackColor = Color.White
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Tag = ""
                 End If
             Next
             For Each drrow As DataRow In odt_Holiday.Rows
@@ -315,9 +317,8 @@ Public Class frmPMMonthview
             ' AddMonths clamps to the last valid day, e.g. 31 Mar 2024 minus one month gives 29
             ' Feb 2024.
             dt = dt.AddMonths(ix)
-            ' This rebuilds the date as the first day of that month, e.g. "1/Feb/2024". The string
-            ' is turned back into a Date using the current culture's parsing rules.
-            dt = month & "/" & Format(dt, "MMM/yyyy")
+            ' This rebuilds the date as the first day of that month, e.g. 1 Feb 2024.
+            dt = New Date(dt.Year, dt.Month, month)
             ' The view is scrolled first, then the active day is set, so wp_GetMonth reads the new
             ' month.
             Me.UmvsMonthview.ScrollDayIntoView(dt, True)
@@ -332,6 +333,8 @@ Public Class frmPMMonthview
                 End If
                 If Me.UltraCalendarLook2.GetDayLook(drrow("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.BackColor = Color.White
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Tag = ""
                 End If
             Next
 
@@ -411,7 +414,7 @@ Public Class frmPMMonthview
             ' Example: 31 Jan 2024 plus one month is 29 Feb 2024. The next line then makes it 1
             ' Feb 2024.
             dt = dt.AddMonths(ix)
-            dt = month & "/" & Format(dt, "MMM/yyyy")
+            dt = New Date(dt.Year, dt.Month, month)
             Me.UmvsMonthview.ScrollDayIntoView(dt, True)
             Me.UmvsMonthview.CalendarInfo.ActiveDay = Me.UmvsMonthview.CalendarInfo.GetDay(dt, True)
             wp_GetMonth()
@@ -423,6 +426,8 @@ Public Class frmPMMonthview
                 End If
                 If Me.UltraCalendarLook2.GetDayLook(drrow("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Appearance.BackColor = Color.White
+                    Me.UltraCalendarLook2.GetDayLook(drrow("TmDate"), True).Tag = ""
                 End If
             Next
             'Next Button
@@ -618,7 +623,7 @@ Public Class frmPMMonthview
                 treeChildNod.Tag = "P" & lTemp
                 treeChildNod.NodeFont = New Font("Verdana", 10, FontStyle.Bold)
                 tdr_Emp = tdt_Employee.Select(" EmployeeID=" & ObjectForm.gl_EmpID)
-                For Each drChild In tdt_Employee.Rows
+                For Each drChild In tdr_Emp
                     treeEmpNod = treeChildNod.Nodes.Add(drChild("employeeID"))
                     treeEmpNod.Text = drChild("empName")
                     treeEmpNod.Tag = drChild("employeeID")
