@@ -146,6 +146,7 @@ Partial Public Class frmPMReport
             strFile = vbNullString
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -163,7 +164,7 @@ Partial Public Class frmPMReport
             start.UseShellExecute = True
             start.WindowStyle = ProcessWindowStyle.Maximized
             proc.StartInfo = start
-            System.Diagnostics.Process.Start(start)
+            proc.Start()
             proc.Dispose()
             start = Nothing
         Catch ex As Exception
