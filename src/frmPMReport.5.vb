@@ -225,7 +225,8 @@ Partial Public Class frmPMReport
                                 "tmNoOfHours AS [Total Hours Worked],tmOTHours AS " & _
                                 "[OT Hours], tmNotes AS [Notes] FROM Timesheet LEFT JOIN Employee " & _
                                 "AS Emp1 ON Timesheet.empID = Emp1.empID" & _
-                                " WHERE Timesheet.empID IN (" & strProject & ")"
+                                " WHERE Timesheet.empID IN (SELECT DISTINCT EmployeeProject.empID FROM EmployeeProject" & _
+                                " WHERE EmployeeProject.PMID IN (" & strProject & "))"
                     clsWhere.BaseQuery = ws_Query
                     If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
                         clsWhere.Add("tmDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value)
@@ -424,7 +425,8 @@ Partial Public Class frmPMReport
                                 " LEFT JOIN sysChild ON RequestLeave.rlStatus_syscID = sysChild.syscID)  " & _
                                 " LEFT JOIN Employee ON Timesheet.empID = Employee.empID " & _
                                 " WHERE Timesheet.lvID <> 0 " & _
-                                " AND TimesheetDetail.pmID IN (" & strProject & ")"
+                                " AND Timesheet.empID IN (SELECT DISTINCT EmployeeProject.empID FROM EmployeeProject" & _
+                                " WHERE EmployeeProject.PMID IN (" & strProject & "))"
                     clsWhere.BaseQuery = ws_Query
 
                     If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
@@ -450,7 +452,8 @@ Partial Public Class frmPMReport
                                " LEFT JOIN syschild ON RequestLeave.rlStatus_syscID = Syschild.syscID)" & _
                                " LEFT JOIN Employee ON Timesheet.empID = Employee.empID" & _
                                " WHERE Timesheet.rlID <> 0" & _
-                               " AND TimesheetDetail.pmID IN (" & strProject & ")"
+                               " AND Timesheet.empID IN (SELECT DISTINCT EmployeeProject.empID FROM EmployeeProject" & _
+                               " WHERE EmployeeProject.PMID IN (" & strProject & "))"
                     clsWhere.BaseQuery = strTempQuery
                     If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
                         clsWhere.Add("tmDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value)
@@ -607,7 +610,7 @@ Partial Public Class frmPMReport
                     If cboProject.SelectedValue <> 0 Then
                         clsWhere.Add("Expense.PMID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboProject.SelectedValue)
                         strPMCondition = clsWhere.GetQuery
-                        strTempQuery &= " AND " & strCon
+                        strTempQuery &= " AND " & strPMCondition
                     Else
                         strTempQuery &= " and Expense.PMID IN (" & strProject & ") "
 
@@ -685,12 +688,14 @@ Partial Public Class frmPMReport
                      " LEFT JOIN Task ON Expense.tsID = Task.tsID)" & _
                      " LEFT JOIN Subtask ON Expense.stsID = Subtask.stsID " & _
                      " WHERE Employee.empID = " & gl_EmpID
+                    clsWhere = Nothing
+                    clsWhere = New ClsConditionBuilder
                     Dim strCondition As String = ""
                     Dim strPMCondition As String
                     If cboProject.SelectedValue <> 0 Then
                         clsWhere.Add("Expense.PMID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboProject.SelectedValue)
                         strPMCondition = clsWhere.GetQuery
-                        strTempQuery &= " AND " & strCondition
+                        strTempQuery &= " AND " & strPMCondition
                     Else
                         strTempQuery &= " and Expense.PMID IN (" & strProject & ") "
                     End If
