@@ -19,11 +19,12 @@ Partial Public Class frmPMTimesheetDetails
         Dim ls_SQL As String
         Dim lR_Tmdate As DataRow
         Try
-            ' Turn last month's leave days (green) and holidays (orange) back to black and clear
+            ' Turn last month's leave days (green), rejected days (red) and holidays (orange) back to black and clear
             ' their tags. This must run before the two tables are cleared below, since their rows
             ' are the only list of which days to reset.
             For Each lR_Tmdate In odt_alltable.Rows
-                If UltraCalendarLook1.GetDayLook(lR_Tmdate("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(lR_Tmdate("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(lR_Tmdate("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(lR_Tmdate("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(lR_Tmdate("TmDate"), True).Tag = ""
                 End If
@@ -65,6 +66,8 @@ Partial Public Class frmPMTimesheetDetails
                      " AND Year(TmDate)=" & wl_Year & ")A ORDER By TmDate"
 
             clsDataStore.Access.FillStatement(ls_SQL, odt_alltable)
+
+            umvmMonth.CalendarLook.DaysOfYearLook.Reset()
 
             For Each lR_Tmdate In odt_alltable.Rows
 
