@@ -85,6 +85,7 @@ Partial Public Class frmPMTimesheetDetails
             tvPMTimesheet.EndUpdate()
 
         Catch lex_Ex As Exception
+            tvPMTimesheet.EndUpdate()
             ' Errors are shown and swallowed, so the tree can be left partly built.
             MsgBox(lex_Ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -156,6 +157,7 @@ Partial Public Class frmPMTimesheetDetails
             tvPMTimesheet.EndUpdate()
 
         Catch lex_Ex As Exception
+            tvPMTimesheet.EndUpdate()
             MsgBox(lex_Ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
 
