@@ -334,6 +334,8 @@ Partial Public Class frmPMTimesheetDetails
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            lo_TimeDetails.Dispose()
         End Try
     End Sub
     Private Sub udvDay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles udvDay.Click
@@ -416,10 +418,10 @@ Partial Public Class frmPMTimesheetDetails
                 If Not IO.Directory.Exists("C:\Temp\TimeTracker_DMS") Then
                     IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                 End If
-                ' A file of the same name already in C:\Temp\TimeTracker_DMS is opened as it is.
-                ' The copy only runs when no such file exists, so File.Copy never has to
-                ' overwrite.
+                ' A file of the same name already in C:\Temp\TimeTracker_DMS is replaced by a
+                ' fresh copy of the requested attachment before it is opened.
                 If IO.File.Exists("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value) Then
+                    System.IO.File.Copy(ls_File, "C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value, True)
                     ' Process.Start opens the local copy with whatever program the shell
                     ' associates with its extension.
                     Process.Start("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value)
