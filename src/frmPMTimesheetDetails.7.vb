@@ -131,6 +131,7 @@ Partial Public Class frmPMTimesheetDetails
         Dim ls_PASS As String
         Dim oResponseStream As Stream = Nothing
         Dim oSr As StreamReader = Nothing
+        Dim ls_PartialFile As String = Nothing
         Try
             ls_path = BasCommon.FTPURL
             ls_FTPUSerID = BasCommon.FTPUserID
@@ -146,7 +147,7 @@ Partial Public Class frmPMTimesheetDetails
                     IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                 End If
 
-                Dim ls_LocalFile As String = wf_LocalDmsPath(ls_ViewFileName)
+                Dim ls_LocalFile As String = wf_LocalDmsPath(wl_TmID & "\" & ls_ViewFileName)
 
                 ' An existing local copy is opened as it is, with no download.
                 If File.Exists(ls_LocalFile) Then
@@ -156,7 +157,9 @@ Partial Public Class frmPMTimesheetDetails
                     oFTPRequesr.Credentials = New NetworkCredential(ls_FTPUSerID, ls_PASS)
                     Dim oFTPResponse As FtpWebResponse = DirectCast(oFTPRequesr.GetResponse(), FtpWebResponse)
                     oResponseStream = oFTPResponse.GetResponseStream()
+                    IO.Directory.CreateDirectory(Path.GetDirectoryName(ls_LocalFile))
                     oFile = File.Create(ls_LocalFile)
+                    ls_PartialFile = ls_LocalFile
                     ' A VB array bound is the upper index, so this buffer holds 1025 bytes.
                     Dim oBuffer As Byte() = New Byte(1024) {}
                     While True
@@ -173,6 +176,7 @@ Partial Public Class frmPMTimesheetDetails
                     ' the viewer gets the whole content and no open handle from this process.
                     oFile.Flush()
                     oFile.Close()
+                    ls_PartialFile = Nothing
 
                     System.Diagnostics.Process.Start(ls_LocalFile)
                 End If
@@ -198,6 +202,9 @@ Partial Public Class frmPMTimesheetDetails
 
             If Not (oFile Is Nothing) Then
                 oFile.Close()
+            End If
+            If Not (ls_PartialFile Is Nothing) Then
+                File.Delete(ls_PartialFile)
             End If
         End Try
     End Sub
