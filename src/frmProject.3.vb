@@ -131,9 +131,9 @@ Partial Public Class frmProject
             If Trim(txtEstimatedHours.Text) = "" Then
                 wdb_EstHours = 0
             Else
-                ' Val reads only the leading number with a period as decimal separator; rounding
+                ' CDbl reads the whole number in the current culture; rounding
                 ' keeps two places, e.g. 10.456 becomes 10.46.
-                wdb_EstHours = Val(txtEstimatedHours.Text)
+                wdb_EstHours = CDbl(txtEstimatedHours.Text)
                 wdb_EstHours = Math.Round(wdb_EstHours, 2)
             End If
 
@@ -141,7 +141,7 @@ Partial Public Class frmProject
                 wdb_Cost = 0
             Else
                 '---EstimatedCost
-                wdb_Cost = Val(txtEstimatedCost.Text)
+                wdb_Cost = CDbl(txtEstimatedCost.Text)
                 wdb_Cost = Math.Round(wdb_Cost, 2)
             End If
 
@@ -149,7 +149,7 @@ Partial Public Class frmProject
             td.BeginTransaction()
             ' The value returned here is used as pmID for every member row below, so the project
             ' must be inserted first.
-            wl_ProjectID = td.InsertStatement("INSERT INTO Project(PMName,PMDescription,empID,PMStartDate, PMEndDate,PMNotes,PMEstimatedHours,PMEstimatedCost,PMIsActive) VALUES('" & ws_ProjectName & "','" & ws_ProjectDescStr & "','" & ws_empID & "'," & ws_StartDate & "," & ws_EndDate & ",'" & ws_ProjectNoteStr & "'," & wdb_EstHours & "," & wdb_Cost & ",'" & chkIsActive.CheckState & "')")
+            wl_ProjectID = td.InsertStatement("INSERT INTO Project(PMName,PMDescription,empID,PMStartDate, PMEndDate,PMNotes,PMEstimatedHours,PMEstimatedCost,PMIsActive) VALUES('" & ws_ProjectName & "','" & ws_ProjectDescStr & "','" & ws_empID & "'," & ws_StartDate & "," & ws_EndDate & ",'" & ws_ProjectNoteStr & "'," & wdb_EstHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wdb_Cost.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & chkIsActive.CheckState & "')")
 
 
             '---Insert Values to grid
@@ -324,7 +324,7 @@ Partial Public Class frmProject
             If Trim(txtEstimatedHours.Text) = "" Then
                 wdb_EstHours = 0
             Else
-                wdb_EstHours = Val(txtEstimatedHours.Text)
+                wdb_EstHours = CDbl(txtEstimatedHours.Text)
                 wdb_EstHours = Math.Round(wdb_EstHours, 2)
             End If
 
@@ -332,14 +332,14 @@ Partial Public Class frmProject
                 wdb_Cost = 0
             Else
                 '---EstimatedCost
-                wdb_Cost = Val(txtEstimatedCost.Text)
+                wdb_Cost = CDbl(txtEstimatedCost.Text)
                 wdb_Cost = Math.Round(wdb_Cost, 2)
             End If
 
 
             td.BeginTransaction()
 
-            td.UpdateStatement("UPDATE Project SET PMName = '" & ws_ProjectName & "', PMDescription = '" & ws_ProjectDescStr & "', empID = '" & ws_empID & "', PMStartDate = " & ws_StartDate & ", PMEndDate = " & ws_EndDate & ", PMNotes = '" & ws_ProjectNoteStr & "', PMEstimatedHours = " & wdb_EstHours & ", PMEstimatedCost = " & wdb_Cost & ", PMIsActive = '" & chkIsActive.CheckState & "' WHERE PMID = " & wl_ProjectID)
+            td.UpdateStatement("UPDATE Project SET PMName = '" & ws_ProjectName & "', PMDescription = '" & ws_ProjectDescStr & "', empID = '" & ws_empID & "', PMStartDate = " & ws_StartDate & ", PMEndDate = " & ws_EndDate & ", PMNotes = '" & ws_ProjectNoteStr & "', PMEstimatedHours = " & wdb_EstHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", PMEstimatedCost = " & wdb_Cost.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", PMIsActive = '" & chkIsActive.CheckState & "' WHERE PMID = " & wl_ProjectID)
 
             '---Insert Values to grid
             For Each dr In odt_TeamMembers.Rows
