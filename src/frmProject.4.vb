@@ -83,7 +83,7 @@ Partial Public Class frmProject
 
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
-            Dim lfrmteammember As New frmTeamMember
+            Using lfrmteammember As New frmTeamMember
             With lfrmteammember
                 .StaticID = 0
                 ' A DataTable is a reference type, so the dialog edits this same table and its
@@ -91,6 +91,7 @@ Partial Public Class frmProject
                 .odt_TeamMembers = odt_TeamMembers
                 .ShowDialog()
             End With
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
