@@ -314,6 +314,7 @@ Partial Public Class frmProject
             ' directly in odt_TeamMembers.
             afrm_TeamMember.odt_TeamMembers = odt_TeamMembers
             afrm_TeamMember.ShowDialog()
+            afrm_TeamMember.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
