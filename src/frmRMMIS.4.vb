@@ -350,6 +350,7 @@ Partial Public Class frmRMMIS
                 frmZoom.DataTable = odt_Table
                 frmZoom.Tags = PID
                 frmZoom.ShowDialog()
+                frmZoom.Dispose()
             End If
 
         Catch ex As Exception
@@ -372,14 +373,14 @@ Partial Public Class frmRMMIS
         Try
             sfd_MIS.Filter = "PNG (*.png)|*.png"
             If sfd_MIS.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim bmp As Bitmap
                 ' The chart image is cloned so that MakeTransparent below changes only the saved
                 ' copy and not the picture on screen.
-                bmp = CType(ucRMMIS.Image.Clone(), Bitmap)
-                ' Every white pixel becomes transparent, both the background and any white inside
-                ' the chart.
-                bmp.MakeTransparent(Color.White)
-                bmp.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                Using bmp As Bitmap = CType(ucRMMIS.Image.Clone(), Bitmap)
+                    ' Every white pixel becomes transparent, both the background and any white inside
+                    ' the chart.
+                    bmp.MakeTransparent(Color.White)
+                    bmp.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
                 wp_openimage(sfd_MIS.FileName)
             End If
