@@ -569,19 +569,23 @@ GetOut:
 
     End Sub
 
+    Private mptCustomSearchGrab As Point
+
+    Private Sub uegbCustomSearch_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles uegbCustomSearch.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then mptCustomSearchGrab = e.Location
+    End Sub
+
     ''' <summary>
-    ''' Dragging with the left button moves the panel. No MouseDown position is stored, so each move
-    ''' event shifts the panel by the cursor's full offset from its top-left corner.
+    ''' Dragging with the left button moves the panel. The MouseDown position is stored, so each move
+    ''' event shifts the panel by the cursor's offset from the grabbed point.
     ''' </summary>
     Private Sub uegbCustomSearch_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles uegbCustomSearch.MouseMove
         Try
 
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                ' Subtracting the empty Point leaves e.Location unchanged; its only effect is to
-                ' allow the conversion to Size. For example, a panel at (300, 40) with the cursor
-                ' at (20, 5) inside it moves to (320, 45). That puts its corner under the cursor,
-                ' and later moves then track the cursor one-for-one.
-                Me.uegbCustomSearch.Location = Me.uegbCustomSearch.Location + CType(e.Location - CType(New Point, Size), Size)
+                ' Subtracting the grabbed point leaves only the cursor's movement since MouseDown,
+                ' so the grabbed point stays under the cursor while dragging.
+                Me.uegbCustomSearch.Location = Me.uegbCustomSearch.Location + CType(e.Location - CType(mptCustomSearchGrab, Size), Size)
             End If
 
         Catch ex As Exception
