@@ -77,12 +77,12 @@ Partial Public Class frmRMMonthview
             wpt_query = Nothing
 
             lblMonth.Text = UmvsMonthview.CalendarInfo.ActiveDay.Month.ToString
-            Dim dtmCurrentDate As Date = Date.Now
+            Dim dtmCurrentDate As Date = UmvsMonthview.CalendarInfo.ActiveDay.Date
             Dim wpt_Year As String = dtmCurrentDate.Year
             Dim wi_Char As Integer = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(wi_Char + 1) & " - " & wpt_Year
             ' Only this last assignment stays on the label; the lines before it are overwritten.
-            ' The year here is taken from the clock, not from the active day.
+            ' The year here is taken from the active day.
             lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & wpt_Year
 
         Catch ex As Exception
@@ -157,7 +157,7 @@ Partial Public Class frmRMMonthview
         Try
             ' These reset loops work from the previous employee's rows, so they must run before
             ' the tables are cleared. Only days still showing a marker colour go back to DarkGray.
-            ' Red days keep their Tag.
+            ' Red days also lose their Tag and holiday back colour.
             For Each dr In odt_alltable.Rows
                 If UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.Green Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
@@ -165,6 +165,8 @@ Partial Public Class frmRMMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
@@ -212,6 +214,7 @@ Partial Public Class frmRMMonthview
 
                 clsDataStore.Access.FillStatement(wpt_query, odt_alltable)
 
+                UltraCalendarLook2.DaysOfYearLook.Reset()
                 For Each dr In odt_alltable.Rows
 
                     Weekat.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
@@ -544,9 +547,10 @@ Partial Public Class frmRMMonthview
                 NodeCount.Tag = dr("empID")
             Next
 
-            tvRMMonthview.EndUpdate()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            tvRMMonthview.EndUpdate()
         End Try
 
     End Sub
