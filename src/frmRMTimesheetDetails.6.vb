@@ -239,6 +239,8 @@ Partial Public Class frmRMTimesheetDetails
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            ldlg_TimeDetails.Dispose()
         End Try
     End Sub
 #End Region
