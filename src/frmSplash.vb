@@ -125,7 +125,8 @@ Public Class frmSplash
             myProcessStartInfo.UseShellExecute = True
             myProcessStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             myProcess.StartInfo = myProcessStartInfo
-            System.Diagnostics.Process.Start(myProcessStartInfo)
+            Dim startedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcessStartInfo)
+            If startedProcess IsNot Nothing Then startedProcess.Dispose()
             myProcess.Dispose()
             myProcessStartInfo = Nothing
 
