@@ -47,8 +47,8 @@ Public Class frmSubTask
     End Function
 
     ''' <summary>
-    ''' Inserts a new SubTask row from the form fields. Errors are shown here and not passed on, so
-    ''' btnSave_Click still clears and refills the form after a failed insert.
+    ''' Inserts a new SubTask row from the form fields. Errors are passed on to the caller, so
+    ''' btnSave_Click shows them and keeps the form contents after a failed insert.
     ''' </summary>
     Private Sub wp_Add() Implements IMaster.wp_Add
         Dim ls_SubTaskName, ls_Description, ls_SQL, ls_Notes, ls_TaskID As String
@@ -93,7 +93,7 @@ Public Class frmSubTask
 
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         Finally
             ls_SQL = Nothing
             ls_SubTaskName = Nothing
@@ -209,7 +209,7 @@ Public Class frmSubTask
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         Finally
             ls_SQL = Nothing
             ls_SubTaskName = Nothing
