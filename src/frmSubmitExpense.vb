@@ -165,10 +165,11 @@ Public Class frmSubmitExpense
     Private Sub wp_Clear() Implements IMaster.wp_Clear
         Try
             wl_SEID = 0
+            wl_Status = 0
             dtpSubDate.Value = Today
             dtpFromDate.Value = Today
             dtpToDate.Value = Today
-            ' wl_Status is not reset here, so it still holds the status of the last retrieved
+            ' wl_Status is reset above, so it no longer holds the status of the last retrieved
             ' submission.
             If Not wl_Status = 5 Then
                 tsSubExpense.Items(2).Enabled = True
@@ -285,6 +286,7 @@ Public Class frmSubmitExpense
                 End If
                 If ldt_Data.Rows(0).IsNull("seStatusReason") Then
                     ws_StatusReason = ""
+                    ws_LastRejectReason = ""
                 Else : ws_StatusReason = CStr(ldt_Data.Rows(0)("seStatusReason"))
                     ' Single quotes are doubled because this text is concatenated inside a quoted
                     ' SQL literal in wp_Edit. For example, "can't" is stored here as "can''t".
@@ -308,6 +310,7 @@ Public Class frmSubmitExpense
             ' When SubExpID is set before the form loads, the grid shows only that submission.
             If wl_SEID > 0 Then
                 wp_FillGrdBySeID()
+                wl_SEID = 0
             Else
                 wp_Fill()
             End If
@@ -575,7 +578,7 @@ Public Class frmSubmitExpense
 
 
             If dtpSFromDate.Checked = False And dtpSToDate.Checked = True Then
-                lc_cb.Add("seToDate", ClsConditionBuilder.ComparisionOperator.GreaterThan, ClsConditionBuilder.DataType.DateType, dtpSToDate.Value.Date, Nothing, True)
+                lc_cb.Add("seToDate", ClsConditionBuilder.ComparisionOperator.LessThanorEqual, ClsConditionBuilder.DataType.DateType, dtpSToDate.Value.Date, Nothing, True)
 
             End If
 
