@@ -279,7 +279,7 @@ Public Class frmSubmitTimesheet
             clsDataStore.Access.FillStatement(ls_SQL, oDataTable)
 
             oCBLeave = New ClsConditionBuilder
-            ls_SQL = "SELECT hllID,hllDate FROM HolidayList "
+            ls_SQL = "SELECT hllID,hllDate FROM HolidayList WHERE hlID = (SELECT hlID FROM Employee WHERE empID = " & gl_EmpID & ")"
 
             oCBLeave.BaseQuery = ls_SQL
             oCBLeave.Add("hllDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value)
@@ -298,8 +298,9 @@ Public Class frmSubmitTimesheet
             ' The new stmID is used to link every timesheet, holiday and leave row written below.
             wl_StmID = OAccessTrans.InsertStatement(ls_SQL)
 
-            ' Every day of the range ends up with a Timesheet row. Days that have none get a
-            ' placeholder stamped Submitted; a lookup of 0 means no row exists for that day.
+            ' Every day of the range ends up with a Timesheet row. Days that have none, other than
+            ' holidays, get a placeholder stamped Submitted; a lookup of 0 means no row exists for
+            ' that day. Holidays get their row from the holiday loop below.
             For Each dtDateRowTM In dtNewDates.Rows
                 oCBTmID = New ClsConditionBuilder
                 ls_SQL = "SELECT tmID FROM Timesheet "
@@ -308,7 +309,11 @@ Public Class frmSubmitTimesheet
                 oCBTmID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
                 ls_SQL = oCBTmID.GetQuery
                 lTmID = OAccessTrans.GetSingleValue(ls_SQL)
-                If lTmID = 0 Then
+                Dim lb_Holiday As Boolean = False
+                For Each dtHLRow As DataRow In oHLDataTable.Rows
+                    If CDate(dtHLRow("hllDate")).Date = CDate(dtDateRowTM.Item("Date")).Date Then lb_Holiday = True
+                Next
+                If lTmID = 0 And Not lb_Holiday Then
                     ls_SQL = "INSERT INTO Timesheet(tmDate,empID,tmStatus_syscID,stmID) VALUES('" & Format(dtDateRowTM.Item("Date"), "yyyy-MM-dd") & "'," & gl_EmpID & "," & eSysChild.Submitted & "," & wl_StmID & ")"
                     OAccessTrans.InsertStatement(ls_SQL)
                 End If
@@ -371,9 +376,9 @@ Public Class frmSubmitTimesheet
             ls_SQL = "SELECT " & ClsFieldParser.datediffformat(ClsFieldParser.DateInterval.day, "rlFromDate", "rlToDate") & " FROM RequestLeave WHERE rlID = " & wl_RLID
             wl_NoofDays = OAccessTrans.GetSingleValue(ls_SQL)
 
-            ' A difference of 0 ends the save here: the transaction is committed and the leave
-            ' days below are not written.
-            If wl_NoofDays = 0 Then
+            ' With no approved leave (rlID 0) the save ends here: the transaction is committed and
+            ' the leave days below are not written.
+            If wl_RLID = 0 Then
                 OAccessTrans.CommitTransaction()
                 Exit Try
             End If
@@ -535,7 +540,7 @@ Public Class frmSubmitTimesheet
             clsDataStore.Access.FillStatement(ls_SQL, oDataTable)
 
             oCBLeave = New ClsConditionBuilder
-            ls_SQL = "SELECT hllID,hllDate FROM HolidayList "
+            ls_SQL = "SELECT hllID,hllDate FROM HolidayList WHERE hlID = (SELECT hlID FROM Employee WHERE empID = " & gl_EmpID & ")"
 
             oCBLeave.BaseQuery = ls_SQL
             oCBLeave.Add("hllDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value)
@@ -544,6 +549,8 @@ Public Class frmSubmitTimesheet
 
 
             oAccessTrans.BeginTransaction()
+            ' wp_EditExpense writes through the field, so it shares this transaction.
+            Me.OAccessTrans = oAccessTrans
 
             ' ws_LastRejectReason already had its quotes doubled in wp_Retrieve, so it is not
             ' escaped again here.
@@ -613,8 +620,8 @@ Public Class frmSubmitTimesheet
 
             wl_NoofDays = oAccessTrans.GetSingleValue(ls_SQL)
 
-            ' A difference of 0 commits and skips the leave days, as in wp_Add.
-            If wl_NoofDays = 0 Then
+            ' With no approved leave (rlID 0) this commits and skips the leave days, as in wp_Add.
+            If wl_RLID = 0 Then
                 oAccessTrans.CommitTransaction()
                 Exit Try
             End If
@@ -722,6 +729,7 @@ Public Class frmSubmitTimesheet
                 End If
                 If oTempTable.Rows(0).IsNull("stmStatusReason") = True Then
                     ws_StatusReason = ""
+                    ws_LastRejectReason = ""
                     Me.txtRjReason.Text = ""
                 Else
                     ws_StatusReason = oTempTable.Rows(0).Item("stmStatusReason")
@@ -1209,6 +1217,7 @@ Public Class frmSubmitTimesheet
 
             oCBExpID.BaseQuery = ls_SQL
             oCBExpID.Add("expDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value.Date, Me.dtpToDate.Value.Date)
+            oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
             ls_SQL = oCBExpID.GetQuery
             clsDataStore.Access.FillStatement(ls_SQL, oDataTable)
 
@@ -1229,8 +1238,9 @@ Public Class frmSubmitTimesheet
                               ""
                 oCBExpID.BaseQuery = ls_SQL
 
-                ' Expense rows are matched by date alone when they are relinked.
+                ' Expense rows are matched by date and employee when they are relinked.
                 oCBExpID.Add("expDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, dtRow("expDate"))
+                oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
                 ls_SQL = oCBExpID.GetQuery
                 OAccessTrans.UpdateStatement(ls_SQL)
             Next
@@ -1261,13 +1271,24 @@ Public Class frmSubmitTimesheet
 
             oCBExpID.BaseQuery = ls_SQL
             oCBExpID.Add("expDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value)
+            oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
             ls_SQL = oCBExpID.GetQuery
 
             clsDataStore.Access.FillStatement(ls_SQL, oDataTable)
+            ' The employee's expense submission overlapping this range is the one being
+            ' resubmitted, since overlapping expense submissions are refused on add.
+            oCBExpID = New ClsConditionBuilder
+            oCBExpID.BaseQuery = "SELECT seID FROM SubmitExpense "
+            oCBExpID.Add("seToDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value.Date)
+            oCBExpID.Add("seFromDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpToDate.Value.Date)
+            oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
+            ls_SQL = oCBExpID.GetQuery
+            wl_SEID = IIf(IsDBNull(OAccessTrans.GetSingleValue(ls_SQL)), 0, OAccessTrans.GetSingleValue(ls_SQL))
+
             ls_SQL = "UPDATE SubmitExpense SET" & _
-                         " seDate = " & ls_SubDate & "," & _
-                         " SeFromDate = " & ls_FromDate & "," & _
-                         " SeToDate = " & ls_ToDate & "," & _
+                         " seDate = '" & ls_SubDate & "'," & _
+                         " SeFromDate = '" & ls_FromDate & "'," & _
+                         " SeToDate = '" & ls_ToDate & "'," & _
                          " seStatus_syscID = " & eSysChild.Submitted & "," & _
                          " seStatusReason = '" & ls_Reason & "'," & _
                          " seLastRejectReason = '" & ws_LastRejectReason & "'" & _
@@ -1283,6 +1304,7 @@ Public Class frmSubmitTimesheet
 
                 oCBExpID.BaseQuery = ls_SQL
                 oCBExpID.Add("expDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, dtRow("expDate"))
+                oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
                 ls_SQL = oCBExpID.GetQuery
                 OAccessTrans.UpdateStatement(ls_SQL)
             Next
