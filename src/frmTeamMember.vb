@@ -59,8 +59,8 @@ Public Class frmTeamMember
     Private Function wf_Isvalid() As Boolean Implements ITransaction.wf_Isvalid
         Try
             wf_Isvalid = True
-            ' Only the checked count decides the result; at least one employee must be checked.
-            If clbEmployee.CheckedItems.Count = 0 Then
+            ' Only the checked count decides the result; in add mode at least one employee must be checked.
+            If wl_TMemberID = 0 AndAlso clbEmployee.CheckedItems.Count = 0 Then
                 wf_Isvalid = False
                 epTeamMember.SetError(clbEmployee, "Please select the items to add")
             Else
@@ -84,6 +84,7 @@ Public Class frmTeamMember
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wf_Isvalid = False
         End Try
     End Function
     Private Sub wp_Add() Implements ITransaction.wp_Add
@@ -190,6 +191,9 @@ Public Class frmTeamMember
         ' Find is outside the Try, so a missing key or row reaches the caller's handler.
         Dim drTeam As DataRow = odt_Team.Rows.Find(wl_TMemberID)
         Try
+            If Cboemployee.DataSource Is Nothing Then
+                Me.btnRefresh_Click(btnRefresh, EventArgs.Empty)
+            End If
             Cboemployee.SelectedValue = drTeam("empID")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
