@@ -238,7 +238,7 @@ Partial Public Class frmTimeDetails
 
                 If (odt_OTTemp.Rows.Count > 0) Then
                     Dim ll_Row As Long
-                    ll_Row = odt_OTTmp.Rows.Count - 1
+                    ll_Row = odt_OTTemp.Rows.Count - 1
                     cboProject.SelectedValue = odt_OTTemp.Rows(ll_Row)("ProjectID")
                     cboWork.SelectedValue = odt_OTTemp.Rows(ll_Row)("WorkID")
                     cboTask.SelectedValue = odt_OTTemp.Rows(ll_Row)("TaskID")
@@ -258,6 +258,7 @@ Partial Public Class frmTimeDetails
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
             End Try
         Catch exp As Exception
+            MsgBox(exp.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
         End Try
     End Sub
 
