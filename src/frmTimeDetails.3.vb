@@ -289,7 +289,7 @@ Partial Public Class frmTimeDetails
             ' odt_TimeDet.
             odt_TimeDet.Rows.Add(drNew)
 
-            loAppointment = New Infragistics.Win.UltraWinSchedule.Appointment(drNew("FromTime"), drNew("ToTime"))
+            loAppointment = New Infragistics.Win.UltraWinSchedule.Appointment(Me.o_MonthView.CalendarInfo.ActiveDay.Date.Add(CDate(drNew("FromTime")).TimeOfDay), Me.o_MonthView.CalendarInfo.ActiveDay.Date.Add(CDate(drNew("ToTime")).TimeOfDay))
             If drNew("ProjectName") = "" Then
                 loAppointment.Subject = drNew("TaskName") & vbCrLf & drNew("SubTaskName") & vbCrLf & drNew("WorkName")
             Else
@@ -322,6 +322,7 @@ Partial Public Class frmTimeDetails
             ld_TotalMinutes = Math.Round(ld_MergedHrs - ll_Cnt, 2) * 100
             ld_t = TimeSerial(ll_Cnt, 0, 0)
             ld_MergedHrs = Format(DateAdd(DateInterval.Minute, ld_TotalMinutes, ld_t), "HH.mm")
+            ObjectForm.objfrmTimeSheet.lblTotal.Text = "Total hrs : " & ld_Min
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
