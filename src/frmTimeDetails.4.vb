@@ -57,7 +57,7 @@ Partial Public Class frmTimeDetails
                 If dv.Count > 0 Then
                     ' Only the first clashing slot is named, and the check stops at the first
                     ' clash found.
-                    MsgBox("Time " & Format(lrow("FromTime"), "hh:mm") & "-" & Format(lrow("ToTime"), "hh:mm") & " Overlaps With " & Format(dv.Item(0)("FromTime"), "hh:mm") & "-" & Format(dv.Item(0)("ToTime"), "hh:mm") & vbNewLine & "Please delete anyone time slot and " & vbNewLine & "Try again!", MsgBoxStyle.Critical, "TimeTracker")
+                    MsgBox("Time " & Format(lrow("FromTime"), "HH:mm") & "-" & Format(lrow("ToTime"), "HH:mm") & " Overlaps With " & Format(dv.Item(0)("FromTime"), "HH:mm") & "-" & Format(dv.Item(0)("ToTime"), "HH:mm") & vbNewLine & "Please delete anyone time slot and " & vbNewLine & "Try again!", MsgBoxStyle.Critical, "TimeTracker")
                     Return True
 
                 End If ' If dv.Count > 0 Then
@@ -454,6 +454,7 @@ Partial Public Class frmTimeDetails
             ' The dialog is given this form's attachment table.
             lfrm_AttachmentTimesheetDetail.AttachmentDetail = odt_TskAttachment
             lfrm_AttachmentTimesheetDetail.ShowDialog()
+            lfrm_AttachmentTimesheetDetail.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -533,8 +534,9 @@ Partial Public Class frmTimeDetails
                                 ' CreateDirectory also creates any missing parent folders.
                                 System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS\Task")
                             End If
-                            ' if the same file exists in the C:\Temp\TimeTracker_DMS\Task path then it is opened from there
+                            ' if the same file exists in the C:\Temp\TimeTracker_DMS\Task path then it is refreshed from the DMS and opened from there
                             If System.IO.File.Exists("C:\Temp\TimeTracker_DMS\Task\" & grdTskAtt.CurrentRow.Cells("atmdFileName").Value) Then
+                                System.IO.File.Copy(ls_AttPath, "C:\Temp\TimeTracker_DMS\Task\" & grdTskAtt.CurrentRow.Cells("atmdFileName").Value, True)
                                 System.Diagnostics.Process.Start("C:\Temp\TimeTracker_DMS\Task\" & grdTskAtt.CurrentRow.Cells("atmdFileName").Value)
                             Else
                                 ' It copies the file to the C:\Temp\TimeTracker_DMS\Task path and opens it
