@@ -32,12 +32,14 @@ Partial Public Class frmTimeDetails
                         ' Check the File Path is not Blank then move the file from Client to Server.
                         If ls_FilePath <> "" Then
                             File.Copy(ls_FilePath, FilePath & "\" & ls_FileName)
+                            ' A copied file is not copied again by the next call of the same save.
+                            drFile("atmdFilePath") = ""
                         End If
                     End If
                 End If
             Next
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -254,16 +256,16 @@ Partial Public Class frmTimeDetails
                 And ls_FtpURL <> "Not Defined" Then
 
                 ' Check the directory exists for Downloading the file from DMS
-                If Not Directory.Exists("C:\Temp\TimeTracker_DMS") Then
-                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                If Not Directory.Exists("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID) Then
+                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID)
                 End If
 
 
                 ' If the file is already exists in the download path then open the file
-                If File.Exists("C:\Temp\TimeTracker_DMS\" & ls_ViewFileName) Then
+                If File.Exists("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName) Then
 
                     'Starting the file
-                    Process.Start("C:\Temp\TimeTracker_DMS\" & ls_ViewFileName)
+                    Process.Start("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
 
                 Else
                     ls_FilepathFtp = ls_FtpURL & "/TimeTracker_DMS/Task/" & wl_TmdID & _
@@ -285,7 +287,7 @@ Partial Public Class frmTimeDetails
                     respStrm = response.GetResponseStream()
 
                     ' This FileStream is use for downloading the file from DMS to Local system.
-                    ls_FileDwnldName = File.Create("C:\Temp\TimeTracker_DMS\" & ls_ViewFileName)
+                    ls_FileDwnldName = File.Create("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName & ".part")
 
                     'Creating the byte array for the length of the file identified
                     Dim buffer(1024) As Byte
@@ -305,9 +307,11 @@ Partial Public Class frmTimeDetails
                     ' this Flush() method makes sure all bytes are written
                     ls_FileDwnldName.Flush()
                     ls_FileDwnldName.Close()
+                    File.Move("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName & ".part", _
+                        "C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
 
                     'Starting the file
-                    Process.Start("C:\Temp\TimeTracker_DMS\" & ls_ViewFileName)
+                    Process.Start("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
 
                 End If
             Else
@@ -372,6 +376,7 @@ Partial Public Class frmTimeDetails
                     loChildFtpRequest.Method = "MKD"
                     loChildFtpRequest.Credentials = New NetworkCredential(ls_FTPUserId, ls_FtpPassword)
                     loChildFtpResponse = CType(loChildFtpRequest.GetResponse(), FtpWebResponse)
+                    loChildFtpResponse.Close()
                 End If
 
                 ' Create the task ID directory if not exists on FTP.
@@ -385,6 +390,7 @@ Partial Public Class frmTimeDetails
                     loChildFtpRequest.Method = "MKD"
                     loChildFtpRequest.Credentials = New NetworkCredential(ls_FTPUserId, ls_FtpPassword)
                     loChildFtpResponse = CType(loChildFtpRequest.GetResponse(), FtpWebResponse)
+                    loChildFtpResponse.Close()
                 End If
 
 
@@ -453,7 +459,7 @@ Partial Public Class frmTimeDetails
             ls_FTPUserId = FTPUserID
             ls_FtpPassword = FTPPassword
 
-            Dim ls_Request As FtpWebRequest = CType(FtpWebRequest.Create(DirPath), FtpWebRequest)
+            Dim ls_Request As FtpWebRequest = CType(FtpWebRequest.Create(If(DirPath.EndsWith("/"), DirPath, DirPath & "/")), FtpWebRequest)
             ls_Request.Credentials = New NetworkCredential(ls_FTPUserId, ls_FtpPassword)
             ls_Request.Method = "PWD"
             ls_Response = CType(ls_Request.GetResponse(), FtpWebResponse)
