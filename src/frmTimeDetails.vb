@@ -117,7 +117,7 @@ Partial Public Class frmTimeDetails
                                     If wr_Ltmd.Item("ltmdID") = 0 Then
                                         If wl_TmdID <> 0 Then
                                             ws_SQLString = "INSERT INTO LinkTimeSheetDetail(tmdID,ltmdFilePath,ltmdFileName,ltmdNotes)" & "VALUES(" & wl_TmdID & ",'" & Replace(wr_Ltmd.Item("ltmdFilePath") & "", "'", "''") & "'," & "'" & Replace(wr_Ltmd.Item("ltmdFileName") & "", "'", "''") & "'," & "'" & Replace(wr_Ltmd.Item("ltmdNotes") & "", "'", "''") & "')"
-                                            cmd_Comm.InsertStatement(ws_SQLString)
+                                            wr_Ltmd.Item("ltmdID") = cmd_Comm.InsertStatement(ws_SQLString)
                                         End If
                                     End If
                                 End If
@@ -132,8 +132,8 @@ Partial Public Class frmTimeDetails
                                     If wr_Atmd.Item("atmdID") = 0 Then
                                         If wl_TmdID <> 0 Then
                                             ws_SQLString = "INSERT INTO AttachmentTimesheetDetail(tmdID,atmdFileName,atmdNotes)" & "VALUES(" & wl_TmdID & "," & "'" & Replace(wr_Atmd.Item("atmdFileName") & "", "'", "''") & "'," & "'" & Replace(wr_Atmd.Item("atmdNotes") & "", "'", "''") & "')"
-                                            cmd_Comm.InsertStatement(ws_SQLString)
                                             Call wp_DMS()
+                                            wr_Atmd.Item("atmdID") = cmd_Comm.InsertStatement(ws_SQLString)
 
 
                                         End If
@@ -185,8 +185,7 @@ Partial Public Class frmTimeDetails
                                         If wr_Ltmd.Item("ltmdID") = 0 And wr_DetRow.Item("tmdID") = wl_TmdID Then
                                             If wl_TmdID <> 0 Then
                                                 ws_SQLString = "INSERT INTO LinkTimeSheetDetail(tmdID,ltmdFilePath,ltmdFileName,ltmdNotes)" & "VALUES(" & wl_TmdID & ",'" & Replace(wr_Ltmd.Item("ltmdFilePath") & "", "'", "''") & "'," & "'" & Replace(wr_Ltmd.Item("ltmdFileName") & "", "'", "''") & "'," & "'" & Replace(wr_Ltmd.Item("ltmdNotes") & "", "'", "''") & "')"
-                                                cmd_Comm.InsertStatement(ws_SQLString)
-                                                wr_Ltmd.Item("ltmdID") = wl_TmdID
+                                                wr_Ltmd.Item("ltmdID") = cmd_Comm.InsertStatement(ws_SQLString)
                                             End If
                                         End If
                                     End If
