@@ -59,6 +59,7 @@ Partial Public Class frmTimeSheet
             ' All ten entries are hidden first so that entries from an earlier fill do not linger
             ' when fewer rows come back.
             odt_RecentTask.Clear()
+            Me.tsmiRecentTask.Visible = False
             Me.tsmiTask1.Visible = False
             Me.tsmiTask2.Visible = False
             Me.tsmiTask3.Visible = False
@@ -133,7 +134,7 @@ Partial Public Class frmTimeSheet
                 Select Case Num
                     Case 0
                         ' The parent menu is made visible here, when the first row arrives. With
-                        ' no rows it is left as it was.
+                        ' no rows it stays hidden.
                         Me.tsmiRecentTask.Visible = True
                         Me.tsmiTask1.Text = ls_Project & "-" & ls_Work & "-" & ls_Task & "-" & ls_Subtask
                         Me.tsmiTask1.Visible = True
