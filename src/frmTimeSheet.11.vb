@@ -210,8 +210,8 @@ Partial Public Class frmTimeSheet
 
                         If wl_TmID = 0 Then
 
-                            ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID)" &
-                                     " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & ")"
+                            ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID,rlID)" &
+                                     " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
                             ' The id returned for the new Timesheet row is what the detail inserts
                             ' below use as tmID.
                             wl_TmID = otrans.InsertStatement(ls_Sql)
@@ -396,8 +396,8 @@ Partial Public Class frmTimeSheet
 
                     If wl_TmID = 0 Then
 
-                        ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID)" &
-                                 " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & ")"
+                        ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID,rlID)" &
+                                 " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
                         wl_TmID = otrans.InsertStatement(ls_Sql)
 
                     Else
