@@ -59,7 +59,7 @@ Partial Public Class frmTimeSheet
             sNotes & "')"
             wl_TmID = oTrans.InsertStatement(sSQL)
             For Each odr_DataRow In odt_DayTable.Rows
-                If odr_DataRow("TmID") = 0 Then
+                If odr_DataRow("TmID") = 0 AndAlso odr_DataRow("IsDeleted").Equals(False) Then
 
                     sSQL = " INSERT INTO TimeSheetDetail(tmID,PMID,WMID,tsID,stsID,TmdFromTime, TmdToTime,TmdNoOfHours,tmdtNotes) " & _
                         "VALUES(" & wl_TmID & "," & odr_DataRow("ProjectID") & "," & "" & odr_DataRow("WorkID") & "," & odr_DataRow("TaskID") & "," & _
@@ -252,6 +252,7 @@ Partial Public Class frmTimeSheet
             Me.Close()
         Catch excp As Exception
             oTrans.RollbackTransaction()
+            MsgBox(excp.Message, MsgBoxStyle.Critical, "TimeTracker")
             odr_Row = Nothing
             odt_DetailTask = Nothing
         End Try
