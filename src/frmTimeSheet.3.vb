@@ -34,7 +34,7 @@ Partial Public Class frmTimeSheet
 
             larg_Fields.BeginTransaction()
 
-            ls_SQL = "UPDATE Timesheet SET tmOTHours = " & ld_OTHours & ", tmNoOfHours = " & ld_NoOfHours & _
+            ls_SQL = "UPDATE Timesheet SET tmOTHours = " & ld_OTHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tmNoOfHours = " & ld_NoOfHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                      ",tmNotes = '" & ls_Notes & "' WHERE tmID = " & wl_TmID
 
             larg_Fields.UpdateStatement(ls_SQL)
@@ -67,7 +67,7 @@ Partial Public Class frmTimeSheet
                                  "'" & FormatDateTime(CStr(ldr_Row("FromTime")), DateFormat.ShortTime) & "'," & _
                                  "'" & FormatDateTime(CStr(ldr_Row("ToTime")), DateFormat.ShortTime) & "'," & _
                                  "" & _
-                                  ldr_Row("TmdNoOfHours") & ",'" & _
+                                  Convert.ToString(ldr_Row("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                                   Convert.ToString(ldr_Row("tmdtNotes")).Replace("'", "''") & "')"
 
                         larg_Fields.InsertStatement(ls_SQL)
@@ -85,7 +85,7 @@ Partial Public Class frmTimeSheet
                                 " TmdFromTime ='" & FormatDateTime(CStr(ldr_Row("FromTime")), DateFormat.ShortTime) & "'," & _
                                 " TmdToTime ='" & FormatDateTime(CStr(ldr_Row("ToTime")), DateFormat.ShortTime) & "'," & _
                                 " tmdtNotes = '" & Convert.ToString(ldr_Row("tmdtNotes")).Replace("'", "''") & "'," & _
-                                " TmdNoOfHours = " & ldr_Row("TmdNoOfHours") & "" & _
+                                " TmdNoOfHours = " & Convert.ToString(ldr_Row("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & "" & _
                                 " WHERE TmdID=" & ldr_Row("TmdID") & ""
 
                         larg_Fields.UpdateStatement(ls_SQL)
