@@ -106,7 +106,7 @@ Partial Public Class frmTimeSheet
                         Else
                             apmMeeting.Subject = Dr_tmp.Item("ProjectName") & ":" & _
                                                  Dr_tmp.Item("TaskName") & _
-                                                Mid$(Dr_tmp.Item("tmdtNotes"), 1, 50)
+                                                Mid$(Dr_tmp.Item("tmdtNotes").ToString(), 1, 50)
                         End If
                     ' Editions 2, 4 and 5 build the subject exactly as editions 1, 6 and 8 do.
                     Case 2, 4, 5
@@ -131,7 +131,7 @@ Partial Public Class frmTimeSheet
                         Else
                             apmMeeting.Subject = Dr_tmp.Item("ProjectName") & ":" & _
                                                   Dr_tmp.Item("TaskName") & _
-                                                Mid$(Dr_tmp.Item("tmdtNotes"), 1, 50)
+                                                Mid$(Dr_tmp.Item("tmdtNotes").ToString(), 1, 50)
                         End If
                     ' Unlike the other editions, this branch adds Work and SubTask names when
                     ' present. Each name is joined with ":", and the notes always come last.
@@ -161,12 +161,12 @@ Partial Public Class frmTimeSheet
                                             Mid$(Dr_tmp.Item("tmdtNotes"), 1, 50)
                                 End If
                             Else
-                                ' Here SubTaskName and the notes are joined with no ":" between
-                                ' them.
+                                ' Here SubTaskName and the notes are joined with ":" when the
+                                ' notes are not empty.
                                 apmMeeting.Subject = Dr_tmp.Item("ProjectName") & ":" & _
                                                   Dr_tmp.Item("WorkName") & ":" & _
                                                    Dr_tmp.Item("TaskName") & ":" & _
-                                                   Dr_tmp.Item("SubTaskName") & _
+                                                   Dr_tmp.Item("SubTaskName") & IIf(Dr_tmp.Item("tmdtNotes") <> "", ":", "") & _
                                                     Mid$(Dr_tmp.Item("tmdtNotes"), 1, 50)
 
                             End If
@@ -193,7 +193,7 @@ Partial Public Class frmTimeSheet
                                                 Dr_tmp.Item("WorkName") & ":" & _
                                                     Dr_tmp.Item("TaskName") & ":" & _
                                                    Dr_tmp.Item("SubTaskName") & _
-                                                    Mid$(Dr_tmp.Item("tmdtNotes"), 1, 50)
+                                                    Mid$(Dr_tmp.Item("tmdtNotes").ToString(), 1, 50)
 
                         End If
                 End Select
