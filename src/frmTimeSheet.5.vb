@@ -497,6 +497,7 @@ Partial Public Class frmTimeSheet
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
+            lo_Add.Dispose()
             lo_Add = Nothing
         End Try
         Me.Cursor = Cursors.Arrow
