@@ -96,9 +96,9 @@ Partial Public Class frmTimeSheet
 
                         Else
                             If Not IsDBNull(lo_DayRow.Item("ProjectName")) Then
-                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
+                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & Mid(lo_DayRow.Item("tmdtNotes").ToString(), 1, 50)
                             ElseIf Not IsDBNull(lo_DayRow.Item("TaskName")) Then
-                                lapp_Save.Subject = lo_DayRow.Item("TaskName") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
+                                lapp_Save.Subject = lo_DayRow.Item("TaskName") & IIf(lo_DayRow.Item("tmdtNotes").ToString() <> "", ":", "") & Mid(lo_DayRow.Item("tmdtNotes").ToString(), 1, 50)
                             End If
                         End If
 
@@ -118,7 +118,7 @@ Partial Public Class frmTimeSheet
                                     lapp_Save.Subject = lo_DayRow.Item("TaskName")
                                 End If
                             Else
-                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("TaskName") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
+                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("TaskName") & Mid(lo_DayRow.Item("tmdtNotes").ToString(), 1, 50)
                             End If
 
                         End If
@@ -138,7 +138,7 @@ Partial Public Class frmTimeSheet
                                         End If
 
                                     Else
-                                        lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("WorkName") & ":" & lo_DayRow.Item("TaskName") & ":" & lo_DayRow.Item("SubTaskName") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
+                                        lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("WorkName") & ":" & lo_DayRow.Item("TaskName") & ":" & lo_DayRow.Item("SubTaskName") & IIf(lo_DayRow.Item("tmdtNotes") <> "", ":", "") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
                                     End If
                                 End If
                             End If
@@ -164,7 +164,7 @@ Partial Public Class frmTimeSheet
                                     End If
                                 End If
                             Else
-                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("WorkName") & ":" & lo_DayRow.Item("TaskName") & ":" & lo_DayRow.Item("SubTaskName") & Mid(lo_DayRow.Item("tmdtNotes"), 1, 50)
+                                lapp_Save.Subject = lo_DayRow.Item("ProjectName") & ":" & lo_DayRow.Item("WorkName") & ":" & lo_DayRow.Item("TaskName") & ":" & lo_DayRow.Item("SubTaskName") & Mid(lo_DayRow.Item("tmdtNotes").ToString(), 1, 50)
                             End If
                         End If
 
