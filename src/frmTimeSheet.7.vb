@@ -422,7 +422,7 @@ Partial Public Class frmTimeSheet
                 tsmEdit.Enabled = False
                 tsbEdit.Enabled = False
                 llOtHrs.Enabled = False
-            ElseIf wb_Modify = True And wb_Modify = True Then
+            ElseIf wb_Modify = True And wb_Add = True Then
                 btnAdd.Enabled = True
                 tsmAdd.Enabled = True
                 btnAddLink.Enabled = True
