@@ -442,9 +442,10 @@ Partial Public Class frmTimeSheet
                         System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                     End If
                     ' The stored file is opened through a copy in C:\Temp\TimeTracker_DMS. A temp
-                    ' file with the same name is opened as it is and not copied over. File.Copy is
-                    ' reached only when no such file exists, since it does not overwrite.
+                    ' file with the same name is copied over from the stored file before it is
+                    ' opened.
                     If File.Exists("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value) Then
+                        File.Copy(ls_FilePath, "C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value, True)
                         Process.Start("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value)
                     Else
                         File.Copy(ls_FilePath, "C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value)
