@@ -327,15 +327,16 @@ Partial Public Class frmTimeSheet
             If ls_ModDate = ws_ForogotTmsDate Then
 
 
-                ' Stamps the server date on every forgot-timesheet request of the employee, not
-                ' only the request for the active day. Read with wp_ForgotTmsDate, a request
+                ' Stamps the server date on the employee's forgot-timesheet request for the active
+                ' day only. Read with wp_ForgotTmsDate, a request
                 ' stamped on server date D stays editable while gdt_SQLDate is D and is closed
                 ' from the next day on.
                 ls_Qry = "UPDATE ForgotTimesheetRequest " & _
                          " SET ftrModifiedDate = '" & Format(ObjectForm.gdt_SQLDate, "yyyy-MM-dd") & "'" & _
-                         " WHERE empID = " & ObjectForm.gl_EmpID
+                         " WHERE empID = " & ObjectForm.gl_EmpID & _
+                         " AND ftrTimesheetDate = @p0"
 
-                clsDataStore.Access.UpdateStatement(ls_Qry)
+                clsDataStore.Access.UpdateStatement(ls_Qry, Format(umvmMonth.CalendarInfo.ActiveDay.Date, "yyyy-MM-dd"))
             End If
 
         Catch ex As Exception
@@ -554,6 +555,7 @@ Partial Public Class frmTimeSheet
                     Loop
                     lrp_Fstream.Flush()
                     lrp_Fstream.Close()
+                    lrp_Fstream = Nothing
                     Diagnostics.Process.Start(ls_LocalFile)
                 End If
             Else
@@ -569,8 +571,8 @@ Partial Public Class frmTimeSheet
         Catch ex As System.IO.IOException
             Throw ex
         Finally
-            ' Runs on failure too, so the response stream and the file stream are closed. Closing
-            ' the file stream again after the explicit Close in the normal path is allowed.
+            ' Runs on failure too, so the response stream and the file stream are closed. The file
+            ' stream is still set here only when the copy did not finish, so that file is removed.
             If lrp_Reader Is Nothing = False Then
                 lrp_Reader.Close()
             ElseIf sst Is Nothing = False Then
@@ -578,6 +580,7 @@ Partial Public Class frmTimeSheet
             End If
             If lrp_Fstream Is Nothing = False Then
                 lrp_Fstream.Close()
+                System.IO.File.Delete(ls_LocalFile)
             End If
         End Try
     End Sub
