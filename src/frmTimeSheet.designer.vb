@@ -829,7 +829,7 @@ Partial Class frmTimeSheet
         Me.btnMnuLink.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuLink.BackgroundImage = Global.TimeTracker.My.Resources.Resources.more2022
         Me.btnMnuLink.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuLink.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuLink.ContextMenuStrip = Me.cmsLink
         Me.btnMnuLink.FlatAppearance.BorderSize = 0
         Me.btnMnuLink.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuLink.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -946,7 +946,7 @@ Partial Class frmTimeSheet
         Me.btnMnuFTP.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuFTP.BackgroundImage = Global.TimeTracker.My.Resources.Resources.more2022
         Me.btnMnuFTP.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuFTP.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuFTP.ContextMenuStrip = Me.cmsFTP
         Me.btnMnuFTP.FlatAppearance.BorderSize = 0
         Me.btnMnuFTP.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuFTP.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -1062,7 +1062,7 @@ Partial Class frmTimeSheet
         Me.btnMnuOTreason.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuOTreason.BackgroundImage = Global.TimeTracker.My.Resources.Resources.more2022
         Me.btnMnuOTreason.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsOTReason
         Me.btnMnuOTreason.FlatAppearance.BorderSize = 0
         Me.btnMnuOTreason.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuOTreason.FlatStyle = System.Windows.Forms.FlatStyle.Flat
