@@ -40,6 +40,9 @@ Partial Public Class frmWizard
 
         Dim lg_EmpReportingMngrID As Long
 
+        Dim st_BaseLoginID As String
+        Dim lg_LoginSuffix As Long
+
         Try
             OTrans.BeginTransaction()
 
@@ -82,6 +85,12 @@ Partial Public Class frmWizard
                     str_EmpName_Chld = st_EmpLoginID.Split(New Char() {CChar(" ")})
                     st_EmpLoginID = str_EmpName_Chld(0)
                     st_EmpLoginID = Mid(st_EmpLoginID, 1, 10)
+                    st_BaseLoginID = st_EmpLoginID
+                    lg_LoginSuffix = 1
+                    Do While CLng(OTrans.GetSingleValue("SELECT COUNT(*) FROM Employee WHERE empLoginID = @p0", st_EmpLoginID)) > 0
+                        lg_LoginSuffix = lg_LoginSuffix + 1
+                        st_EmpLoginID = Mid(st_BaseLoginID, 1, 10 - CStr(lg_LoginSuffix).Length) & CStr(lg_LoginSuffix)
+                    Loop
                     st_Data = "INSERT INTO Employee(empName,empLoginID,empPassword,profID,empIsActive) " & _
                             "VALUES('" & st_Name.Replace("'", "''") & "','" & st_EmpLoginID.Replace("'", "''") & "','" & st_EmpLoginID.Replace("'", "''") & "',8,1)"
 
