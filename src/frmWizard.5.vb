@@ -170,10 +170,10 @@ Partial Public Class frmWizard
                     If txtTask.Text = "" Then
                         txtTask.Text = lstTask.Text
                     Else
-                        ' The check looks for the text anywhere in the box, not for a whole line.
-                        ' An item whose text is part of a line already added is skipped, for
-                        ' example "Requirement" after "Requirement Analysis".
-                        If txtTask.Text.Contains(lstTask.Text) = False Then
+                        ' The check compares whole lines. An item is skipped only when a line
+                        ' already holds exactly that text, so "Requirement" is still added after
+                        ' "Requirement Analysis".
+                        If Array.IndexOf(txtTask.Lines, lstTask.Text) < 0 Then
                             txtTask.Text = txtTask.Text & vbNewLine & lstTask.Text
                         End If
                     End If
@@ -195,7 +195,7 @@ Partial Public Class frmWizard
                 If txtTask.Text = "" Then
                     txtTask.Text = lstTask.Items(lp_y)
                 Else
-                    If txtTask.Text.Contains(lstTask.Items(lp_y)) = False Then
+                    If Array.IndexOf(txtTask.Lines, CStr(lstTask.Items(lp_y))) < 0 Then
                         txtTask.Text = txtTask.Text & vbNewLine & lstTask.Items(lp_y)
                     End If
                 End If
