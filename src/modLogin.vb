@@ -90,6 +90,7 @@ Module modLogin
                         frmMainEnterprise.tsmiRMLvApprove.Enabled = True
                         frmMainEnterprise.utmMenu.Tools("mnuRMLeaveApprove").SharedProps.Enabled = True
                     Else
+                        frmMainEnterprise.tsmiRMLvApprove.Enabled = False
                         frmMainEnterprise.utmMenu.Tools("mnuRMLeaveApprove").SharedProps.Enabled = False
                     End If
 
