@@ -22,9 +22,9 @@ Module modSQLDataVersion
             tr.UpdateStatement("ALTER TABLE Leave ALTER COLUMN lvNoOfDays NUMERIC(18, 2)")
             tr.UpdateStatement("ALTER TABLE EmployeeLeave ALTER COLUMN elvDays NUMERIC(18, 2) ")
             ' yyyy-MM-dd keeps the stored date independent of regional settings.
-            tr.UpdateStatement("INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & CStr(2) & ",'" & Format(CDate(dvDate), "yyyy-MM-dd") & "','" & dvDescription & "')")
-            MsgBox("Database Migrated!", MsgBoxStyle.Information, "TimeTracker")
+            tr.UpdateStatement("INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & CStr(2) & ",'" & Format(DateTime.ParseExact(dvDate, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture), "yyyy-MM-dd") & "','" & dvDescription & "')")
             tr.CommitTransaction()
+            MsgBox("Database Migrated!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             tr.RollbackTransaction()
             ' Rethrown so wf_DataVersion shows the message and returns False.
