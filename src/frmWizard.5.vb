@@ -212,7 +212,7 @@ Partial Public Class frmWizard
                     If txtExpenseType.Text = "" Then
                         txtExpenseType.Text = lstExpenseType.Text
                     Else
-                        If txtExpenseType.Text.Contains(lstExpenseType.Text) = False Then
+                        If Array.IndexOf(txtExpenseType.Lines, lstExpenseType.Text) < 0 Then
                             txtExpenseType.Text = txtExpenseType.Text & vbNewLine & lstExpenseType.Text
                         End If
                     End If
@@ -231,7 +231,7 @@ Partial Public Class frmWizard
                 If txtExpenseType.Text = "" Then
                     txtExpenseType.Text = lstExpenseType.Items(lp_z)
                 Else
-                    If txtExpenseType.Text.Contains(lstExpenseType.Items(lp_z)) = False Then
+                    If Array.IndexOf(txtExpenseType.Lines, CStr(lstExpenseType.Items(lp_z))) < 0 Then
                         txtExpenseType.Text = txtExpenseType.Text & vbNewLine & lstExpenseType.Items(lp_z)
                     End If
                 End If
