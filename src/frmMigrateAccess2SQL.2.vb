@@ -251,8 +251,8 @@ Partial Public Class frmMigrateAccess2SQL
             ow_SQL.UpdateStatement("TRUNCATE TABLE AdhocEmployee")
             If dt.Rows.Count > 0 Then
                 ' SQL Server allows IDENTITY_INSERT ON for only one table per session at a time,
-                ' so it has to be switched off before the next table's step. If an insert throws,
-                ' the OFF statement below is skipped.
+                ' so it has to be switched off before the next table's step, also from the Catch
+                ' when an insert throws.
                 ow_SQL.UpdateStatement("set identity_insert AdhocEmployee on")
                 For i = 0 To total_rows - 1
                     ' Converting a DBNull column to Long throws, which ends this table's step at
@@ -274,6 +274,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AdhocEmployee off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert AdhocEmployee off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -305,6 +309,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AdhocProjectEmployee off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert AdhocProjectEmployee off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -342,6 +350,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentExpense off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert AttachmentExpense off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -378,6 +390,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheet off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheet off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -414,6 +430,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheetDetail off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheetDetail off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
