@@ -133,6 +133,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -190,6 +194,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -239,6 +247,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Profile off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert Profile off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -346,6 +358,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -432,8 +448,8 @@ Partial Public Class frmMigrateAccess2SQL
                                         ",'" & ms_PMName & _
                                         "','" & ms_PMDescription & "'," & ms_PMStartDate & _
                                         ", " & ms_PMEndDate & ",'" & ms_PMNotes & "'," & _
-                                        ml_empID & "," & md_PMEstimatedHours & _
-                                        ", " & md_PMEstimatedCost & _
+                                        ml_empID & "," & md_PMEstimatedHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                        ", " & md_PMEstimatedCost.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                         "," & ml_PMIsActive & ")"
                     ow_SQL.UpdateStatement(ms_str)
 
@@ -443,6 +459,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Project off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert Project off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -550,6 +570,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
