@@ -60,6 +60,10 @@ Partial Public Class frmMigrateAccess2SQL
                 If Identity Then ow_SQL.UpdateStatement("set identity_insert " & Table & " off")
             End If
         Catch ex As Exception
+            Try
+                If Identity Then ow_SQL.UpdateStatement("set identity_insert " & Table & " off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
