@@ -40,8 +40,8 @@ Module modDataVersion
             sqlI = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 2 & ",'" & sql & "','" & db & "')"
 
             action.InsertStatement(sqlI)
-            MsgBox("Database Migrated!", MsgBoxStyle.Information, "TimeTracker")
             action.CommitTransaction()
+            MsgBox("Database Migrated!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             ' Undoes both column changes and the version row together, then rethrows so
             ' wf_DataVersion reports it.
