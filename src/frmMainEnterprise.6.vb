@@ -510,10 +510,10 @@ Partial Public Class frmMainEnterprise
             ElseIf lh_DataBaseVersion = 2 Then
                 MsgBox("Data version 2 is already updated.", MsgBoxStyle.Exclamation, mc_ModuleName)
             End If
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, mc_ModuleName)
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub wp_StartMigration(ByVal Dataversion As Integer)
