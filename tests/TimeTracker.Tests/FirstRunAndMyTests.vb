@@ -126,6 +126,33 @@ Public Class FirstRunAndMyTests
     End Sub
 
     <Fact>
+    Public Sub FirstRun_WizardGivesEmployeesOfOneFirstNameTheirOwnLogins()
+        Start(eEdition.Lite)
+        Using lo_Helper As New FormTestHelper
+            lo_Helper.WhenShown(Of frmWizard)(Sub(w) w.BeginInvoke(New MethodInvoker(
+                Sub()
+                    w.btnNxtEmployee.PerformClick()
+                    w.txtLoginName.Text = "admin"
+                    w.txtPassword.Text = "secret"
+                    w.txtReEnterPassword.Text = "secret"
+                    w.btnNExtLogin.PerformClick()
+                    w.txtEmployee.Text = "Asha Rao" & vbCrLf & "Asha Khan"
+                    w.btnNextRM.PerformClick()
+                    w.txtProject.Text = "Website"
+                    w.btnNxtTask.PerformClick()
+                    w.txtTask.Text = "Design"
+                    w.btnNxtExpense.PerformClick()
+                    w.btnFinish.PerformClick()
+                End Sub)))
+            Dim lo_Splash As New frmSplash
+            lo_Splash.Show()
+            lo_Splash.btnIAgreeNew.PerformClick()
+        End Using
+        Assert.Equal("Asha", Scalar("SELECT empLoginID FROM Employee WHERE empName = @p0", "Asha Rao"))
+        Assert.Equal("Asha2", Scalar("SELECT empLoginID FROM Employee WHERE empName = @p0", "Asha Khan"))
+    End Sub
+
+    <Fact>
     Public Sub MainWindow_MenusFollowTheProfilesRightsAndTheEdition()
         Start(eEdition.Standard, "asha", "asha")
         Using lo_Helper As New FormTestHelper
