@@ -97,6 +97,7 @@ Public Class frmEmpTask
             End If
 
         Catch ex As Exception
+            wf_Isvalid = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
             Exit Try
         End Try
