@@ -175,6 +175,7 @@ Public Class frmTask : Implements ITransaction
                     wp_Fill()
                     MsgBox("Data Deleted Succesfully", MsgBoxStyle.Information, "TimeTracker")
                 Else
+                    lt_Trans.RollbackTransaction()
                     MsgBox("Task cannot be deleted " & vbCrLf & "Task already used in TimeSheet or SubTask", MsgBoxStyle.Critical, "TimeTracker")
                 End If
 
