@@ -18,7 +18,7 @@ Partial Public Class frmEmployee
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
-            wof_Ahcemp = Nothing
+            wof_Ahcemp.Dispose()
         End Try
     End Sub
 
@@ -184,6 +184,8 @@ Partial Public Class frmEmployee
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            wof_emplv.Dispose()
         End Try
     End Sub
 
@@ -204,6 +206,8 @@ Partial Public Class frmEmployee
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            wof_emplv.Dispose()
         End Try
     End Sub
 
