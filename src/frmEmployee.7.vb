@@ -445,7 +445,7 @@ Partial Public Class frmEmployee
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
-            objemp = Nothing
+            objemp.Dispose()
         End Try
     End Sub
 
