@@ -751,6 +751,7 @@ Public Class frmTask : Implements ITransaction
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
+            lo_TMForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -895,6 +896,7 @@ Public Class frmTask : Implements ITransaction
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
+            lo_TMForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
