@@ -164,7 +164,8 @@ Partial Public Class frmProject
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             td.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wl_ProjectID = 0
+            Throw
         Finally
             ws_SQL = Nothing
             ws_ProjectName = Nothing
@@ -366,7 +367,7 @@ Partial Public Class frmProject
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             td.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         Finally
             td = Nothing
             ws_ProjectName = Nothing
