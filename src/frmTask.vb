@@ -119,7 +119,8 @@ Public Class frmTask : Implements ITransaction
 
         Catch ex As Exception
             lt_Trans.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wl_TaskID = 0
+            Throw
         Finally
             ls_Task = Nothing
             ls_Desc = Nothing
@@ -261,7 +262,7 @@ Public Class frmTask : Implements ITransaction
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             lt_Trans.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         Finally
             ls_Task = Nothing
             ls_Desc = Nothing
@@ -696,8 +697,8 @@ Public Class frmTask : Implements ITransaction
                 Else
                     wp_Edit()
                 End If
-                ' wp_Add and wp_Edit show their own errors and do not rethrow, so the form is
-                ' cleared and the list reloaded whether or not the save committed.
+                ' wp_Add and wp_Edit pass a failed save on, so the form is cleared and the list
+                ' reloaded only after a save that committed.
                 wp_Clear()
                 wp_Fill()
             End If
