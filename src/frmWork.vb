@@ -64,7 +64,7 @@ Public Class frmWork
             clsDataStore.Access.InsertStatement("INSERT INTO [Work](PMID,WMName,WMDescription,WMType_usrcID,WMIsActive) VALUES(@p0,@p1,@p2,@p3,@p4)", CLng(cboProject.SelectedValue), Trim(txtWorkName.Text), Trim(txtDescription.Text), CLng(IIf(IsNothing(cboWorkType.SelectedValue), 0, cboWorkType.SelectedValue)), chkIsActive.Checked)
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -73,7 +73,7 @@ Public Class frmWork
             clsDataStore.Access.UpdateStatement("UPDATE [Work] SET PMID = @p0, WMName = @p1, WMDescription = @p2, WMType_usrcID = @p3, WMIsActive = @p4 WHERE WMID = @p5", CLng(cboProject.SelectedValue), Trim(txtWorkName.Text), Trim(txtDescription.Text), CLng(IIf(IsNothing(cboWorkType.SelectedValue), 0, cboWorkType.SelectedValue)), chkIsActive.Checked, wl_WorkID)
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
