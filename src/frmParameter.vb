@@ -46,7 +46,7 @@ Public Class frmParameter
             clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID,usrcName,usrcIsActive) VALUES(@p0,@p1,@p2)", CLng(cboType.SelectedValue), Trim(txtParaName.Text), chkIsActive.Checked)
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -55,7 +55,7 @@ Public Class frmParameter
             clsDataStore.Access.UpdateStatement("UPDATE usrChild SET usrpID = @p0, usrcName = @p1, usrcIsActive = @p2 WHERE usrcID = @p3", CLng(cboType.SelectedValue), Trim(txtParaName.Text), chkIsActive.Checked, wl_ParaID)
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
