@@ -323,7 +323,7 @@ Partial Public Class frmEmployee
                     lt_DataAccess.InsertStatement( _
                         "INSERT INTO EmployeeLeave" & _
                         "(empID,lvID,elvDays) " & _
-                        "VALUES(" & CStr(wl_EmpID) & "," & "" & lr_Row("lvID") & "," & lr_Row("elvDays") & ")")
+                        "VALUES(" & CStr(wl_EmpID) & "," & "" & lr_Row("lvID") & "," & CDbl(lr_Row("elvDays")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
                 End If
             Next
 
