@@ -367,6 +367,30 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub Employee_SavesAFractionalCostWhereTheCultureWritesDecimalCommas()
+        SignInAdmin()
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using lo_Helper As New FormTestHelper
+                Dim lo_Form As New frmEmployee With {.LoadEmployee = eModules.Organization_Master_Employee}
+                lo_Form.Show()
+                lo_Form.txtEmpName.Text = "Asha Rao"
+                lo_Form.txtLogin.Text = "asha"
+                lo_Form.txtPassword.Text = "Secret1"
+                lo_Form.cboProfile.SelectedValue = 8L
+                lo_Form.txtCost.Text = "12,5"
+                lo_Form.btnSave.PerformClick()
+                Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+                Assert.Equal(12.5, CDbl(clsDataStore.Access.GetSingleValue("SELECT empCostPerHr FROM Employee WHERE empLoginID = 'asha'")))
+                lo_Form.Close()
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Employee_EditRefusesATakenLoginAndAnActivationBeyondTheUserLimit()
         SignInAdmin()
         Dim ll_Edition As Long = lg_Edition
