@@ -75,6 +75,23 @@ Public Class OrganizationTests
     End Sub
 
     <Fact>
+    Public Sub Project_KeepsWholeEstimatesWrittenWithAThousandsSeparator()
+        wf_Setup(eEdition.Professional)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmProject
+            lo_Form.LoadProject = 13
+            lo_Form.Show()
+            lo_Form.txtProjectName.Text = "Alpha"
+            lo_Form.cboproManager.SelectedValue = 2L
+            lo_Form.txtEstimatedHours.Text = "1,500"
+            lo_Form.txtEstimatedCost.Text = "12,000.50"
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal(1500.0, CDbl(wf_Value("SELECT PMEstimatedHours FROM Project")))
+            Assert.Equal(12000.5, CDbl(wf_Value("SELECT PMEstimatedCost FROM Project")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Task_IsSavedEditedAndDeleted_WithItsTeam()
         wf_Setup(eEdition.Professional)
         Using lo_Helper As New FormTestHelper, lo_Form As New frmTask
