@@ -177,7 +177,8 @@ Public Class frmMISEnlarge
             procStartInfo.UseShellExecute = True
             procStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             newProcess.StartInfo = procStartInfo
-            System.Diagnostics.Process.Start(procStartInfo)
+            Using startedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(procStartInfo)
+            End Using
             newProcess.Dispose()
             procStartInfo = Nothing
             System.GC.Collect()
