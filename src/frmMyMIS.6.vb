@@ -302,7 +302,8 @@ Partial Public Class frmMyMIS
             ' Maximized is only a request passed to the associated program, which may ignore it.
             objStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             objProcess.StartInfo = objStartInfo
-            Process.Start(objStartInfo)
+            Using objStarted As Process = Process.Start(objStartInfo)
+            End Using
             objProcess.Dispose()
             objStartInfo = Nothing
             GC.Collect()
