@@ -282,7 +282,8 @@ Partial Class frmPMMIS
             startinfo.WindowStyle = ProcessWindowStyle.Maximized
 
             p.StartInfo = startinfo
-            Process.Start(startinfo)
+            Using started As Process = Process.Start(startinfo)
+            End Using
 
             p.Dispose()
             startinfo = Nothing
