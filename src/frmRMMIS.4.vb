@@ -401,7 +401,8 @@ Partial Public Class frmRMMIS
             mProces.StartInfo = mInfo
             ' The file is started from mInfo directly; mProces is not the process that gets
             ' launched.
-            Process.Start(mInfo)
+            Using mStarted As Process = Process.Start(mInfo)
+            End Using
             mProces.Dispose()
             mInfo = Nothing
             GC.Collect()
