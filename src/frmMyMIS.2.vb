@@ -256,6 +256,7 @@ Implements TimeTracker.IMaster
                 objfrm.DataTable = odt_Table
                 objfrm.Tags = strTag
                 objfrm.ShowDialog()
+                objfrm.Dispose()
             End If
 
         Catch ex As Exception
