@@ -440,6 +440,7 @@ Partial Public Class frmRMMIS
                 ' ShowDialog blocks until the dialog closes, so the wait cursor stays on this form
                 ' for the whole view.
                 lo_MIS.ShowDialog()
+                lo_MIS.Dispose()
 
             End If
         Catch ex As Exception
