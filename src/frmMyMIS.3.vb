@@ -92,7 +92,7 @@ Partial Public Class frmMyMIS
                                   " WHERE EmployeeProject.empID = " & gl_EmpID & _
                                   " UNION " & _
                                   " SELECT '0','<<All>>' FROM EmployeeProject " & _
-                                  " UNION ALL " & _
+                                  " UNION " & _
                                   " SELECT PMID,PMName FROM Project WHERE empID = " & gl_EmpID & _
                                   " ORDER BY Project.PMName"
 
