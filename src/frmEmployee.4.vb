@@ -33,7 +33,7 @@ Partial Public Class frmEmployee
                         ls_SQL = "SELECT DISTINCT(EmployeeProject.empID),empName " & _
                                 "FROM (EmployeeProject  LEFT JOIN Employee ON Employee.empID = EmployeeProject.empID) " & _
                                 "LEFT JOIN Project ON Project.PMID = EmployeeProject.PMID WHERE Project.empID = " & ObjectForm.gl_EmpID & _
-                                " UNION ALL  SELECT Employee.empID,Employee.empName FROM Employee WHERE empID = " & ObjectForm.gl_EmpID & _
+                                " UNION  SELECT Employee.empID,Employee.empName FROM Employee WHERE empID = " & ObjectForm.gl_EmpID & _
                                 " ORDER BY empName"
 
                         .Enabled = False
