@@ -203,7 +203,7 @@ Public Class frmLiteDashboard
             dtGrid.Columns.Add("TimesheetMonth", GetType(String))
             dtGrid.Columns.Add("TimesheetYear", GetType(String))
             dtGrid.Columns.Add("TimesheetMonthYear", GetType(String))
-            dtGrid.Columns.Add("Hours", GetType(Long))
+            dtGrid.Columns.Add("Hours", GetType(Double))
 
             'get last month in lookback
             dt1 = Today.AddMonths(-12)
@@ -263,7 +263,7 @@ Public Class frmLiteDashboard
 
             ' When every month is zero, the data source is cleared, so a year with no logged hours
             ' is not drawn as a row of empty columns.
-            Dim GrandTotal As Long = dtGrid.Compute("SUM(Hours)", "")
+            Dim GrandTotal As Double = dtGrid.Compute("SUM(Hours)", "")
             If GrandTotal = 0 Then
                 chtTimesheet.DataSource = Nothing
             End If
