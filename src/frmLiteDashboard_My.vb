@@ -157,10 +157,11 @@ Public Class frmLiteDashboard_My
                 dt.Rows(0).Item("Task") = " - NONE - "
             End If
 
-            ' With no rows, only the empty text changes. The DataSource is left as it was.
+            ' With no rows, the DataSource is cleared and the empty text is set.
             If dt.Rows.Count > 0 Then
                 ucMnthPieChartTask.DataSource = dt
             Else
+                ucMnthPieChartTask.DataSource = Nothing
                 ucMnthPieChartTask.EmptyChartText = "chart data  unavailable"
             End If
             dt = Nothing
@@ -203,11 +204,12 @@ Public Class frmLiteDashboard_My
                 dt.Rows(0).Item("Project") = " - NONE - "
             End If
 
-            ' With no rows, only the empty text changes. The DataSource is left as it was.
+            ' With no rows, the DataSource is cleared and the empty text is set.
             If dt.Rows.Count > 0 Then
                 ucMnthPieChartProject.DataSource = dt
 
             Else
+                ucMnthPieChartProject.DataSource = Nothing
                 ucMnthPieChartProject.EmptyChartText = "chart data  unavailable"
             End If
             dt = Nothing
