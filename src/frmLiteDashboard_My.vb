@@ -236,8 +236,7 @@ Public Class frmLiteDashboard_My
             dtdata.Columns.Add("TimesheetMonth", GetType(String))
             dtdata.Columns.Add("TimesheetYear", GetType(String))
             dtdata.Columns.Add("TimesheetMonthYear", GetType(String))
-            ' Hours is typed Long, so the monthly sums are held as whole numbers.
-            dtdata.Columns.Add("Hours", GetType(Long))
+            dtdata.Columns.Add("Hours", GetType(Double))
 
             Dim currFirstday As Date = Today.AddMonths(-12)
 
@@ -304,7 +303,7 @@ Public Class frmLiteDashboard_My
             chtTimesheet.DataBind()
             ' If all thirteen months sum to zero, the chart is unbound and shows its no-data text
             ' instead of empty bars.
-            Dim dblsum As Long = dtdata.Compute("SUM(Hours)", "")
+            Dim dblsum As Double = dtdata.Compute("SUM(Hours)", "")
             If dblsum = 0 Then chtTimesheet.DataSource = Nothing
 
         Catch ex As Exception
