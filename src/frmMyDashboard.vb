@@ -191,8 +191,9 @@ Partial Public Class frmMyDashboard
             If ldtbl_Temp.Rows.Count > 0 Then
                 Me.ucTdyPieChartTask.DataSource = ldtbl_Temp
             Else
-                ' An empty result leaves the chart's DataSource untouched and only sets the text
-                ' shown when the chart has no data.
+                ' An empty result clears the chart's DataSource and sets the text shown when the
+                ' chart has no data.
+                Me.ucTdyPieChartTask.DataSource = Nothing
                 Me.ucTdyPieChartTask.EmptyChartText = "chart data  unavailable"
             End If
 
