@@ -328,6 +328,50 @@ Public Class ReportTests
         End Using
     End Sub
 
+    Private Shared Sub wp_Raise(ByVal Control As Control, ByVal Method As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(Control, New Object() {e})
+    End Sub
+
+    ''' <summary>The charts under the container that still show hours of the given column.</summary>
+    Private Shared Function wf_Pies(ByVal Container As Control, ByVal Column As String) As IEnumerable(Of UltraChart)
+        Return wf_All(Container).OfType(Of UltraChart)().Where(Function(c) TypeOf c.DataSource Is DataTable AndAlso CType(c.DataSource, DataTable).Columns(0).ColumnName = Column AndAlso CType(c.DataSource, DataTable).Rows.Count > 0)
+    End Function
+
+    ''' <summary>
+    ''' Half hours show in the months' bars; once the entries are gone, Refresh leaves the pies
+    ''' without the old hours.
+    ''' </summary>
+    <Fact>
+    Public Sub MyDashboard_ShowsHalfHours_AndRefreshWithoutEntriesClearsThePies()
+        wp_Seed(3)
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmNoOfHours = 8.5 WHERE tmNoOfHours = 8 AND empID = 1")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmMyDashboard
+            lo_Form.Show()
+            wp_CheckMonths(lo_Form, 8.5)
+            clsDataStore.Access.DeleteStatement("DELETE FROM TimesheetDetail")
+            wp_Raise(lo_Form.pbRefresh, "OnClick", EventArgs.Empty)
+            Assert.Empty(wf_Pies(lo_Form, "Project"))
+            Assert.Empty(wf_Pies(lo_Form, "Task"))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LiteDashboard_ShowsHalfHours_AndRefreshWithoutEntriesClearsThePies()
+        wp_Seed(3)
+        lg_Edition = eEdition.Lite
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmNoOfHours = 8.5 WHERE tmNoOfHours = 8 AND empID = 1")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmLiteDashboard
+            lo_Form.Show()
+            wp_CheckMonths(lo_Form, 16.5)
+            clsDataStore.Access.DeleteStatement("DELETE FROM TimesheetDetail")
+            wp_Raise(lo_Form.pbRefresh, "OnClick", EventArgs.Empty)
+            Assert.Empty(wf_Pies(lo_Form, "Project"))
+            Assert.Empty(wf_Pies(lo_Form, "Task"))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrganizationMIS_DateFilterMenu_RedrawsAChartAndRefusesAGroup()
         wp_Seed(3)
