@@ -372,6 +372,16 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>The project manager, on a project of their own, is listed once.</summary>
+    <Fact>
+    Public Sub PMMIS_ListsEachEmployeeOnce()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmPMMIS
+            lo_Form.Show()
+            Assert.Equal({"<<All>>", "Administrator", "Bina"}, CType(lo_Form.cboEmployee.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("empName"))))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrganizationMIS_DateFilterMenu_RedrawsAChartAndRefusesAGroup()
         wp_Seed(3)
