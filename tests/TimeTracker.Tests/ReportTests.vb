@@ -382,6 +382,19 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>Dragging the custom search box by 5 points moves it by 5 points.</summary>
+    <Fact>
+    Public Sub RMMIS_DraggingTheCustomSearchBox_MovesItWithTheMouse()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmRMMIS
+            lo_Form.Show()
+            Dim lo_Start As Drawing.Point = lo_Form.uegbCustomSearch.Location
+            wp_Raise(lo_Form.uegbCustomSearch, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 5, 0))
+            wp_Raise(lo_Form.uegbCustomSearch, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 5, 0))
+            Assert.Equal(lo_Start + New Drawing.Size(5, 0), lo_Form.uegbCustomSearch.Location)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrganizationMIS_DateFilterMenu_RedrawsAChartAndRefusesAGroup()
         wp_Seed(3)
