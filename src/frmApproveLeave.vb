@@ -12,6 +12,7 @@ Public Class frmApproveLeave
     Dim wl_EmpID As Long
     Dim wl_StaticID As Long
     Dim wl_RowCount As Long
+    Dim wb_Saved As Boolean
     Dim wl_RlTypeUsrcID As Long
     Dim ws_EmpName As String
     Dim ws_LvName As String
@@ -109,6 +110,7 @@ Public Class frmApproveLeave
         Dim ws_Today As String
 
         Try
+            wb_Saved = False
             ws_Today = "'" & Format(Today, "yyyy-MM-dd") & "'"
             objTran.BeginTransaction()
             ' One transaction covers every listed row, so an exception in any row rolls back the
@@ -261,11 +263,12 @@ Public Class frmApproveLeave
                 End If
             Next
             objTran.CommitTransaction()
+            wb_Saved = True
 
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
-            ' wp_Edit handles its own failure, so the caller in btnSave_Click still clears and
-            ' refills the grid after a rollback.
+            ' wp_Edit handles its own failure; the caller in btnSave_Click clears and refills the
+            ' grid only after a commit.
             objTran.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -378,6 +381,7 @@ Public Class frmApproveLeave
         Try
             wp_Clear()
             wp_Fill()
+            wp_RowCount()
             grdAppLeave.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
@@ -393,9 +397,11 @@ Public Class frmApproveLeave
                 ' that chkAppAll relies on.
                 If wf_Isvalid() Then
                     wp_Edit()
-                    wp_Clear()
-                    wp_Fill()
-                    wp_RowCount()
+                    If wb_Saved Then
+                        wp_Clear()
+                        wp_Fill()
+                        wp_RowCount()
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -461,22 +467,21 @@ Public Class frmApproveLeave
                 Button1.Focus()
                 wl_StaticID = grdAppLeave.Item("AppStaticID", grdAppLeave.CurrentRow.Index).Value
                 Dim wdr_ListListIndex As DataRow = odt_Approve.Rows.Find(wl_StaticID)
-                ' This index into odt_Approve is also used as the grid row index. That holds only
-                ' while the grid shows rows in table order.
+                ' This index is into odt_Approve; the locks below are set on the grid's current row.
                 wl_index = odt_Approve.Rows.IndexOf(wdr_ListListIndex)
 
                 ' Approve and Reject are kept exclusive: ticking one locks the other cell, and
                 ' clearing it unlocks the other cell again.
                 If odt_Approve.Rows(wl_index).Item("Approve") = True Then
-                    grdAppLeave.Rows(wl_index).Cells("Reject").ReadOnly = True
+                    grdAppLeave.CurrentRow.Cells("Reject").ReadOnly = True
                 ElseIf odt_Approve.Rows(wl_index).Item("Approve") = False Then
-                    grdAppLeave.Rows(wl_index).Cells("Reject").ReadOnly = False
+                    grdAppLeave.CurrentRow.Cells("Reject").ReadOnly = False
                 End If
 
                 If odt_Approve.Rows(wl_index).Item("Reject") = True Then
-                    grdAppLeave.Rows(wl_index).Cells("Approve").ReadOnly = True
+                    grdAppLeave.CurrentRow.Cells("Approve").ReadOnly = True
                 ElseIf odt_Approve.Rows(wl_index).Item("Reject") = False Then
-                    grdAppLeave.Rows(wl_index).Cells("Approve").ReadOnly = False
+                    grdAppLeave.CurrentRow.Cells("Approve").ReadOnly = False
                 End If
 
                 ' A rejection needs a reason. The dialog edits odt_Approve directly through
