@@ -9,6 +9,7 @@ Public Class frmApproveExpense
     Dim wb_Modify As Boolean
     Dim wb_Delete As Boolean
     Dim odt_Approve As DataTable
+    Dim wb_Saved As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -43,6 +44,7 @@ Public Class frmApproveExpense
         Dim lo_Tran As New clsDataStore.Access.Transaction
         Dim ll_Status As Long
         Try
+            wb_Saved = False
             lo_Tran.BeginTransaction()
             For Each lo_Row As DataRow In odt_Approve.Rows
                 If lo_Row("Approve") = True Or lo_Row("Reject") = True Then
@@ -53,6 +55,7 @@ Public Class frmApproveExpense
                 End If
             Next
             lo_Tran.CommitTransaction()
+            wb_Saved = True
             MsgBox("Record Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "TimeTracker")
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
@@ -117,8 +120,10 @@ Public Class frmApproveExpense
             grdAppExpense.EndEdit()
             If grdAppExpense.Rows.Count > 0 AndAlso wf_Isvalid() Then
                 wp_Edit()
-                wp_Clear()
-                wp_Fill()
+                If wb_Saved Then
+                    wp_Clear()
+                    wp_Fill()
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TimeTracker")
