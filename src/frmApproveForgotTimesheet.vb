@@ -9,6 +9,7 @@ Public Class frmApproveForgotTimesheet
     Private wb_Modify As Boolean
     Private wb_Delete As Boolean
     Private odt_Approve As DataTable
+    Private wb_Saved As Boolean
 
     Private Function wf_Isvalid() As Boolean Implements IMaster.wf_Isvalid
         Try
@@ -44,12 +45,14 @@ Public Class frmApproveForgotTimesheet
     Private Sub wp_Edit() Implements IMaster.wp_Edit
         Dim objTran As New clsDataStore.Access.Transaction
         Try
+            wb_Saved = False
             objTran.BeginTransaction()
             For Each dr As DataRow In odt_Approve.Select("Approve = True OR Reject = True")
                 objTran.UpdateStatement("UPDATE ForgotTimesheetRequest SET ftrStatus_syscID = @p0, ftrStatusDate = @p1 WHERE ftrID = @p2", _
                     CLng(IIf(dr("Approve"), eSysChild.Approved, eSysChild.Rejected)), Format(Today, "yyyy-MM-dd"), dr("ftrID"))
             Next
             objTran.CommitTransaction()
+            wb_Saved = True
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             objTran.RollbackTransaction()
@@ -116,8 +119,10 @@ Public Class frmApproveForgotTimesheet
             BindingContext(odt_Approve).EndCurrentEdit()
             If wf_Isvalid() Then
                 wp_Edit()
-                wp_Clear()
-                wp_Fill()
+                If wb_Saved Then
+                    wp_Clear()
+                    wp_Fill()
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
