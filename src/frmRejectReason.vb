@@ -278,7 +278,7 @@ Public Class frmRejectReason
 
                 Call wp_Edit()
 
-                Me.Close()
+                If odt_SubTms.Rows.Find(wl_StaID) IsNot Nothing Then Me.Close()
 
             End If
 
