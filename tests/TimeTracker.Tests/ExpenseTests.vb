@@ -228,4 +228,18 @@ Public Class ExpenseTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RecordExpense_LinksOnlyTheEmployeesOwnDay()
+        wf_Setup()
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID) VALUES ('2024-03-04', 2), ('2024-03-04', 3)")
+        Using lo_Helper As New FormTestHelper, lo_Form As frmExpense = wf_OpenExpenses(eModules.My_Expense_Detail)
+            lo_Form.dtpExpDate.Value = #3/4/2024#
+            wp_FillLine(lo_Helper, 1, "20")
+            lo_Form.tsmiExpenseDetailsAdd.PerformClick()
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal("2 0,3 1", String.Join(",", clsDataStore.Access.FillStatement("SELECT empID || ' ' || expID FROM Timesheet ORDER BY empID").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+    End Sub
+
 End Class
