@@ -331,4 +331,22 @@ Public Class LeaveTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SubmitTimesheet_LinksAnApprovedOneDayLeaveToItsDay()
+        TestDatabase.Create()
+        Dim ll_Asha As Long = AddEmployee("Asha", 8, 0)
+        Dim ll_RlID As Long = Insert("INSERT INTO RequestLeave(empID, rlFromDate, rlToDate, rlStatus_syscID) VALUES(@p0, @p1, @p1, @p2)", ll_Asha, wd_Period.AddDays(2).ToString("yyyy-MM-dd"), eSysChild.Approved)
+        SignInAs(ll_Asha)
+        Using lo_Helper As New FormTestHelper With {.Answer = DialogResult.Yes}
+            Dim lo_Submit As New frmSubmitTimesheet
+            lo_Submit.Show()
+            lo_Submit.dtpFromDate.Value = wd_Period
+            lo_Submit.dtpToDate.Value = wd_Period.AddDays(6)
+            lo_Submit.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            lo_Submit.Close()
+        End Using
+        Assert.Equal(ll_RlID, CLng(clsDataStore.Access.GetSingleValue("SELECT rlID FROM Timesheet WHERE tmDate = @p0", wd_Period.AddDays(2).ToString("yyyy-MM-dd"))))
+    End Sub
+
 End Class
