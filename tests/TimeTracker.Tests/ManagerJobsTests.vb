@@ -443,4 +443,30 @@ Public Class ManagerJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ApproveTimesheet_RejectsTheDaysTickedInEachOfTwoPeriodsOnTheSameDates()
+        Seed()
+        Dim ll_Emil As Long = Submit("2024-03-04", "2024-03-05")
+        AddDay("2024-03-04", 8, ll_Emil) : AddDay("2024-03-05", 8, ll_Emil)
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(empID,stmDate,stmFromDate,stmToDate,stmNotes,stmStatus_syscID) VALUES(4,'2024-03-05','2024-03-04','2024-03-05','',4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) SELECT tmDate,4,8,(SELECT MAX(stmID) FROM SubmitTimesheet),4 FROM Timesheet")
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveTimesheet)
+            ' Emil's first day and Paul's second are rejected.
+            For li_Row As Integer = 0 To 1
+                Dim li_Keep As Integer = If(CStr(lo_Form.grdApp.Rows(li_Row).Cells("empName").Value) = "Emil", 1, 0)
+                lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
+                                                            f.txtRejectReason.Text = "Hours missing"
+                                                            f.clbRejectedDates.SetItemChecked(li_Keep, False)
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                ClickCell(lo_Form.grdApp, "Reject", li_Row)
+            Next
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal("3 5,3 4,4 4,4 5", Status("SELECT empID || ' ' || tmStatus_syscID FROM Timesheet ORDER BY empID, tmDate"))
+    End Sub
+
 End Class
