@@ -477,13 +477,13 @@ Public Class frmAdhocMonthView
             lblMonth.Text = lblMonth.Text.Substring(i + 1) & " - " & lsYear
             lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & lsYear
             ' When no appointment is selected, SelectedAppointments(0) throws, and the empty Catch
-            ' keeps the label taken from the active day. Otherwise the year comes from the
-            ' selected appointment and the month from the active day.
+            ' keeps the label taken from the active day. Otherwise the month and year come from
+            ' the selected appointment.
             lblMonth.Text = Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Month.ToString
             lsYear = Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Year
             i = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(i + 1) & " - " & lsYear
-            lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & lsYear
+            lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Month, True) & " " & lsYear
         Catch excError As Exception
 
         End Try
