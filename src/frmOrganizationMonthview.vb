@@ -381,7 +381,7 @@ Public Class frmOrganizationMonthview
             yr = UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Year
             Loc = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(Loc + 1) & " - " & yr
-            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & yr
+            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Month, True) & " " & yr
         Catch ex As Exception
 
         End Try
