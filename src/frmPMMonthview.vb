@@ -515,7 +515,7 @@ Public Class frmPMMonthview
             stryr = UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Year
             ix = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(ix + 1) & " - " & stryr
-            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & stryr
+            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Month, True) & " " & stryr
         Catch ex As Exception
         End Try
         Try
