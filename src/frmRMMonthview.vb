@@ -504,9 +504,7 @@ Partial Public Class frmRMMonthview
             wpt_Year = UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Year
             wi_Char = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(wi_Char + 1) & " - " & wpt_Year
-            ' The month comes from the active day, but the year comes from the selected
-            ' appointment.
-            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & wpt_Year
+            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Month, True) & " " & wpt_Year
 
         Catch ex As Exception
 
