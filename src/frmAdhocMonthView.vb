@@ -281,10 +281,8 @@ Public Class frmAdhocMonthView
             lvSelectDay = Me.uciMonthView.ActiveDay.Date
             lsMnth = lvSelectDay.AddMonths(loMonth)
             ' The target month is rebuilt as the first day of that month. For example, an active
-            ' day of 31 Mar 2022 gives AddMonths(-1) = 28 Feb 2022, which becomes the string
-            ' "1/Feb/2022" and is converted back into a Date. The result depends on the current
-            ' culture parsing that text.
-            lsMnth = liYear & "/" & Format(lsMnth, "MMM/yyyy")
+            ' day of 31 Mar 2022 gives AddMonths(-1) = 28 Feb 2022, which becomes 1 Feb 2022.
+            lsMnth = New Date(lsMnth.Year, lsMnth.Month, liYear)
             Me.UmvsMonthview.ScrollDayIntoView(lsMnth, True)
             ' ActiveDay must move before wl_Year and wi_Month are read below. The marks of the old
             ' month are still undone correctly because they come from the stored rows, not from
@@ -378,8 +376,8 @@ Public Class frmAdhocMonthView
             lvSelectDay = Me.uciMonthView.ActiveDay.Date
             lsMnth = lvSelectDay.AddMonths(loMonth)
             ' Same rebuild as in btnPrev, one month ahead. For example, 31 Jan 2022 gives 28 Feb
-            ' 2022, which becomes "1/Feb/2022".
-            lsMnth = liYear & "/" & Format(lsMnth, "MMM/yyyy")
+            ' 2022, which becomes 1 Feb 2022.
+            lsMnth = New Date(lsMnth.Year, lsMnth.Month, liYear)
             Me.UmvsMonthview.ScrollDayIntoView(lsMnth, True)
             Me.UmvsMonthview.CalendarInfo.ActiveDay = Me.UmvsMonthview.CalendarInfo.GetDay(lsMnth, True)
             wp_GetMonth()
