@@ -161,9 +161,7 @@ Public Class frmMonthView
             ' AddMonths clamps to the last valid day. For example, 31 Mar 2022 minus one month
             ' gives 28 Feb 2022, and the next line moves it to 1 Feb 2022.
             li_MonthDate = ActiveDay.AddMonths(Li_Count)
-            ' The first of the month is built as text and read back with CDate, so the result
-            ' depends on the current culture's date format and month names.
-            li_MonthDate = CDate(CStr(li_DateStart) & "/" & Format(li_MonthDate, "MMM/yyyy"))
+            li_MonthDate = New Date(li_MonthDate.Year, li_MonthDate.Month, li_DateStart)
 
             Me.UmvsMonthview.ScrollDayIntoView(li_MonthDate, True)
 
@@ -270,7 +268,7 @@ Public Class frmMonthView
             ' For example, 31 Jan 2022 plus one month clamps to 28 Feb 2022. The next line then
             ' moves it to the first of that month.
             li_MonthDate = ActiveDay.AddMonths(Li_Count)
-            li_MonthDate = CDate(CStr(li_DateStart) & "/" & Format(li_MonthDate, "MMM/yyyy"))
+            li_MonthDate = New Date(li_MonthDate.Year, li_MonthDate.Month, li_DateStart)
 
             Me.UmvsMonthview.ScrollDayIntoView(li_MonthDate, True)
 
