@@ -186,9 +186,8 @@ Public Class frmOrganizationMonthview
 
             ' AddMonths keeps the day where it can and otherwise clamps it, so the date is rebuilt
             ' as day 1 of the target month. For example, 31 Mar 2022 minus one month gives 28 Feb
-            ' 2022, and "1/Feb/2022" then gives 1 Feb 2022. The string is formatted and parsed
-            ' back with the current culture.
-            ld_NextDate = currentday & "/" & Format(ld_NextDate, "MMM/yyyy")
+            ' 2022, which then gives 1 Feb 2022.
+            ld_NextDate = New Date(ld_NextDate.Year, ld_NextDate.Month, currentday)
             UmvsMonthview.ScrollDayIntoView(ld_NextDate, True)
             ' ActiveDay must move before wp_GetMonth and before the year and month are read below.
             ' Otherwise the label and the queries would still use the old month.
@@ -283,8 +282,8 @@ Public Class frmOrganizationMonthview
             Dim ld_NextDate As DateTime = ld_CurrentDate.AddMonths(nextmonth)
 
             ' Same rebuild as in btnPrev_Click. For example, 31 Jan 2022 plus one month is clamped
-            ' to 28 Feb 2022 and becomes "1/Feb/2022".
-            ld_NextDate = currentday & "/" & Format(ld_NextDate, "MMM/yyyy")
+            ' to 28 Feb 2022 and becomes 1 Feb 2022.
+            ld_NextDate = New Date(ld_NextDate.Year, ld_NextDate.Month, currentday)
             UmvsMonthview.ScrollDayIntoView(ld_NextDate, True)
             UmvsMonthview.CalendarInfo.ActiveDay = UmvsMonthview.CalendarInfo.GetDay(ld_NextDate, True)
 
