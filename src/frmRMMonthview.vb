@@ -287,10 +287,9 @@ Partial Public Class frmRMMonthview
         Try
             Dim dt As Date = uciMonthView.ActiveDay.Date
             Dim dtnew As Date = dt.AddMonths(intVal)
-            ' The date is rebuilt as day 1 of the target month and parsed back with the current
-            ' culture. For example, 31 Mar minus one month clamps to 28 or 29 Feb, then becomes 1
-            ' Feb.
-            dtnew = CType(intDay & "/" & Format(dtnew, "MMM/yyyy"), Date)
+            ' The date is rebuilt as day 1 of the target month. For example, 31 Mar minus one
+            ' month clamps to 28 or 29 Feb, then becomes 1 Feb.
+            dtnew = New Date(dtnew.Year, dtnew.Month, intDay)
             UmvsMonthview.ScrollDayIntoView(dtnew, True)
             ' The active day must change before wp_GetMonth and before the year and month are read
             ' below. Otherwise the label and query would use the old month.
@@ -399,7 +398,7 @@ Partial Public Class frmRMMonthview
             Dim dtnew As Date = dtv.AddMonths(intVal)
             ' The date snaps to day 1 of the next month, the same way as in btnPrev_Click. For
             ' example, 31 Jan plus one month clamps to the end of Feb, then becomes 1 Feb.
-            dtnew = CType(intDay & "/" & Format(dtnew, "MMM/yyyy"), Date)
+            dtnew = New Date(dtnew.Year, dtnew.Month, intDay)
             UmvsMonthview.ScrollDayIntoView(dtnew, True)
             UmvsMonthview.CalendarInfo.ActiveDay = UmvsMonthview.CalendarInfo.GetDay(dtnew, True)
 
