@@ -558,6 +558,7 @@ Public Class frmAdhocMonthView
             Next
             tvAdhocMonthView.EndUpdate()
         Catch excError As Exception
+            tvAdhocMonthView.EndUpdate()
             MsgBox(excError.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
             ldrRowPro = Nothing
