@@ -422,6 +422,7 @@ Public Class frmOrganizationMonthview
             Next
             tvOrgMonthview.EndUpdate()
         Catch ex As Exception
+            tvOrgMonthview.EndUpdate()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
