@@ -548,8 +548,7 @@ Public Class frmPMMonthview
         Dim tdr_PMProj As DataRow()
         Dim treeEmpNod As TreeNode
         Try
-            ' BeginUpdate is paired with EndUpdate below. If an exception is raised between them,
-            ' EndUpdate is skipped.
+            ' BeginUpdate is paired with EndUpdate below, and with the one in Catch on an error.
             tvPMMonthview.BeginUpdate()
             ' Tags set here drive the tree selection: "PM" for the root, "P" plus PMID for
             ' projects, and the numeric employee id for employees.
@@ -588,6 +587,7 @@ Public Class frmPMMonthview
             tvPMMonthview.EndUpdate()
 
         Catch ex As Exception
+            tvPMMonthview.EndUpdate()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -631,6 +631,7 @@ Public Class frmPMMonthview
             Next
             tvPMMonthview.EndUpdate()
         Catch ex As Exception
+            tvPMMonthview.EndUpdate()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
