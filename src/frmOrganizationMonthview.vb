@@ -77,6 +77,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             ' Only days still Orange are reset. A holiday that became Green through leave is
@@ -205,6 +207,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             For Each DR As DataRow In odt_Holiday.Rows
@@ -298,6 +302,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             For Each DR As DataRow In odt_Holiday.Rows
