@@ -92,8 +92,8 @@ Partial Public Class frmPMTimesheetDetails
 
     End Sub
     ''' <summary>
-    ''' Standard edition variant. The project level matches the method above, but employees are
-    ''' every active employee, not only those assigned to the project.
+    ''' Standard edition variant. The project level matches the method above, but the only
+    ''' employee under each project is the signed-in user.
     ''' </summary>
     Private Sub wp_FillTreview_Standard()
 
@@ -142,9 +142,7 @@ Partial Public Class frmPMTimesheetDetails
                 tnChildNode.NodeFont = New Font("Verdana", 10, FontStyle.Bold)
                 Dim larrRows() = ldt_EmployeeTable.Select(" EmployeeID=" & gl_EmpID)
 
-                ' This loops over every employee row, not the filtered array, so each project node
-                ' gets the full active employee list.
-                For Each lrw_Employee In ldt_EmployeeTable.Rows
+                For Each lrw_Employee In larrRows
                     Dim tnTmpNode As TreeNode = tnChildNode.Nodes.Add(lrw_Employee("employeeID"))
                     tnTmpNode.Text = lrw_Employee("empName")
                     tnTmpNode.Tag = lrw_Employee("employeeID")
