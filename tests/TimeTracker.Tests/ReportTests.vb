@@ -223,6 +223,44 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub MyReport_ExpenseDetails_ShowsTwoLikeDetailLinesAsTwoRows()
+        wp_Seed(3)
+        clsDataStore.Access.InsertStatement("INSERT INTO ExpenseDetail(expID,exdType_usrcID,exdDescription,exdAmount) SELECT expID,exdType_usrcID,exdDescription,exdAmount FROM ExpenseDetail WHERE expID = (SELECT expID FROM Expense WHERE empID = 1 AND expDate = @p0)", wd_Today)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmMyReport
+            lo_Form.Show()
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 42)
+            Assert.Equal(2, lo_Form.grdReports.Rows.Count)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PMReport_ExpensesOfOneProject_AreListed()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmPMReport
+            lo_Form.Show()
+            lo_Form.cboProject.SelectedValue = 1L
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 51)
+            Assert.NotEqual(0, lo_Form.grdReports.Rows.Count)
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 52)
+            Assert.NotEqual(0, lo_Form.grdReports.Rows.Count)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationReport_Lite_TimeInOutOfOneEmployee()
+        wp_Seed(eEdition.Lite)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationReport
+            lo_Form.Show()
+            lo_Form.cboEmployee.SelectedValue = 2L
+            lo_Form.tvOrgReports.SelectedNode = wf_Node(lo_Form.tvOrgReports.Nodes, TreeNodeType.Report_Timesheet_TimeInOut)
+            Assert.Equal({"Bina"}, CType(lo_Form.grdReports.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Employee"))).Distinct())
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RMReport_ListsTheTeamsRows_HidesAColumn_Exports()
         wp_Seed(3)
         Using lo_Helper As New FormTestHelper, lo_Form As New frmRMReport
