@@ -348,6 +348,27 @@ Public Class ManagerJobsTests
     End Sub
 
     <Fact>
+    Public Sub PMMonthview_PrevAndNextMoveAMonthUnderAJapaneseLocale()
+        Seed()
+        SignIn(4)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+        Try
+            Using lo_Helper As New FormTestHelper
+                Dim lo_Form = Open(New frmPMMonthview)
+                Dim ld_Prev As Date = Today.AddMonths(-1)
+                lo_Form.btnPrev.PerformClick()
+                Assert.Equal(MonthName(ld_Prev.Month, True) & " " & ld_Prev.Year, lo_Form.lblMonth.Text)
+                lo_Form.btnNext.PerformClick()
+                Assert.Equal(MonthName(Today.Month, True) & " " & Today.Year, lo_Form.lblMonth.Text)
+                Assert.Empty(lo_Helper.Messages)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AdhocMonthView_ShowsAGroupMembersHours()
         Seed()
         Dim ld_First As New Date(Today.Year, Today.Month, 1)
