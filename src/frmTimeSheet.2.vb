@@ -55,7 +55,7 @@ Partial Public Class frmTimeSheet
             Dim sSQL As String
             oTrans.BeginTransaction()
             sSQL = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,tmNotes) " & _
-            "VALUES(" & sDate & "," & dOTHrs & "," & dNoofHrs & "," & gl_EmpID & ",'" & _
+            "VALUES(" & sDate & "," & dOTHrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & dNoofHrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & gl_EmpID & ",'" & _
             sNotes & "')"
             wl_TmID = oTrans.InsertStatement(sSQL)
             For Each odr_DataRow In odt_DayTable.Rows
@@ -66,7 +66,7 @@ Partial Public Class frmTimeSheet
                         "" & odr_DataRow("SubTaskID") & "," & _
                         "'" & FormatDateTime(odr_DataRow("FromTime"), DateFormat.ShortTime) & "'," & _
                         "'" & FormatDateTime(odr_DataRow("ToTime"), DateFormat.ShortTime) & "'," & _
-                        "" & odr_DataRow("TmdNoOfHours") & ",'" & _
+                        "" & Convert.ToString(odr_DataRow("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                         Convert.ToString(odr_DataRow("tmdtNotes")).Replace("'", "''") & "')"
                     oTrans.InsertStatement(sSQL)
                 End If
@@ -141,12 +141,12 @@ Partial Public Class frmTimeSheet
                             sSQL = "DELETE FROM OTReasonTimesheet WHERE tmID = " & wl_TmID
                             oTRans.DeleteStatement(sSQL)
                         Else
-                            sSQL = "UPDATE OTReasonTimesheet SET  ortHours = " & wd_OThrs & " " & _
+                            sSQL = "UPDATE OTReasonTimesheet SET  ortHours = " & wd_OThrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                         "WHERE tmID = " & wl_TmID
                             oTRans.UpdateStatement(sSQL)
 
                         End If
-                        sSQL = "UPDATE Timesheet SET tmOTHours = " & wd_OThrs & ", tmNoOfHours = " & wd_TotNoOfhrs & " " & _
+                        sSQL = "UPDATE Timesheet SET tmOTHours = " & wd_OThrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tmNoOfHours = " & wd_TotNoOfhrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                         "WHERE tmID = " & wl_TmID
                         oTRans.UpdateStatement(sSQL)
 
