@@ -211,19 +211,19 @@ Partial Public Class frmTimeSheet
                         If wl_TmID = 0 Then
 
                             ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID,rlID)" &
-                                     " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
+                                     " VALUES(" & ls_Date & "," & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_Hrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
                             ' The id returned for the new Timesheet row is what the detail inserts
                             ' below use as tmID.
                             wl_TmID = otrans.InsertStatement(ls_Sql)
 
                         Else
-                            ls_Sql = "UPDATE Timesheet SET tmOTHours = " & ldbl_Hrs2 & ", tmNoOfHours = " & ldbl_Hrs & ",hllID = " & wl_HllID & ", rlID = " & wl_ReqLeave &
+                            ls_Sql = "UPDATE Timesheet SET tmOTHours = " & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tmNoOfHours = " & ldbl_Hrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",hllID = " & wl_HllID & ", rlID = " & wl_ReqLeave &
                                    " WHERE tmID = " & wl_TmID
                             otrans.UpdateStatement(ls_Sql)
 
                             ' Overtime hours are kept the same in OTReasonTimesheet and on the
                             ' Timesheet row.
-                            ls_Sql = "UPDATE OTReasonTimesheet SET  ortHours = " & ldbl_Hrs2 & " WHERE tmID = " & wl_TmID
+                            ls_Sql = "UPDATE OTReasonTimesheet SET  ortHours = " & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE tmID = " & wl_TmID
                             otrans.UpdateStatement(ls_Sql)
 
                         End If
@@ -239,7 +239,7 @@ Partial Public Class frmTimeSheet
                                 ' string literal.
                                 ls_Note = ls_Note.Replace("'", "''")
                                 ls_Sql = " INSERT INTO TimeSheetDetail(tmID,PMID,WMID,tsID,stsID,TmdFromTime, TmdToTime,TmdNoOfHours,tmdtNotes)" &
-                                                     " VALUES(" & wl_TmID & "," & odr_Row.Item("ProjectID") & "," & "" & odr_Row.Item("WorkID") & "," & odr_Row.Item("TaskID") & "," & "" & odr_Row.Item("SubTaskID") & "," & "'" & FormatDateTime(odr_Row.Item("FromTime"), DateFormat.ShortTime) & "'," & "'" & FormatDateTime(odr_Row.Item("ToTime"), DateFormat.ShortTime) & "'," & "" & odr_Row.Item("TmdNoOfHours") & ",'" & ls_Note & "')"
+                                                     " VALUES(" & wl_TmID & "," & odr_Row.Item("ProjectID") & "," & "" & odr_Row.Item("WorkID") & "," & odr_Row.Item("TaskID") & "," & "" & odr_Row.Item("SubTaskID") & "," & "'" & FormatDateTime(odr_Row.Item("FromTime"), DateFormat.ShortTime) & "'," & "'" & FormatDateTime(odr_Row.Item("ToTime"), DateFormat.ShortTime) & "'," & "" & Convert.ToString(odr_Row.Item("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & ls_Note & "')"
                                 otrans.InsertStatement(ls_Sql)
                             End If
                         Next
@@ -397,16 +397,16 @@ Partial Public Class frmTimeSheet
                     If wl_TmID = 0 Then
 
                         ls_Sql = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,hllID,rlID)" &
-                                 " VALUES(" & ls_Date & "," & ldbl_Hrs2 & "," & ldbl_Hrs & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
+                                 " VALUES(" & ls_Date & "," & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_Hrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ObjectForm.gl_EmpID & "," & wl_HllID & "," & wl_ReqLeave & ")"
                         wl_TmID = otrans.InsertStatement(ls_Sql)
 
                     Else
 
-                        ls_Sql = "UPDATE Timesheet SET tmOTHours = " & ldbl_Hrs2 & ", tmNoOfHours = " & ldbl_Hrs & ",hllID = " & wl_HllID & ", rlID = " & wl_ReqLeave &
+                        ls_Sql = "UPDATE Timesheet SET tmOTHours = " & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tmNoOfHours = " & ldbl_Hrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",hllID = " & wl_HllID & ", rlID = " & wl_ReqLeave &
                                " WHERE tmID = " & wl_TmID
                         otrans.UpdateStatement(ls_Sql)
 
-                        ls_Sql = "UPDATE OTReasonTimesheet SET  ortHours = " & ldbl_Hrs2 & " WHERE tmID = " & wl_TmID
+                        ls_Sql = "UPDATE OTReasonTimesheet SET  ortHours = " & ldbl_Hrs2.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE tmID = " & wl_TmID
                         otrans.UpdateStatement(ls_Sql)
 
                     End If
@@ -418,7 +418,7 @@ Partial Public Class frmTimeSheet
                             ls_Note = odr_Row.Item("tmdtNotes")
                             ls_Note = ls_Note.Replace("'", "''")
                             ls_Sql = " INSERT INTO TimeSheetDetail(tmID,PMID,WMID,tsID,stsID,TmdFromTime, TmdToTime,TmdNoOfHours,tmdtNotes)" &
-                                                 " VALUES(" & wl_TmID & "," & odr_Row.Item("ProjectID") & "," & "" & odr_Row.Item("WorkID") & "," & odr_Row.Item("TaskID") & "," & "" & odr_Row.Item("SubTaskID") & "," & "'" & FormatDateTime(odr_Row.Item("FromTime"), DateFormat.ShortTime) & "'," & "'" & FormatDateTime(odr_Row.Item("ToTime"), DateFormat.ShortTime) & "'," & "" & odr_Row.Item("TmdNoOfHours") & ",'" & ls_Note & "')"
+                                                 " VALUES(" & wl_TmID & "," & odr_Row.Item("ProjectID") & "," & "" & odr_Row.Item("WorkID") & "," & odr_Row.Item("TaskID") & "," & "" & odr_Row.Item("SubTaskID") & "," & "'" & FormatDateTime(odr_Row.Item("FromTime"), DateFormat.ShortTime) & "'," & "'" & FormatDateTime(odr_Row.Item("ToTime"), DateFormat.ShortTime) & "'," & "" & Convert.ToString(odr_Row.Item("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & ls_Note & "')"
                             otrans.InsertStatement(ls_Sql)
                         End If
                     Next
