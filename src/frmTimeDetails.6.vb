@@ -301,7 +301,7 @@ Partial Public Class frmTimeDetails
                 End If
                 ' Saving the day of an approved forgot-timesheet request uses up the request.
                 If ws_ForGotTmsDate & "" <> "" AndAlso CDate(ws_ForGotTmsDate) = o_MonthView.CalendarInfo.ActiveDay.Date Then
-                    clsDataStore.Access.UpdateStatement("UPDATE ForgotTimesheetRequest SET ftrModifiedDate = @p0 WHERE empID = @p1", Format(ObjectForm.gdt_SQLDate, "yyyy-MM-dd"), wl_EmpID)
+                    clsDataStore.Access.UpdateStatement("UPDATE ForgotTimesheetRequest SET ftrModifiedDate = @p0 WHERE empID = @p1 AND ftrTimesheetDate = @p2", Format(ObjectForm.gdt_SQLDate, "yyyy-MM-dd"), wl_EmpID, Format(o_MonthView.CalendarInfo.ActiveDay.Date, "yyyy-MM-dd"))
                 End If
                 Me.Close()
             End If
