@@ -608,7 +608,7 @@ Partial Class frmRMTimesheetDetails
         Me.btnMnuLink.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuLink.BackgroundImage = My.Resources.Resources.more2022
         Me.btnMnuLink.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuLink.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuLink.ContextMenuStrip = Me.cmsLink
         Me.btnMnuLink.FlatAppearance.BorderSize = 0
         Me.btnMnuLink.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuLink.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -760,7 +760,7 @@ Partial Class frmRMTimesheetDetails
         Me.btnMnuFTP.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuFTP.BackgroundImage = My.Resources.Resources.more2022
         Me.btnMnuFTP.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuFTP.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuFTP.ContextMenuStrip = Me.cmsFTP
         Me.btnMnuFTP.FlatAppearance.BorderSize = 0
         Me.btnMnuFTP.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuFTP.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -874,7 +874,7 @@ Partial Class frmRMTimesheetDetails
         Me.btnMnuOTreason.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuOTreason.BackgroundImage = My.Resources.Resources.more2022
         Me.btnMnuOTreason.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsOTReason
         Me.btnMnuOTreason.FlatAppearance.BorderSize = 0
         Me.btnMnuOTreason.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuOTreason.FlatStyle = System.Windows.Forms.FlatStyle.Flat
