@@ -845,7 +845,7 @@ Partial Class frmAdhocTimesheet
         Me.btnMnuOTreason.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMnuOTreason.BackgroundImage = My.Resources.Resources.more2022
         Me.btnMnuOTreason.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsAttachment
+        Me.btnMnuOTreason.ContextMenuStrip = Me.cmsOTReason
         Me.btnMnuOTreason.FlatAppearance.BorderSize = 0
         Me.btnMnuOTreason.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
         Me.btnMnuOTreason.FlatStyle = System.Windows.Forms.FlatStyle.Flat
