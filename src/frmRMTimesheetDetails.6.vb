@@ -346,9 +346,9 @@ Partial Public Class frmRMTimesheetDetails
                     If (System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS")) = False Then
                         System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                     End If
-                    ' A file already copied is opened as is. Later changes to the DMS copy are not
-                    ' seen until the temp file is removed.
+                    ' A file already copied is copied over from the DMS before it is opened.
                     If (System.IO.File.Exists(ls_TempFilePath)) = True Then
+                        System.IO.File.Copy(ls_DestFilePath, ls_TempFilePath, True)
                         System.Diagnostics.Process.Start(ls_TempFilePath)
                     Else
                         System.IO.File.Copy(ls_DestFilePath, ls_TempFilePath)
