@@ -513,6 +513,7 @@ Partial Public Class frmRMTimesheetDetails
                     ' The file must be closed before Process.Start so the viewer can open it.
                     ftp_StreamSave.Flush()
                     ftp_StreamSave.Close()
+                    ftp_StreamSave = Nothing
 
                     System.Diagnostics.Process.Start(ls_TempFilePath)
                 End If
@@ -540,9 +541,12 @@ Partial Public Class frmRMTimesheetDetails
                 ftp_StreamRead.Close()
             End If
 
-            ' This covers a failure inside the copy loop. Closing a FileStream a second time after
-            ' the normal Close has no effect.
-            If Not ftp_StreamSave Is Nothing Then ftp_StreamSave.Close()
+            ' The file stream is still set here only when the copy did not finish, so that
+            ' partial file is removed.
+            If Not ftp_StreamSave Is Nothing Then
+                ftp_StreamSave.Close()
+                File.Delete(ls_TempFilePath)
+            End If
         End Try
     End Sub
     Private Sub grdFTP_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFTP.CellClick
