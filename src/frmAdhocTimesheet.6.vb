@@ -356,8 +356,9 @@ Partial Public Class frmAdhocTimesheet
                     End If
 
                     ' The local folder is kept per timesheet. If a file with the same name
-                    ' is already there, it is opened as it is and not copied again.
+                    ' is already there, it is copied over from the DMS before it is opened.
                     If System.IO.File.Exists(ls_LocalFile) Then
+                        File.Copy(ls_FilePath, ls_LocalFile, True)
                         Process.Start(ls_LocalFile)
                     Else
                         File.Copy(ls_FilePath, ls_LocalFile)
