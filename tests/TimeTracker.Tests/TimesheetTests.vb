@@ -168,6 +168,24 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub Timesheet_ShowsAnEntryWithoutNotes()
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES(@p0, @p1, 2)", Today.ToString("yyyy-MM-dd"), gl_EmpID)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours) VALUES(1, @p0, '09:00', '11:00', 2)", wl_TaskID)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal(1, lo_Form.udvDay.CalendarInfo.Appointments.Count)
+            Assert.Equal("Total hrs   2", lo_Form.lblTotal.Text)
+            ' Back to the day from the day before: the day is loaded again, by the other loader.
+            lo_Form.btnPrev.PerformClick()
+            lo_Form.btnNext.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal("Total hrs   2", lo_Form.lblTotal.Text)
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeDetails_RefusesAnEntryWithoutItsTaskOrOverlappingAnother()
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
