@@ -186,6 +186,29 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub Timesheet_SavesFractionalHoursWhereTheDecimalSeparatorIsAComma()
+        lg_Edition = eEdition.Online_Standard
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES(@p0, @p1, 1.5)", Today.ToString("yyyy-MM-dd"), gl_EmpID)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours, tmdtNotes) VALUES(1, @p0, '09:00', '10:30', 1.5, '')", wl_TaskID)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Try
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                lo_Form.btnNotes.PerformClick()
+                TypeKeys(lo_Form.uteNotes, "Review")
+                lo_Form.btnNotes.PerformClick()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            End Try
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Review", DayValue("tmNotes"))
+            Assert.Equal(1.5, CDbl(clsDataStore.Access.GetSingleValue("SELECT tmdNoOfHours FROM TimesheetDetail")))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeDetails_RefusesAnEntryWithoutItsTaskOrOverlappingAnother()
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
