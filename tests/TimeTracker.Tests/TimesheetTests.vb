@@ -209,6 +209,18 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub Timesheet_KeepsAddingOffWithoutTheAddRight()
+        clsDataStore.Access.UpdateStatement("UPDATE ProfileRights SET prCanAdd = @p0 WHERE profID = 8 AND modID = 1", False)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Assert.False(lo_Form.tsmAdd.Enabled)
+            Assert.False(lo_Form.btnAdd.Enabled)
+            Assert.True(lo_Form.btnNotes.Enabled)
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeDetails_RefusesAnEntryWithoutItsTaskOrOverlappingAnother()
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
