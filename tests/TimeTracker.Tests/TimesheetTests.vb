@@ -270,6 +270,27 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub TimeDetails_SavingAForgottenDayUsesUpOnlyThatDaysRequest()
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET empBackdtEntryDays = 1 WHERE empID = @p0", gl_EmpID)
+        For Each li_Day As Integer In {-3, -4}
+            clsDataStore.Access.InsertStatement("INSERT INTO ForgotTimesheetRequest(empID, ftrTimesheetDate, ftrStatus_syscID) VALUES(@p0, @p1, 6)", gl_EmpID, Today.AddDays(li_Day).ToString("yyyy-MM-dd"))
+        Next
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            For li_Day As Integer = 1 To 3
+                lo_Form.btnPrev.PerformClick()
+            Next
+            EnterTime(lo_Helper, "09:00", "10:00", wl_TaskID)
+            lo_Form.tsmAdd.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal(1.0, CDbl(DayValue("tmNoOfHours", -3)))
+            Assert.False(IsDBNull(clsDataStore.Access.GetSingleValue("SELECT ftrModifiedDate FROM ForgotTimesheetRequest WHERE ftrTimesheetDate = @p0", Today.AddDays(-3).ToString("yyyy-MM-dd"))))
+            Assert.True(IsDBNull(clsDataStore.Access.GetSingleValue("SELECT ftrModifiedDate FROM ForgotTimesheetRequest WHERE ftrTimesheetDate = @p0", Today.AddDays(-4).ToString("yyyy-MM-dd"))))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeDetails_StopsANewDayOfATrialEditionAtTheEntryCap()
         lg_Edition = eEdition.Standard
         For li_Day As Integer = 1 To CInt(gl_DataLock)
