@@ -574,7 +574,7 @@ Partial Public Class frmTimeDetails
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
