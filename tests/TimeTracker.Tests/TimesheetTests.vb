@@ -355,6 +355,37 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub TimeDetails_KeepsTheAttachmentsOfANewEntry()
+        Dim ls_Folder As String = IO.Path.GetDirectoryName(sl_INIPath)
+        lg_Edition = eEdition.Online_Standard
+        DMSEnable = True
+        DMSPath = ls_Folder
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            lo_Helper.WhenShown(Of frmTimeDetails)(Sub(f)
+                                                                     For Each ls_Name As String In {"agenda.txt", "minutes.txt"}
+                                                                         Dim ls_File As String = IO.Path.Combine(ls_Folder, ls_Name)
+                                                                         IO.File.WriteAllText(ls_File, ls_Name)
+                                                                         lo_Helper.WhenShown(Of frmAttachmentTimesheetDetail)(Sub(a)
+                                                                                                                                  a.txtFileName.Text = ls_File
+                                                                                                                                  a.btnOK.PerformClick()
+                                                                                                                              End Sub)
+                                                                         f.tsmiAttachmentAdd.PerformClick()
+                                                                     Next
+                                                                     Pick(f.cboTask, wl_TaskID)
+                                                                     f.btnSave.PerformClick()
+                                                                 End Sub)
+            lo_Form.tsmAdd.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Dim ls_TmdID As String = CStr(clsDataStore.Access.GetSingleValue("SELECT MAX(tmdID) FROM TimesheetDetail"))
+            Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM AttachmentTimesheetDetail WHERE tmdID = @p0", ls_TmdID)))
+            Assert.True(IO.File.Exists(IO.Path.Combine(ls_Folder, "TimeTracker_DMS", "Task", ls_TmdID, "agenda.txt")))
+            Assert.True(IO.File.Exists(IO.Path.Combine(ls_Folder, "TimeTracker_DMS", "Task", ls_TmdID, "minutes.txt")))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Timesheet_RecordsTheOvertimeReasonOfTheDay()
         lg_Edition = eEdition.Online_Standard
         clsDataStore.Access.UpdateStatement("UPDATE Employee SET empbasehrs = 1 WHERE empID = @p0", gl_EmpID)
