@@ -523,10 +523,10 @@ Partial Public Class frmAdhocTimesheet
             ' the message is shown and no request is made.
             If ls_FTPUserID <> "Not Defined" And ls_FTPPwd <> "Not Defined" And ls_FTPURL <> "Not Defined" Then
 
-                ls_LocalFile = wf_GetPathInFolder("C:\Temp\TimeTracker_DMS", ls_ViewFileName)
+                ls_LocalFile = wf_GetPathInFolder("C:\Temp\TimeTracker_DMS\" & wl_TmID, ls_ViewFileName)
 
-                If Not Directory.Exists("C:\Temp\TimeTracker_DMS") Then
-                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                If Not Directory.Exists(Path.GetDirectoryName(ls_LocalFile)) Then
+                    Directory.CreateDirectory(Path.GetDirectoryName(ls_LocalFile))
                 End If
 
                 If System.IO.File.Exists(ls_LocalFile) Then
