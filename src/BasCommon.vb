@@ -41,7 +41,7 @@ Module BasCommon
                     ow_Main = frmMainEnterprise
             End Select
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, gcs_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, gcs_ApplicationTitle)
         End Try
     End Sub
 
