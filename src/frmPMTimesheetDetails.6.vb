@@ -357,6 +357,10 @@ Partial Public Class frmPMTimesheetDetails
             End If
 
 
+            If Me.odt_DayTable.Rows.Count = 0 Then
+                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
+            Else
+            End If
             ' Rows.Find needs a primary key on odt_DayTable. It returns Nothing for an unknown
             ' key, and IndexOf(Nothing) gives -1, so the Exit Try below leaves wl_TmdID at its
             ' previous value.
@@ -365,10 +369,6 @@ Partial Public Class frmPMTimesheetDetails
             ' Exit Try jumps past End Try, so the cursor below is still restored to the arrow.
             If lo_Linket = -1 Then Exit Try
             wl_TmdID = Me.odt_DayTable.Rows(lo_Linket)("tmdID")
-            If Me.odt_DayTable.Rows.Count = 0 Then
-                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
-            Else
-            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
