@@ -273,9 +273,9 @@ Partial Public Class frmRMTimesheetDetails
             'Get the tmdID
             If ll_Index <> -1 Then
                 wl_TmdID = CLng(odt_DayTable.Rows(CInt(ll_Index)).Item("tmdID"))
-                If odt_DayTable.Rows.Count = 0 Then
-                    MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
-                End If
+            End If
+            If odt_DayTable.Rows.Count = 0 Then
+                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
             End If
 
         Catch ex As Exception
