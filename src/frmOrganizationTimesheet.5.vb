@@ -473,11 +473,11 @@ Partial Public Class frmOrganizationTimesheet
             ll_RowNo = odt_DayTable.Rows.IndexOf(odr_Row)
             If ll_RowNo <> -1 Then
                 wl_TmdID = odt_DayTable.Rows(ll_RowNo)("tmdID")
-                If odt_DayTable.Rows.Count = 0 Then
-                    MsgBox("Their is no Task!", MsgBoxStyle.Information, "TimeTracker")
-                Else
+            End If
+            If odt_DayTable.Rows.Count = 0 Then
+                MsgBox("Their is no Task!", MsgBoxStyle.Information, "TimeTracker")
+            Else
 
-                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
