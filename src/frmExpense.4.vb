@@ -570,6 +570,7 @@ Partial Public Class frmExpense
             Dim lfrm_Attachment As New frmAttachmentExpense
             lfrm_Attachment.ExpenseAttachment = odt_ExpAttmnt
             lfrm_Attachment.ShowDialog()
+            lfrm_Attachment.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
