@@ -119,6 +119,7 @@ Partial Public Class frmTimeSheet
                     Dim objAttachmentTimesheet As New frmAttachmentTimesheet
                     objAttachmentTimesheet.TimesheetID = wl_TmID
                     objAttachmentTimesheet.ShowDialog()
+                    objAttachmentTimesheet.Dispose()
                     ' ShowDialog blocks until the dialog closes, so the grid is refilled only
                     ' after any changes made in it. The count is refreshed after that.
                     wp_FillAttachment()
@@ -393,6 +394,7 @@ Partial Public Class frmTimeSheet
                         Dim objAttachmentTimesheet As New frmAttachmentTimesheet
                         objAttachmentTimesheet.TimesheetID = wl_TmID
                         objAttachmentTimesheet.ShowDialog()
+                        objAttachmentTimesheet.Dispose()
                         wp_FillAttachment()
                         wp_CountAtt()
                     End If
