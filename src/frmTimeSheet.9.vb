@@ -529,14 +529,13 @@ Partial Public Class frmTimeSheet
             ' nothing is downloaded.
             If lsp_UserName <> "Not Defined" And lsp_Password <> "Not Defined" And lsp_strUrl <> "Not Defined" Then
 
-                ls_LocalFile = wf_GetLocalFilePath(ls_ViewFileName)
+                ls_LocalFile = wf_GetLocalFilePath(System.IO.Path.Combine(CStr(wl_TmID), ls_ViewFileName))
                 ' The cache folder is created only after the name has passed the path check.
                 If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(ls_LocalFile)) = False Then
                     System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(ls_LocalFile))
                 End If
-                ' The local copy is keyed by file name only. An existing file is opened as it is,
-                ' without downloading again, and two timesheets with the same file name share one
-                ' local copy.
+                ' The local copy is kept per timesheet. An existing file is opened as it is,
+                ' without downloading again.
                 If System.IO.File.Exists(ls_LocalFile) = True Then
                     Diagnostics.Process.Start(ls_LocalFile)
                 Else
@@ -600,16 +599,15 @@ Partial Public Class frmTimeSheet
             lsp_Password = FTPPassword
             If lsp_UserName <> "Not Defined" And lsp_Password <> "Not Defined" And lsp_strUrl <> "Not Defined" Then
 
-                ls_LocalFile = wf_GetLocalFilePath(ls_ViewFileName)
-                If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                ls_LocalFile = wf_GetLocalFilePath(System.IO.Path.Combine("Task", CStr(wl_TmdID), ls_ViewFileName))
+                If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(ls_LocalFile)) = False Then
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(ls_LocalFile))
                 End If
                 If System.IO.File.Exists(ls_LocalFile) = True Then
                     Diagnostics.Process.Start(ls_LocalFile)
                 Else
-                    ' Same as the timesheet download, but under the Task folder keyed by wl_TmdID.
-                    ' It shares the same local cache folder, so file names can collide with
-                    ' timesheet files.
+                    ' Same as the timesheet download, but under the Task folder keyed by wl_TmdID,
+                    ' locally too.
                     lrp_FtpWebReq = CType(System.Net.WebRequest.Create(lsp_strUrl & "/TimeTracker_DMS/Task/" & wl_TmdID & "/" & ls_ViewFileName), Net.FtpWebRequest)
                     lrp_FtpWebReq.Credentials = New System.Net.NetworkCredential(lsp_UserName, lsp_Password)
                     lrp_FtpResp = CType(lrp_FtpWebReq.GetResponse, System.Net.FtpWebResponse)
