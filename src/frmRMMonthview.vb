@@ -304,6 +304,8 @@ Partial Public Class frmRMMonthview
 
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
@@ -411,6 +413,8 @@ Partial Public Class frmRMMonthview
 
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
