@@ -385,6 +385,27 @@ Public Class ManagerJobsTests
     End Sub
 
     <Fact>
+    Public Sub AdhocMonthView_DropsTheFirstMembersMarksForTheNext()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO AdhocEmployee(ateReportingMngr_EmpID,empID) VALUES(2,4)")
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 8)
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID) VALUES(@p0,4)", Format(ld_First.AddDays(1), "yyyy-MM-dd"))
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmAdhocMonthView)
+            Dim lo_Group As TreeNode = lo_Form.tvAdhocMonthView.Nodes(0).Nodes(1)
+            lo_Form.tvAdhocMonthView.SelectedNode = lo_Group.Nodes(0)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First).Appearance.FontData.Bold)
+            ' Paul's day is bold, Emil's no longer.
+            lo_Form.tvAdhocMonthView.SelectedNode = lo_Group.Nodes(1)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First.AddDays(1)).Appearance.FontData.Bold)
+            Assert.NotEqual(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First).Appearance.FontData.Bold)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RMMIS_ChartsTheTeamsHoursByProject()
         Seed()
         clsDataStore.Access.InsertStatement("INSERT INTO Project(PMID,PMName,empID,PMIsActive) VALUES(2,'Zeus',4,1)")
