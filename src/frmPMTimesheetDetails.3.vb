@@ -62,7 +62,7 @@ Partial Public Class frmPMTimesheetDetails
             End If
 
             For Each wdr_row In odt_DayTable.Rows
-                Dim wApp_Appointment As Infragistics.Win.UltraWinSchedule.Appointment = New Infragistics.Win.UltraWinSchedule.Appointment(CDate(wdr_row.Item("FromTime")), CDate(wdr_row.Item("ToTime")))
+                Dim wApp_Appointment As Infragistics.Win.UltraWinSchedule.Appointment = New Infragistics.Win.UltraWinSchedule.Appointment(umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(wdr_row.Item("FromTime")).TimeOfDay), umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(wdr_row.Item("ToTime")).TimeOfDay))
                 If (IsDBNull(wdr_row.Item("ProjectName")) = True) Then
                     wApp_Appointment.Subject = wdr_row.Item("TaskName") & vbCrLf & wdr_row.Item("SubTaskName") & vbCrLf & wdr_row.Item("WorkName")
                 Else
@@ -216,12 +216,13 @@ Partial Public Class frmPMTimesheetDetails
 
         Try
 
-            ' Leave (green) and holiday (orange) marks from the previous selection are reset here,
+            ' Leave (green), rejected (red) and holiday (orange) marks from the previous selection are reset here,
             ' while odt_alltable and odt_Holiday still hold the previous rows. Once the tables are
             ' cleared, those day looks can no longer be found.
             For Each wdr_row In odt_alltable.Rows
 
-                If UltraCalendarLook1.GetDayLook(wdr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(wdr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(wdr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(wdr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(wdr_row.Item("TmDate"), True).Tag = ""
                 End If
