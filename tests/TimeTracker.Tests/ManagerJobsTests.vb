@@ -308,6 +308,26 @@ Public Class ManagerJobsTests
     End Sub
 
     <Fact>
+    Public Sub PMTimesheetDetails_ADayNoLongerRejectedLosesItsRedWhenTheMonthComesBack()
+        Seed()
+        Dim ll_Stm As Long = Submit("2024-03-04", "2024-03-04")
+        AddDay("2024-03-04", 8, ll_Stm)
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 5")
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMTimesheetDetails)
+            lo_Form.tvPMTimesheet.SelectedNode = lo_Form.tvPMTimesheet.Nodes(0).Nodes(0).Nodes(0)
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal(Drawing.Color.Red, lo_Form.UltraCalendarLook1.GetDayLook(#3/4/2024#, True).Appearance.ForeColor)
+            ClickDay(lo_Form.umvmMonth, #4/4/2024#)
+            clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 6")
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal(Drawing.Color.Black, lo_Form.UltraCalendarLook1.GetDayLook(#3/4/2024#, True).Appearance.ForeColor)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AdhocTimesheet_ShowsAGroupMembersDay()
         Seed()
         clsDataStore.Access.InsertStatement("INSERT INTO AdhocProjectEmployee(empID,pmID) VALUES(2,1)")
