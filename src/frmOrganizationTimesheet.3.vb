@@ -71,12 +71,12 @@ Partial Public Class frmOrganizationTimesheet
         Dim lQry As String
         Dim row As DataRow
         Try
-            ' These loops undo last run's leave and holiday colours and tags. They read the old
-            ' tables, so they must run before those tables are cleared below. Red days are not
-            ' reset by these loops.
+            ' These loops undo last run's leave, rejected and holiday colours and tags. They read
+            ' the old tables, so they must run before those tables are cleared below.
             For Each row In odt_alltable.Rows
 
-                If UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(row("TmDate"), True).Tag = ""
 
@@ -202,7 +202,8 @@ Partial Public Class frmOrganizationTimesheet
             ' Must run before the Clear calls below, which drop the rows needed to find the
             ' coloured days.
             For Each row In odt_alltable.Rows
-                If UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(row("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(row("TmDate"), True).Tag = ""
                 End If
@@ -231,6 +232,8 @@ Partial Public Class frmOrganizationTimesheet
             lQry = "SELECT tmdate," & ClsFieldParser.FieldIsNull("lvid", "'0'") & " as lvID, " & ClsFieldParser.FieldIsNull("lvIncludeHoliday", "'0'") & " as lvIncludeHoliday ,tmStatus_SyscID,stmID ,lvType_SyscID, " & ClsFieldParser.FieldIsNull("lvname", "'0'") & "as lvname FROM (SELECT Timesheet.tmdate," & ClsFieldParser.FieldIsNull("RequestLeave.lvID", "Leave.lvID") & "as lvid , " & ClsFieldParser.FieldIsNull("l.lvIncludeHoliday", "leave.lvIncludeHoliday") & "as lvIncludeHoliday ,Timesheet.tmStatus_SyscID,Timesheet.stmID ,Timesheet.lvType_SyscID," & ClsFieldParser.FieldIsNull("l.lvname", "leave.lvname") & "as lvname FROM ((Timesheet LEFT JOIN Leave ON Timesheet.lvID = Leave.lvID) LEFT JOIN RequestLeave ON Timesheet.rlID = RequestLeave.rlID)  LEFT JOIN Leave as l On RequestLeave.lvID = l.lvID  WHERE Month(TmDate)=" & wi_Month & " AND Timesheet.empID=" & wl_EmpID & " AND Year(TmDate)=" & wl_Year & ")A ORDER By TmDate"
 
             Call clsDataStore.Access.FillStatement(lQry, odt_alltable)
+
+            umvmMonth.CalendarLook.DaysOfYearLook.Reset()
 
             For Each row In odt_alltable.Rows
 
