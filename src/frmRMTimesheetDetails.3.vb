@@ -55,7 +55,7 @@ Partial Public Class frmRMTimesheetDetails
 
             For Each dr In odt_DayTable.Rows
                 Dim calAppoint As Infragistics.Win.UltraWinSchedule.Appointment
-                calAppoint = New Infragistics.Win.UltraWinSchedule.Appointment(dr("FromTime"), dr("ToTime"))
+                calAppoint = New Infragistics.Win.UltraWinSchedule.Appointment(umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(dr("FromTime")).TimeOfDay), umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(dr("ToTime")).TimeOfDay))
                 If IsDBNull(dr("ProjectName")) = True Then
                     calAppoint.Subject = dr("TaskName") & ControlChars.CrLf & _
                                          dr("SubTaskName") & ControlChars.CrLf & _
@@ -206,7 +206,8 @@ Partial Public Class frmRMTimesheetDetails
         Try
             '//for removing the leave and holities
             For Each dr In odt_alltable.Rows
-                If Me.UltraCalendarLook1.GetDayLook(dr("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If Me.UltraCalendarLook1.GetDayLook(dr("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or Me.UltraCalendarLook1.GetDayLook(dr("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     Me.UltraCalendarLook1.GetDayLook(dr("TmDate"), True).Appearance.ForeColor = Color.Black
                     Me.UltraCalendarLook1.GetDayLook(dr("TmDate"), True).Tag = ""
                 End If
