@@ -16,10 +16,12 @@ Partial Public Class frmRMTimesheetDetails
         Dim lr_row As DataRow
         Try
             For Each lr_row In odt_alltable.Rows
-                ' Days turned green by the last leave pass go back to black with an empty tag.
+                ' Days turned green by the last leave pass, or red as rejected, go back to black
+                ' with an empty tag.
                 ' This must run before odt_alltable is cleared, because its rows are the only
                 ' record of which dates were marked.
-                If UltraCalendarLook1.GetDayLook(lr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(lr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(lr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(lr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(lr_row.Item("TmDate"), True).Tag = ""
                 End If
@@ -74,6 +76,8 @@ Partial Public Class frmRMTimesheetDetails
              & ")A ORDER By TmDate"
 
             clsDataStore.Access.FillStatement(ls_sql, odt_alltable)
+
+            umvmMonth.CalendarLook.DaysOfYearLook.Reset()
 
             For Each lr_row In odt_alltable.Rows
                 ' One Appearance instance is shared by every bold day in the month.
@@ -268,9 +272,10 @@ Partial Public Class frmRMTimesheetDetails
                 lstn_SubNode.Text = lrow_Row.Item("empName")
                 lstn_SubNode.Tag = lrow_Row.Item("empID")
             Next
-            tvRMTimesheet.EndUpdate()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            tvRMTimesheet.EndUpdate()
         End Try
 
     End Sub
