@@ -486,9 +486,9 @@ Partial Public Class frmRMTimesheetDetails
                    ls_FTPPswd <> "Not Defined" And _
                        ls_FTPURL <> "Not Defined" Then
 
-                ls_TempFilePath = wf_PathInFolder("C:\Temp\TimeTracker_DMS", ls_ViewFileName)
-                If Not System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") Then
-                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                ls_TempFilePath = wf_PathInFolder("C:\Temp\TimeTracker_DMS\" & wl_TmID, ls_ViewFileName)
+                If Not System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS\" & wl_TmID) Then
+                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS\" & wl_TmID)
                 End If
                 ' As with attachments, an existing temp file is opened without contacting the
                 ' server.
