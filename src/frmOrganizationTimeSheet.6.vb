@@ -37,7 +37,7 @@ Partial Public Class frmOrganizationTimesheet
                 If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
 
                 ' An existing temp file with this name is replaced by a fresh copy from the store
-                ' before it is opened. Attachment and FTP views share this temp folder.
+                ' before it is opened.
                 If System.IO.File.Exists(ls_TempPath) Then
 
                     System.IO.File.Copy(ls_FilePath, ls_TempPath, True)
@@ -177,9 +177,9 @@ Partial Public Class frmOrganizationTimesheet
             ls_FTPPassWord = FTPPassword
             If ls_FTPUserID <> "Not Defined" And ls_FTPPassWord <> "Not Defined" And ls_FTPUrlName <> "Not Defined" Then
 
-                If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
-                ' A file already in the temp folder is opened without contacting the server.
-                Dim ls_TempPath As String = wf_PathInFolder("C:\Temp\TimeTracker_DMS", ls_ViewFileName)
+                If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS\" & wl_TmID) = False Then System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS\" & wl_TmID)
+                ' A file already in the timesheet's temp folder is opened without contacting the server.
+                Dim ls_TempPath As String = wf_PathInFolder("C:\Temp\TimeTracker_DMS\" & wl_TmID, ls_ViewFileName)
                 If System.IO.File.Exists(ls_TempPath) Then
 
                     Process.Start(ls_TempPath)
