@@ -128,8 +128,8 @@ Partial Public Class frmAdhocTimesheet
 
                 For Each ldr_row In odt_DayTable.Rows
 
-                    Dim ap As New Infragistics.Win.UltraWinSchedule.Appointment(CDate(ldr_row.Item("FromTime")), _
-                        CDate(ldr_row.Item("ToTime")))
+                    Dim ap As New Infragistics.Win.UltraWinSchedule.Appointment(umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(ldr_row.Item("FromTime")).TimeOfDay), _
+                        umvmMonth.CalendarInfo.ActiveDay.Date.Add(CDate(ldr_row.Item("ToTime")).TimeOfDay))
 
                     If IsDBNull(ldr_row.Item("ProjectName")) Then
                         ap.Subject = ldr_row.Item("TaskName") & vbCrLf & _
@@ -353,7 +353,8 @@ Partial Public Class frmAdhocTimesheet
             'Date picker validation for getting timesheet entried for the selected month and selected employee
             For Each ldr_row In odt_alltable.Rows
 
-                If UltraCalendarLook1.GetDayLook(ldr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(ldr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(ldr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(ldr_row.Item("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(ldr_row.Item("TmDate"), True).Tag = ""
                 End If
