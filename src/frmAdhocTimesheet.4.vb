@@ -13,10 +13,11 @@ Partial Public Class frmAdhocTimesheet
         Dim dr As DataRow
         Try
             ' The rows still hold last month's dates, so these resets must run before the tables
-            ' are cleared below. Only days still Green (leave) or Orange (holiday) go back to
-            ' Black with an empty tag.
+            ' are cleared below. Only days still Green (leave), Red (rejected) or Orange (holiday)
+            ' go back to Black with an empty tag.
             For Each dr In odt_alltable.Rows
-                If UltraCalendarLook1.GetDayLook(dr.Item("TmDate"), True).Appearance.ForeColor = Color.Green Then
+                If UltraCalendarLook1.GetDayLook(dr.Item("TmDate"), True).Appearance.ForeColor = Color.Green _
+                Or UltraCalendarLook1.GetDayLook(dr.Item("TmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook1.GetDayLook(dr.Item("TmDate"), True).Appearance.ForeColor = Color.Black
                     UltraCalendarLook1.GetDayLook(dr.Item("TmDate"), True).Tag = ""
                 End If
@@ -51,6 +52,7 @@ Partial Public Class frmAdhocTimesheet
              " WHERE Month(TmDate)=" & wi_Month & " AND Timesheet.empID=" & _
              wl_EmpID & " AND Year(TmDate)=" & wl_Year & ")A ORDER By TmDate"
             clsDataStore.Access.FillStatement(ls_sql, odt_alltable)
+            umvmMonth.CalendarLook.DaysOfYearLook.Reset()
             For Each dr In odt_alltable.Rows
                 ' One Appearance object is shared by every day that has a timesheet row, so a
                 ' change to it affects all of them.
