@@ -225,6 +225,8 @@ Partial Public Class frmAdhocTimesheet
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            ofrm_TimeTracker.Dispose()
         End Try
     End Sub
 
