@@ -307,6 +307,8 @@ Partial Public Class frmTimeSheet
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            lo_Edit.Dispose()
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
