@@ -41,7 +41,7 @@ Module BasCommon
                     ow_Main = frmMainEnterprise
             End Select
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, gcs_ApplicationTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, gcs_ApplicationTitle)
         End Try
     End Sub
 
@@ -58,7 +58,8 @@ Module BasCommon
             osprocess.StartInfo = ostartinfo
 
             'start process
-            Process.Start(ostartinfo)
+            Dim oStarted As Process = Process.Start(ostartinfo)
+            If oStarted IsNot Nothing Then oStarted.Dispose()
 
             osprocess.Dispose()
             ostartinfo = Nothing

@@ -146,6 +146,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
             ' The holiday marks are undone the same way, through odt_Holiday, before that table is
@@ -182,6 +184,7 @@ Public Class frmAdhocMonthView
                 wl_EmpID = lvIsNumeric
                 wp_Fill()
                 odt_alltable.Clear()
+                UmvsMonthview.CalendarLook.DaysOfYearLook.Reset()
                 wl_Year = Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Year
                 wi_Month = Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month
                 ' Holidays must be painted before the leave loop below, because that loop tells a
@@ -278,10 +281,8 @@ Public Class frmAdhocMonthView
             lvSelectDay = Me.uciMonthView.ActiveDay.Date
             lsMnth = lvSelectDay.AddMonths(loMonth)
             ' The target month is rebuilt as the first day of that month. For example, an active
-            ' day of 31 Mar 2022 gives AddMonths(-1) = 28 Feb 2022, which becomes the string
-            ' "1/Feb/2022" and is converted back into a Date. The result depends on the current
-            ' culture parsing that text.
-            lsMnth = liYear & "/" & Format(lsMnth, "MMM/yyyy")
+            ' day of 31 Mar 2022 gives AddMonths(-1) = 28 Feb 2022, which becomes 1 Feb 2022.
+            lsMnth = New Date(lsMnth.Year, lsMnth.Month, liYear)
             Me.UmvsMonthview.ScrollDayIntoView(lsMnth, True)
             ' ActiveDay must move before wl_Year and wi_Month are read below. The marks of the old
             ' month are still undone correctly because they come from the stored rows, not from
@@ -296,6 +297,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
 
@@ -373,8 +376,8 @@ Public Class frmAdhocMonthView
             lvSelectDay = Me.uciMonthView.ActiveDay.Date
             lsMnth = lvSelectDay.AddMonths(loMonth)
             ' Same rebuild as in btnPrev, one month ahead. For example, 31 Jan 2022 gives 28 Feb
-            ' 2022, which becomes "1/Feb/2022".
-            lsMnth = liYear & "/" & Format(lsMnth, "MMM/yyyy")
+            ' 2022, which becomes 1 Feb 2022.
+            lsMnth = New Date(lsMnth.Year, lsMnth.Month, liYear)
             Me.UmvsMonthview.ScrollDayIntoView(lsMnth, True)
             Me.UmvsMonthview.CalendarInfo.ActiveDay = Me.UmvsMonthview.CalendarInfo.GetDay(lsMnth, True)
             wp_GetMonth()
@@ -386,6 +389,8 @@ Public Class frmAdhocMonthView
                 End If
                 If UltraCalendarLook2.GetDayLook(ldRowPrev("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True).Appearance.BackColor = Color.White
+                    CType(UltraCalendarLook2.GetDayLook(ldRowPrev("TmDate"), True), Infragistics.Shared.SubObjectBase).Tag = ""
                 End If
             Next
 
@@ -470,13 +475,13 @@ Public Class frmAdhocMonthView
             lblMonth.Text = lblMonth.Text.Substring(i + 1) & " - " & lsYear
             lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & lsYear
             ' When no appointment is selected, SelectedAppointments(0) throws, and the empty Catch
-            ' keeps the label taken from the active day. Otherwise the year comes from the
-            ' selected appointment and the month from the active day.
+            ' keeps the label taken from the active day. Otherwise the month and year come from
+            ' the selected appointment.
             lblMonth.Text = Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Month.ToString
             lsYear = Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Year
             i = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(i + 1) & " - " & lsYear
-            lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & lsYear
+            lblMonth.Text = MonthName(Me.UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Month, True) & " " & lsYear
         Catch excError As Exception
 
         End Try
@@ -553,6 +558,7 @@ Public Class frmAdhocMonthView
             Next
             tvAdhocMonthView.EndUpdate()
         Catch excError As Exception
+            tvAdhocMonthView.EndUpdate()
             MsgBox(excError.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
             ldrRowPro = Nothing

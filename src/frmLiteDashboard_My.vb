@@ -157,10 +157,11 @@ Public Class frmLiteDashboard_My
                 dt.Rows(0).Item("Task") = " - NONE - "
             End If
 
-            ' With no rows, only the empty text changes. The DataSource is left as it was.
+            ' With no rows, the DataSource is cleared and the empty text is set.
             If dt.Rows.Count > 0 Then
                 ucMnthPieChartTask.DataSource = dt
             Else
+                ucMnthPieChartTask.DataSource = Nothing
                 ucMnthPieChartTask.EmptyChartText = "chart data  unavailable"
             End If
             dt = Nothing
@@ -203,11 +204,12 @@ Public Class frmLiteDashboard_My
                 dt.Rows(0).Item("Project") = " - NONE - "
             End If
 
-            ' With no rows, only the empty text changes. The DataSource is left as it was.
+            ' With no rows, the DataSource is cleared and the empty text is set.
             If dt.Rows.Count > 0 Then
                 ucMnthPieChartProject.DataSource = dt
 
             Else
+                ucMnthPieChartProject.DataSource = Nothing
                 ucMnthPieChartProject.EmptyChartText = "chart data  unavailable"
             End If
             dt = Nothing
@@ -234,8 +236,7 @@ Public Class frmLiteDashboard_My
             dtdata.Columns.Add("TimesheetMonth", GetType(String))
             dtdata.Columns.Add("TimesheetYear", GetType(String))
             dtdata.Columns.Add("TimesheetMonthYear", GetType(String))
-            ' Hours is typed Long, so the monthly sums are held as whole numbers.
-            dtdata.Columns.Add("Hours", GetType(Long))
+            dtdata.Columns.Add("Hours", GetType(Double))
 
             Dim currFirstday As Date = Today.AddMonths(-12)
 
@@ -302,7 +303,7 @@ Public Class frmLiteDashboard_My
             chtTimesheet.DataBind()
             ' If all thirteen months sum to zero, the chart is unbound and shows its no-data text
             ' instead of empty bars.
-            Dim dblsum As Long = dtdata.Compute("SUM(Hours)", "")
+            Dim dblsum As Double = dtdata.Compute("SUM(Hours)", "")
             If dblsum = 0 Then chtTimesheet.DataSource = Nothing
 
         Catch ex As Exception

@@ -69,8 +69,12 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert LinkTimesheet off")
             End If
         Catch ex As Exception
-            ' Any error ends the loop, so rows after the failing one are not copied and the off
-            ' statement is skipped. Only the message text is shown.
+            ' Any error ends the loop, so rows after the failing one are not copied. The off
+            ' statement is still sent here. Only the message text is shown.
+            Try
+                ow_SQL.UpdateStatement("set identity_insert LinkTimesheet off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -129,6 +133,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -177,7 +185,7 @@ Partial Public Class frmMigrateAccess2SQL
                     ' is inserted unquoted as a number.
                     ml_ortHours = CDbl(dt_DT.Rows(i)("ortHours"))
 
-                    ms_str = "INSERT INTO OTReasonTimesheet(ortID,tmID,ortReason_usrcID,ortDescription, ortHours) VALUES(" & ml_ID & "," & ml_tmID & "," & ml_ortReason & ",'" & ms_ortDescription & "', " & ml_ortHours & ")"
+                    ms_str = "INSERT INTO OTReasonTimesheet(ortID,tmID,ortReason_usrcID,ortDescription, ortHours) VALUES(" & ml_ID & "," & ml_tmID & "," & ml_ortReason & ",'" & ms_ortDescription & "', " & ml_ortHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                     ow_SQL.UpdateStatement(ms_str)
 
                 Next
@@ -186,6 +194,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -235,6 +247,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Profile off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert Profile off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -342,6 +358,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -428,8 +448,8 @@ Partial Public Class frmMigrateAccess2SQL
                                         ",'" & ms_PMName & _
                                         "','" & ms_PMDescription & "'," & ms_PMStartDate & _
                                         ", " & ms_PMEndDate & ",'" & ms_PMNotes & "'," & _
-                                        ml_empID & "," & md_PMEstimatedHours & _
-                                        ", " & md_PMEstimatedCost & _
+                                        ml_empID & "," & md_PMEstimatedHours.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                        ", " & md_PMEstimatedCost.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                         "," & ml_PMIsActive & ")"
                     ow_SQL.UpdateStatement(ms_str)
 
@@ -439,6 +459,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Project off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert Project off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -546,6 +570,10 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
             End If
         Catch ex As Exception
+            Try
+                ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub

@@ -69,6 +69,7 @@ Public Class frmOrganizationMonthview
             ' has to run before the tables are cleared, because it finds the days through the
             ' previous rows' dates.
             For Each DR As DataRow In odt_alltable.Rows
+                UltraCalendarLook2.DaysOfYearLook.Item(CDate(DR("TmDate"))).Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.Default
                 If UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.Green Then
 
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
@@ -76,6 +77,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             ' Only days still Orange are reset. A holiday that became Green through leave is
@@ -185,9 +188,8 @@ Public Class frmOrganizationMonthview
 
             ' AddMonths keeps the day where it can and otherwise clamps it, so the date is rebuilt
             ' as day 1 of the target month. For example, 31 Mar 2022 minus one month gives 28 Feb
-            ' 2022, and "1/Feb/2022" then gives 1 Feb 2022. The string is formatted and parsed
-            ' back with the current culture.
-            ld_NextDate = currentday & "/" & Format(ld_NextDate, "MMM/yyyy")
+            ' 2022, which then gives 1 Feb 2022.
+            ld_NextDate = New Date(ld_NextDate.Year, ld_NextDate.Month, currentday)
             UmvsMonthview.ScrollDayIntoView(ld_NextDate, True)
             ' ActiveDay must move before wp_GetMonth and before the year and month are read below.
             ' Otherwise the label and the queries would still use the old month.
@@ -205,6 +207,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             For Each DR As DataRow In odt_Holiday.Rows
@@ -282,8 +286,8 @@ Public Class frmOrganizationMonthview
             Dim ld_NextDate As DateTime = ld_CurrentDate.AddMonths(nextmonth)
 
             ' Same rebuild as in btnPrev_Click. For example, 31 Jan 2022 plus one month is clamped
-            ' to 28 Feb 2022 and becomes "1/Feb/2022".
-            ld_NextDate = currentday & "/" & Format(ld_NextDate, "MMM/yyyy")
+            ' to 28 Feb 2022 and becomes 1 Feb 2022.
+            ld_NextDate = New Date(ld_NextDate.Year, ld_NextDate.Month, currentday)
             UmvsMonthview.ScrollDayIntoView(ld_NextDate, True)
             UmvsMonthview.CalendarInfo.ActiveDay = UmvsMonthview.CalendarInfo.GetDay(ld_NextDate, True)
 
@@ -298,6 +302,8 @@ Public Class frmOrganizationMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(DR("tmDate"), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(DR("TmDate"), True).Tag = ""
                 End If
             Next
             For Each DR As DataRow In odt_Holiday.Rows
@@ -380,7 +386,7 @@ Public Class frmOrganizationMonthview
             yr = UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Year
             Loc = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(Loc + 1) & " - " & yr
-            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & yr
+            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.SelectedAppointments(0).Day.Date.Month, True) & " " & yr
         Catch ex As Exception
 
         End Try
@@ -422,6 +428,7 @@ Public Class frmOrganizationMonthview
             Next
             tvOrgMonthview.EndUpdate()
         Catch ex As Exception
+            tvOrgMonthview.EndUpdate()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub

@@ -334,6 +334,8 @@ Partial Public Class frmPMTimesheetDetails
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            lo_TimeDetails.Dispose()
         End Try
     End Sub
     Private Sub udvDay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles udvDay.Click
@@ -355,6 +357,10 @@ Partial Public Class frmPMTimesheetDetails
             End If
 
 
+            If Me.odt_DayTable.Rows.Count = 0 Then
+                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
+            Else
+            End If
             ' Rows.Find needs a primary key on odt_DayTable. It returns Nothing for an unknown
             ' key, and IndexOf(Nothing) gives -1, so the Exit Try below leaves wl_TmdID at its
             ' previous value.
@@ -363,10 +369,6 @@ Partial Public Class frmPMTimesheetDetails
             ' Exit Try jumps past End Try, so the cursor below is still restored to the arrow.
             If lo_Linket = -1 Then Exit Try
             wl_TmdID = Me.odt_DayTable.Rows(lo_Linket)("tmdID")
-            If Me.odt_DayTable.Rows.Count = 0 Then
-                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
-            Else
-            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -416,10 +418,10 @@ Partial Public Class frmPMTimesheetDetails
                 If Not IO.Directory.Exists("C:\Temp\TimeTracker_DMS") Then
                     IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                 End If
-                ' A file of the same name already in C:\Temp\TimeTracker_DMS is opened as it is.
-                ' The copy only runs when no such file exists, so File.Copy never has to
-                ' overwrite.
+                ' A file of the same name already in C:\Temp\TimeTracker_DMS is replaced by a
+                ' fresh copy of the requested attachment before it is opened.
                 If IO.File.Exists("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value) Then
+                    System.IO.File.Copy(ls_File, "C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value, True)
                     ' Process.Start opens the local copy with whatever program the shell
                     ' associates with its extension.
                     Process.Start("C:\Temp\TimeTracker_DMS\" & grdAttachment.CurrentRow.Cells("atmFileName").Value)

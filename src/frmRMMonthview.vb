@@ -77,12 +77,12 @@ Partial Public Class frmRMMonthview
             wpt_query = Nothing
 
             lblMonth.Text = UmvsMonthview.CalendarInfo.ActiveDay.Month.ToString
-            Dim dtmCurrentDate As Date = Date.Now
+            Dim dtmCurrentDate As Date = UmvsMonthview.CalendarInfo.ActiveDay.Date
             Dim wpt_Year As String = dtmCurrentDate.Year
             Dim wi_Char As Integer = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(wi_Char + 1) & " - " & wpt_Year
             ' Only this last assignment stays on the label; the lines before it are overwritten.
-            ' The year here is taken from the clock, not from the active day.
+            ' The year here is taken from the active day.
             lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & wpt_Year
 
         Catch ex As Exception
@@ -157,7 +157,7 @@ Partial Public Class frmRMMonthview
         Try
             ' These reset loops work from the previous employee's rows, so they must run before
             ' the tables are cleared. Only days still showing a marker colour go back to DarkGray.
-            ' Red days keep their Tag.
+            ' Red days also lose their Tag and holiday back colour.
             For Each dr In odt_alltable.Rows
                 If UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.Green Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
@@ -165,6 +165,8 @@ Partial Public Class frmRMMonthview
                 End If
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
@@ -212,6 +214,7 @@ Partial Public Class frmRMMonthview
 
                 clsDataStore.Access.FillStatement(wpt_query, odt_alltable)
 
+                UltraCalendarLook2.DaysOfYearLook.Reset()
                 For Each dr In odt_alltable.Rows
 
                     Weekat.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
@@ -284,10 +287,9 @@ Partial Public Class frmRMMonthview
         Try
             Dim dt As Date = uciMonthView.ActiveDay.Date
             Dim dtnew As Date = dt.AddMonths(intVal)
-            ' The date is rebuilt as day 1 of the target month and parsed back with the current
-            ' culture. For example, 31 Mar minus one month clamps to 28 or 29 Feb, then becomes 1
-            ' Feb.
-            dtnew = CType(intDay & "/" & Format(dtnew, "MMM/yyyy"), Date)
+            ' The date is rebuilt as day 1 of the target month. For example, 31 Mar minus one
+            ' month clamps to 28 or 29 Feb, then becomes 1 Feb.
+            dtnew = New Date(dtnew.Year, dtnew.Month, intDay)
             UmvsMonthview.ScrollDayIntoView(dtnew, True)
             ' The active day must change before wp_GetMonth and before the year and month are read
             ' below. Otherwise the label and query would use the old month.
@@ -302,6 +304,8 @@ Partial Public Class frmRMMonthview
 
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
@@ -396,7 +400,7 @@ Partial Public Class frmRMMonthview
             Dim dtnew As Date = dtv.AddMonths(intVal)
             ' The date snaps to day 1 of the next month, the same way as in btnPrev_Click. For
             ' example, 31 Jan plus one month clamps to the end of Feb, then becomes 1 Feb.
-            dtnew = CType(intDay & "/" & Format(dtnew, "MMM/yyyy"), Date)
+            dtnew = New Date(dtnew.Year, dtnew.Month, intDay)
             UmvsMonthview.ScrollDayIntoView(dtnew, True)
             UmvsMonthview.CalendarInfo.ActiveDay = UmvsMonthview.CalendarInfo.GetDay(dtnew, True)
 
@@ -409,6 +413,8 @@ Partial Public Class frmRMMonthview
 
                 If UltraCalendarLook2.GetDayLook(CType(dr("tmDate"), Date), True).Appearance.ForeColor = Color.Red Then
                     UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.ForeColor = Color.DarkGray
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Appearance.BackColor = Color.White
+                    UltraCalendarLook2.GetDayLook(CType(dr("TmDate"), Date), True).Tag = ""
                 End If
             Next
 
@@ -501,9 +507,7 @@ Partial Public Class frmRMMonthview
             wpt_Year = UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Year
             wi_Char = InStr(1, lblMonth.Text, "-")
             lblMonth.Text = lblMonth.Text.Substring(wi_Char + 1) & " - " & wpt_Year
-            ' The month comes from the active day, but the year comes from the selected
-            ' appointment.
-            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.ActiveDay.Date.Month, True) & " " & wpt_Year
+            lblMonth.Text = MonthName(UmvsMonthview.CalendarInfo.SelectedAppointments.Item(0).Day.Date.Month, True) & " " & wpt_Year
 
         Catch ex As Exception
 
@@ -544,9 +548,10 @@ Partial Public Class frmRMMonthview
                 NodeCount.Tag = dr("empID")
             Next
 
-            tvRMMonthview.EndUpdate()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            tvRMMonthview.EndUpdate()
         End Try
 
     End Sub

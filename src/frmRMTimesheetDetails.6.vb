@@ -239,6 +239,8 @@ Partial Public Class frmRMTimesheetDetails
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        Finally
+            ldlg_TimeDetails.Dispose()
         End Try
     End Sub
 #End Region
@@ -271,9 +273,9 @@ Partial Public Class frmRMTimesheetDetails
             'Get the tmdID
             If ll_Index <> -1 Then
                 wl_TmdID = CLng(odt_DayTable.Rows(CInt(ll_Index)).Item("tmdID"))
-                If odt_DayTable.Rows.Count = 0 Then
-                    MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
-                End If
+            End If
+            If odt_DayTable.Rows.Count = 0 Then
+                MsgBox("Their is no Task!!!", MsgBoxStyle.Information, "TimeTracker")
             End If
 
         Catch ex As Exception
@@ -344,9 +346,9 @@ Partial Public Class frmRMTimesheetDetails
                     If (System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS")) = False Then
                         System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
                     End If
-                    ' A file already copied is opened as is. Later changes to the DMS copy are not
-                    ' seen until the temp file is removed.
+                    ' A file already copied is copied over from the DMS before it is opened.
                     If (System.IO.File.Exists(ls_TempFilePath)) = True Then
+                        System.IO.File.Copy(ls_DestFilePath, ls_TempFilePath, True)
                         System.Diagnostics.Process.Start(ls_TempFilePath)
                     Else
                         System.IO.File.Copy(ls_DestFilePath, ls_TempFilePath)
@@ -484,9 +486,9 @@ Partial Public Class frmRMTimesheetDetails
                    ls_FTPPswd <> "Not Defined" And _
                        ls_FTPURL <> "Not Defined" Then
 
-                ls_TempFilePath = wf_PathInFolder("C:\Temp\TimeTracker_DMS", ls_ViewFileName)
-                If Not System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") Then
-                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                ls_TempFilePath = wf_PathInFolder("C:\Temp\TimeTracker_DMS\" & wl_TmID, ls_ViewFileName)
+                If Not System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS\" & wl_TmID) Then
+                    Directory.CreateDirectory("C:\Temp\TimeTracker_DMS\" & wl_TmID)
                 End If
                 ' As with attachments, an existing temp file is opened without contacting the
                 ' server.
@@ -511,6 +513,7 @@ Partial Public Class frmRMTimesheetDetails
                     ' The file must be closed before Process.Start so the viewer can open it.
                     ftp_StreamSave.Flush()
                     ftp_StreamSave.Close()
+                    ftp_StreamSave = Nothing
 
                     System.Diagnostics.Process.Start(ls_TempFilePath)
                 End If
@@ -538,9 +541,12 @@ Partial Public Class frmRMTimesheetDetails
                 ftp_StreamRead.Close()
             End If
 
-            ' This covers a failure inside the copy loop. Closing a FileStream a second time after
-            ' the normal Close has no effect.
-            If Not ftp_StreamSave Is Nothing Then ftp_StreamSave.Close()
+            ' The file stream is still set here only when the copy did not finish, so that
+            ' partial file is removed.
+            If Not ftp_StreamSave Is Nothing Then
+                ftp_StreamSave.Close()
+                File.Delete(ls_TempFilePath)
+            End If
         End Try
     End Sub
     Private Sub grdFTP_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFTP.CellClick

@@ -119,7 +119,8 @@ Public Class frmTask : Implements ITransaction
 
         Catch ex As Exception
             lt_Trans.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            wl_TaskID = 0
+            Throw
         Finally
             ls_Task = Nothing
             ls_Desc = Nothing
@@ -175,6 +176,7 @@ Public Class frmTask : Implements ITransaction
                     wp_Fill()
                     MsgBox("Data Deleted Succesfully", MsgBoxStyle.Information, "TimeTracker")
                 Else
+                    lt_Trans.RollbackTransaction()
                     MsgBox("Task cannot be deleted " & vbCrLf & "Task already used in TimeSheet or SubTask", MsgBoxStyle.Critical, "TimeTracker")
                 End If
 
@@ -260,7 +262,7 @@ Public Class frmTask : Implements ITransaction
             MsgBox("Record Saved!", MsgBoxStyle.Information, "TimeTracker")
         Catch ex As Exception
             lt_Trans.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         Finally
             ls_Task = Nothing
             ls_Desc = Nothing
@@ -695,8 +697,8 @@ Public Class frmTask : Implements ITransaction
                 Else
                     wp_Edit()
                 End If
-                ' wp_Add and wp_Edit show their own errors and do not rethrow, so the form is
-                ' cleared and the list reloaded whether or not the save committed.
+                ' wp_Add and wp_Edit pass a failed save on, so the form is cleared and the list
+                ' reloaded only after a save that committed.
                 wp_Clear()
                 wp_Fill()
             End If
@@ -750,6 +752,7 @@ Public Class frmTask : Implements ITransaction
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
+            lo_TMForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -894,6 +897,7 @@ Public Class frmTask : Implements ITransaction
             lo_TMForm.StaticID = 0
             lo_TMForm.odt_TeamMembers = odt_TeamMembers
             lo_TMForm.ShowDialog()
+            lo_TMForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

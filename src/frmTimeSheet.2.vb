@@ -55,18 +55,18 @@ Partial Public Class frmTimeSheet
             Dim sSQL As String
             oTrans.BeginTransaction()
             sSQL = "INSERT INTO Timesheet(tmDate,tmOTHours,tmNoOfHours,empID,tmNotes) " & _
-            "VALUES(" & sDate & "," & dOTHrs & "," & dNoofHrs & "," & gl_EmpID & ",'" & _
+            "VALUES(" & sDate & "," & dOTHrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & dNoofHrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & gl_EmpID & ",'" & _
             sNotes & "')"
             wl_TmID = oTrans.InsertStatement(sSQL)
             For Each odr_DataRow In odt_DayTable.Rows
-                If odr_DataRow("TmID") = 0 Then
+                If odr_DataRow("TmID") = 0 AndAlso odr_DataRow("IsDeleted").Equals(False) Then
 
                     sSQL = " INSERT INTO TimeSheetDetail(tmID,PMID,WMID,tsID,stsID,TmdFromTime, TmdToTime,TmdNoOfHours,tmdtNotes) " & _
                         "VALUES(" & wl_TmID & "," & odr_DataRow("ProjectID") & "," & "" & odr_DataRow("WorkID") & "," & odr_DataRow("TaskID") & "," & _
                         "" & odr_DataRow("SubTaskID") & "," & _
                         "'" & FormatDateTime(odr_DataRow("FromTime"), DateFormat.ShortTime) & "'," & _
                         "'" & FormatDateTime(odr_DataRow("ToTime"), DateFormat.ShortTime) & "'," & _
-                        "" & odr_DataRow("TmdNoOfHours") & ",'" & _
+                        "" & Convert.ToString(odr_DataRow("TmdNoOfHours"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                         Convert.ToString(odr_DataRow("tmdtNotes")).Replace("'", "''") & "')"
                     oTrans.InsertStatement(sSQL)
                 End If
@@ -141,12 +141,12 @@ Partial Public Class frmTimeSheet
                             sSQL = "DELETE FROM OTReasonTimesheet WHERE tmID = " & wl_TmID
                             oTRans.DeleteStatement(sSQL)
                         Else
-                            sSQL = "UPDATE OTReasonTimesheet SET  ortHours = " & wd_OThrs & " " & _
+                            sSQL = "UPDATE OTReasonTimesheet SET  ortHours = " & wd_OThrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                         "WHERE tmID = " & wl_TmID
                             oTRans.UpdateStatement(sSQL)
 
                         End If
-                        sSQL = "UPDATE Timesheet SET tmOTHours = " & wd_OThrs & ", tmNoOfHours = " & wd_TotNoOfhrs & " " & _
+                        sSQL = "UPDATE Timesheet SET tmOTHours = " & wd_OThrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tmNoOfHours = " & wd_TotNoOfhrs.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                         "WHERE tmID = " & wl_TmID
                         oTRans.UpdateStatement(sSQL)
 
@@ -252,6 +252,7 @@ Partial Public Class frmTimeSheet
             Me.Close()
         Catch excp As Exception
             oTrans.RollbackTransaction()
+            MsgBox(excp.Message, MsgBoxStyle.Critical, "TimeTracker")
             odr_Row = Nothing
             odt_DetailTask = Nothing
         End Try

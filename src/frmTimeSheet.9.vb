@@ -327,15 +327,16 @@ Partial Public Class frmTimeSheet
             If ls_ModDate = ws_ForogotTmsDate Then
 
 
-                ' Stamps the server date on every forgot-timesheet request of the employee, not
-                ' only the request for the active day. Read with wp_ForgotTmsDate, a request
+                ' Stamps the server date on the employee's forgot-timesheet request for the active
+                ' day only. Read with wp_ForgotTmsDate, a request
                 ' stamped on server date D stays editable while gdt_SQLDate is D and is closed
                 ' from the next day on.
                 ls_Qry = "UPDATE ForgotTimesheetRequest " & _
                          " SET ftrModifiedDate = '" & Format(ObjectForm.gdt_SQLDate, "yyyy-MM-dd") & "'" & _
-                         " WHERE empID = " & ObjectForm.gl_EmpID
+                         " WHERE empID = " & ObjectForm.gl_EmpID & _
+                         " AND ftrTimesheetDate = @p0"
 
-                clsDataStore.Access.UpdateStatement(ls_Qry)
+                clsDataStore.Access.UpdateStatement(ls_Qry, Format(umvmMonth.CalendarInfo.ActiveDay.Date, "yyyy-MM-dd"))
             End If
 
         Catch ex As Exception
@@ -528,14 +529,13 @@ Partial Public Class frmTimeSheet
             ' nothing is downloaded.
             If lsp_UserName <> "Not Defined" And lsp_Password <> "Not Defined" And lsp_strUrl <> "Not Defined" Then
 
-                ls_LocalFile = wf_GetLocalFilePath(ls_ViewFileName)
+                ls_LocalFile = wf_GetLocalFilePath(System.IO.Path.Combine(CStr(wl_TmID), ls_ViewFileName))
                 ' The cache folder is created only after the name has passed the path check.
                 If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(ls_LocalFile)) = False Then
                     System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(ls_LocalFile))
                 End If
-                ' The local copy is keyed by file name only. An existing file is opened as it is,
-                ' without downloading again, and two timesheets with the same file name share one
-                ' local copy.
+                ' The local copy is kept per timesheet. An existing file is opened as it is,
+                ' without downloading again.
                 If System.IO.File.Exists(ls_LocalFile) = True Then
                     Diagnostics.Process.Start(ls_LocalFile)
                 Else
@@ -554,6 +554,7 @@ Partial Public Class frmTimeSheet
                     Loop
                     lrp_Fstream.Flush()
                     lrp_Fstream.Close()
+                    lrp_Fstream = Nothing
                     Diagnostics.Process.Start(ls_LocalFile)
                 End If
             Else
@@ -569,8 +570,8 @@ Partial Public Class frmTimeSheet
         Catch ex As System.IO.IOException
             Throw ex
         Finally
-            ' Runs on failure too, so the response stream and the file stream are closed. Closing
-            ' the file stream again after the explicit Close in the normal path is allowed.
+            ' Runs on failure too, so the response stream and the file stream are closed. The file
+            ' stream is still set here only when the copy did not finish, so that file is removed.
             If lrp_Reader Is Nothing = False Then
                 lrp_Reader.Close()
             ElseIf sst Is Nothing = False Then
@@ -578,6 +579,7 @@ Partial Public Class frmTimeSheet
             End If
             If lrp_Fstream Is Nothing = False Then
                 lrp_Fstream.Close()
+                System.IO.File.Delete(ls_LocalFile)
             End If
         End Try
     End Sub
@@ -597,16 +599,15 @@ Partial Public Class frmTimeSheet
             lsp_Password = FTPPassword
             If lsp_UserName <> "Not Defined" And lsp_Password <> "Not Defined" And lsp_strUrl <> "Not Defined" Then
 
-                ls_LocalFile = wf_GetLocalFilePath(ls_ViewFileName)
-                If System.IO.Directory.Exists("C:\Temp\TimeTracker_DMS") = False Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\TimeTracker_DMS")
+                ls_LocalFile = wf_GetLocalFilePath(System.IO.Path.Combine("Task", CStr(wl_TmdID), ls_ViewFileName))
+                If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(ls_LocalFile)) = False Then
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(ls_LocalFile))
                 End If
                 If System.IO.File.Exists(ls_LocalFile) = True Then
                     Diagnostics.Process.Start(ls_LocalFile)
                 Else
-                    ' Same as the timesheet download, but under the Task folder keyed by wl_TmdID.
-                    ' It shares the same local cache folder, so file names can collide with
-                    ' timesheet files.
+                    ' Same as the timesheet download, but under the Task folder keyed by wl_TmdID,
+                    ' locally too.
                     lrp_FtpWebReq = CType(System.Net.WebRequest.Create(lsp_strUrl & "/TimeTracker_DMS/Task/" & wl_TmdID & "/" & ls_ViewFileName), Net.FtpWebRequest)
                     lrp_FtpWebReq.Credentials = New System.Net.NetworkCredential(lsp_UserName, lsp_Password)
                     lrp_FtpResp = CType(lrp_FtpWebReq.GetResponse, System.Net.FtpWebResponse)

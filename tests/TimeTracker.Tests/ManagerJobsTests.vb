@@ -308,6 +308,26 @@ Public Class ManagerJobsTests
     End Sub
 
     <Fact>
+    Public Sub PMTimesheetDetails_ADayNoLongerRejectedLosesItsRedWhenTheMonthComesBack()
+        Seed()
+        Dim ll_Stm As Long = Submit("2024-03-04", "2024-03-04")
+        AddDay("2024-03-04", 8, ll_Stm)
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 5")
+        SignIn(4)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmPMTimesheetDetails)
+            lo_Form.tvPMTimesheet.SelectedNode = lo_Form.tvPMTimesheet.Nodes(0).Nodes(0).Nodes(0)
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal(Drawing.Color.Red, lo_Form.UltraCalendarLook1.GetDayLook(#3/4/2024#, True).Appearance.ForeColor)
+            ClickDay(lo_Form.umvmMonth, #4/4/2024#)
+            clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmStatus_syscID = 6")
+            ClickDay(lo_Form.umvmMonth, #3/4/2024#)
+            Assert.Equal(Drawing.Color.Black, lo_Form.UltraCalendarLook1.GetDayLook(#3/4/2024#, True).Appearance.ForeColor)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AdhocTimesheet_ShowsAGroupMembersDay()
         Seed()
         clsDataStore.Access.InsertStatement("INSERT INTO AdhocProjectEmployee(empID,pmID) VALUES(2,1)")
@@ -348,6 +368,27 @@ Public Class ManagerJobsTests
     End Sub
 
     <Fact>
+    Public Sub PMMonthview_PrevAndNextMoveAMonthUnderAJapaneseLocale()
+        Seed()
+        SignIn(4)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+        Try
+            Using lo_Helper As New FormTestHelper
+                Dim lo_Form = Open(New frmPMMonthview)
+                Dim ld_Prev As Date = Today.AddMonths(-1)
+                lo_Form.btnPrev.PerformClick()
+                Assert.Equal(MonthName(ld_Prev.Month, True) & " " & ld_Prev.Year, lo_Form.lblMonth.Text)
+                lo_Form.btnNext.PerformClick()
+                Assert.Equal(MonthName(Today.Month, True) & " " & Today.Year, lo_Form.lblMonth.Text)
+                Assert.Empty(lo_Helper.Messages)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AdhocMonthView_ShowsAGroupMembersHours()
         Seed()
         Dim ld_First As New Date(Today.Year, Today.Month, 1)
@@ -359,6 +400,27 @@ Public Class ManagerJobsTests
             Assert.Equal(Format(ld_First, "yyyy-MM-dd") & " 8 Hrs ", Appointments(lo_Form.UmvsMonthview.CalendarInfo))
             lo_Form.btnNext.PerformClick()
             Assert.Equal(MonthName(ld_First.AddMonths(1).Month, True) & " " & ld_First.AddMonths(1).Year, lo_Form.lblMonth.Text)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdhocMonthView_DropsTheFirstMembersMarksForTheNext()
+        Seed()
+        clsDataStore.Access.InsertStatement("INSERT INTO AdhocEmployee(ateReportingMngr_EmpID,empID) VALUES(2,4)")
+        Dim ld_First As New Date(Today.Year, Today.Month, 1)
+        AddDay(Format(ld_First, "yyyy-MM-dd"), 8)
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID) VALUES(@p0,4)", Format(ld_First.AddDays(1), "yyyy-MM-dd"))
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmAdhocMonthView)
+            Dim lo_Group As TreeNode = lo_Form.tvAdhocMonthView.Nodes(0).Nodes(1)
+            lo_Form.tvAdhocMonthView.SelectedNode = lo_Group.Nodes(0)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First).Appearance.FontData.Bold)
+            ' Paul's day is bold, Emil's no longer.
+            lo_Form.tvAdhocMonthView.SelectedNode = lo_Group.Nodes(1)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First.AddDays(1)).Appearance.FontData.Bold)
+            Assert.NotEqual(Infragistics.Win.DefaultableBoolean.True, lo_Form.UltraCalendarLook2.DaysOfYearLook(ld_First).Appearance.FontData.Bold)
             Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
@@ -441,6 +503,32 @@ Public Class ManagerJobsTests
             Assert.Equal("2", Status("SELECT empReportingMngr_empID FROM Employee WHERE empLoginID = 'nora'"))
             Assert.Equal("Emil,Nora,Paul", String.Join(",", lo_Form.grdEmployee.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("empName").Value).OrderBy(Function(n) n)))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ApproveTimesheet_RejectsTheDaysTickedInEachOfTwoPeriodsOnTheSameDates()
+        Seed()
+        Dim ll_Emil As Long = Submit("2024-03-04", "2024-03-05")
+        AddDay("2024-03-04", 8, ll_Emil) : AddDay("2024-03-05", 8, ll_Emil)
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(empID,stmDate,stmFromDate,stmToDate,stmNotes,stmStatus_syscID) VALUES(4,'2024-03-05','2024-03-04','2024-03-05','',4)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) SELECT tmDate,4,8,(SELECT MAX(stmID) FROM SubmitTimesheet),4 FROM Timesheet")
+        SignIn(2)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form = Open(New frmApproveTimesheet)
+            ' Emil's first day and Paul's second are rejected.
+            For li_Row As Integer = 0 To 1
+                Dim li_Keep As Integer = If(CStr(lo_Form.grdApp.Rows(li_Row).Cells("empName").Value) = "Emil", 1, 0)
+                lo_Helper.WhenShown(Of frmRejectReason)(Sub(f)
+                                                            f.txtRejectReason.Text = "Hours missing"
+                                                            f.clbRejectedDates.SetItemChecked(li_Keep, False)
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                ClickCell(lo_Form.grdApp, "Reject", li_Row)
+            Next
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal("3 5,3 4,4 4,4 5", Status("SELECT empID || ' ' || tmStatus_syscID FROM Timesheet ORDER BY empID, tmDate"))
     End Sub
 
 End Class

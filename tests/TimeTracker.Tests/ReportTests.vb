@@ -223,6 +223,44 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub MyReport_ExpenseDetails_ShowsTwoLikeDetailLinesAsTwoRows()
+        wp_Seed(3)
+        clsDataStore.Access.InsertStatement("INSERT INTO ExpenseDetail(expID,exdType_usrcID,exdDescription,exdAmount) SELECT expID,exdType_usrcID,exdDescription,exdAmount FROM ExpenseDetail WHERE expID = (SELECT expID FROM Expense WHERE empID = 1 AND expDate = @p0)", wd_Today)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmMyReport
+            lo_Form.Show()
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 42)
+            Assert.Equal(2, lo_Form.grdReports.Rows.Count)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PMReport_ExpensesOfOneProject_AreListed()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmPMReport
+            lo_Form.Show()
+            lo_Form.cboProject.SelectedValue = 1L
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 51)
+            Assert.NotEqual(0, lo_Form.grdReports.Rows.Count)
+            lo_Form.tvMyReports.SelectedNode = wf_Node(lo_Form.tvMyReports.Nodes, 52)
+            Assert.NotEqual(0, lo_Form.grdReports.Rows.Count)
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationReport_Lite_TimeInOutOfOneEmployee()
+        wp_Seed(eEdition.Lite)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationReport
+            lo_Form.Show()
+            lo_Form.cboEmployee.SelectedValue = 2L
+            lo_Form.tvOrgReports.SelectedNode = wf_Node(lo_Form.tvOrgReports.Nodes, TreeNodeType.Report_Timesheet_TimeInOut)
+            Assert.Equal({"Bina"}, CType(lo_Form.grdReports.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Employee"))).Distinct())
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RMReport_ListsTheTeamsRows_HidesAColumn_Exports()
         wp_Seed(3)
         Using lo_Helper As New FormTestHelper, lo_Form As New frmRMReport
@@ -325,6 +363,73 @@ Public Class ReportTests
             wp_CheckPies(lo_Form, 10, 10)
             wp_CheckMonths(lo_Form, 16)
             Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    Private Shared Sub wp_Raise(ByVal Control As Control, ByVal Method As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(Control, New Object() {e})
+    End Sub
+
+    ''' <summary>The charts under the container that still show hours of the given column.</summary>
+    Private Shared Function wf_Pies(ByVal Container As Control, ByVal Column As String) As IEnumerable(Of UltraChart)
+        Return wf_All(Container).OfType(Of UltraChart)().Where(Function(c) TypeOf c.DataSource Is DataTable AndAlso CType(c.DataSource, DataTable).Columns(0).ColumnName = Column AndAlso CType(c.DataSource, DataTable).Rows.Count > 0)
+    End Function
+
+    ''' <summary>
+    ''' Half hours show in the months' bars; once the entries are gone, Refresh leaves the pies
+    ''' without the old hours.
+    ''' </summary>
+    <Fact>
+    Public Sub MyDashboard_ShowsHalfHours_AndRefreshWithoutEntriesClearsThePies()
+        wp_Seed(3)
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmNoOfHours = 8.5 WHERE tmNoOfHours = 8 AND empID = 1")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmMyDashboard
+            lo_Form.Show()
+            wp_CheckMonths(lo_Form, 8.5)
+            clsDataStore.Access.DeleteStatement("DELETE FROM TimesheetDetail")
+            wp_Raise(lo_Form.pbRefresh, "OnClick", EventArgs.Empty)
+            Assert.Empty(wf_Pies(lo_Form, "Project"))
+            Assert.Empty(wf_Pies(lo_Form, "Task"))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LiteDashboard_ShowsHalfHours_AndRefreshWithoutEntriesClearsThePies()
+        wp_Seed(3)
+        lg_Edition = eEdition.Lite
+        clsDataStore.Access.UpdateStatement("UPDATE Timesheet SET tmNoOfHours = 8.5 WHERE tmNoOfHours = 8 AND empID = 1")
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmLiteDashboard
+            lo_Form.Show()
+            wp_CheckMonths(lo_Form, 16.5)
+            clsDataStore.Access.DeleteStatement("DELETE FROM TimesheetDetail")
+            wp_Raise(lo_Form.pbRefresh, "OnClick", EventArgs.Empty)
+            Assert.Empty(wf_Pies(lo_Form, "Project"))
+            Assert.Empty(wf_Pies(lo_Form, "Task"))
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>The project manager, on a project of their own, is listed once.</summary>
+    <Fact>
+    Public Sub PMMIS_ListsEachEmployeeOnce()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmPMMIS
+            lo_Form.Show()
+            Assert.Equal({"<<All>>", "Administrator", "Bina"}, CType(lo_Form.cboEmployee.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("empName"))))
+        End Using
+    End Sub
+
+    ''' <summary>Dragging the custom search box by 5 points moves it by 5 points.</summary>
+    <Fact>
+    Public Sub RMMIS_DraggingTheCustomSearchBox_MovesItWithTheMouse()
+        wp_Seed(3)
+        Using lo_Helper As New FormTestHelper, lo_Form As New frmRMMIS
+            lo_Form.Show()
+            Dim lo_Start As Drawing.Point = lo_Form.uegbCustomSearch.Location
+            wp_Raise(lo_Form.uegbCustomSearch, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 5, 0))
+            wp_Raise(lo_Form.uegbCustomSearch, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 5, 0))
+            Assert.Equal(lo_Start + New Drawing.Size(5, 0), lo_Form.uegbCustomSearch.Location)
         End Using
     End Sub
 

@@ -168,6 +168,59 @@ Public Class TimesheetTests
     End Sub
 
     <Fact>
+    Public Sub Timesheet_ShowsAnEntryWithoutNotes()
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES(@p0, @p1, 2)", Today.ToString("yyyy-MM-dd"), gl_EmpID)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours) VALUES(1, @p0, '09:00', '11:00', 2)", wl_TaskID)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal(1, lo_Form.udvDay.CalendarInfo.Appointments.Count)
+            Assert.Equal("Total hrs   2", lo_Form.lblTotal.Text)
+            ' Back to the day from the day before: the day is loaded again, by the other loader.
+            lo_Form.btnPrev.PerformClick()
+            lo_Form.btnNext.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal("Total hrs   2", lo_Form.lblTotal.Text)
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Timesheet_SavesFractionalHoursWhereTheDecimalSeparatorIsAComma()
+        lg_Edition = eEdition.Online_Standard
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, tmNoOfHours) VALUES(@p0, @p1, 1.5)", Today.ToString("yyyy-MM-dd"), gl_EmpID)
+        clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tsID, tmdFromTime, tmdToTime, tmdNoOfHours, tmdtNotes) VALUES(1, @p0, '09:00', '10:30', 1.5, '')", wl_TaskID)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Try
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                lo_Form.btnNotes.PerformClick()
+                TypeKeys(lo_Form.uteNotes, "Review")
+                lo_Form.btnNotes.PerformClick()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            End Try
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+            Assert.Equal("Review", DayValue("tmNotes"))
+            Assert.Equal(1.5, CDbl(clsDataStore.Access.GetSingleValue("SELECT tmdNoOfHours FROM TimesheetDetail")))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Timesheet_KeepsAddingOffWithoutTheAddRight()
+        clsDataStore.Access.UpdateStatement("UPDATE ProfileRights SET prCanAdd = @p0 WHERE profID = 8 AND modID = 1", False)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            Assert.False(lo_Form.tsmAdd.Enabled)
+            Assert.False(lo_Form.btnAdd.Enabled)
+            Assert.True(lo_Form.btnNotes.Enabled)
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeDetails_RefusesAnEntryWithoutItsTaskOrOverlappingAnother()
         Using lo_Helper As New FormTestHelper
             Dim lo_Form As frmTimeSheet = OpenTimesheet()
@@ -212,6 +265,27 @@ Public Class TimesheetTests
             lo_Form.tsmAdd.PerformClick()
             Assert.Equal("The Task cannot be forward capture", lo_Helper.LastMessage)
             Assert.Equal(1L, Count("Timesheet"))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimeDetails_SavingAForgottenDayUsesUpOnlyThatDaysRequest()
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET empBackdtEntryDays = 1 WHERE empID = @p0", gl_EmpID)
+        For Each li_Day As Integer In {-3, -4}
+            clsDataStore.Access.InsertStatement("INSERT INTO ForgotTimesheetRequest(empID, ftrTimesheetDate, ftrStatus_syscID) VALUES(@p0, @p1, 6)", gl_EmpID, Today.AddDays(li_Day).ToString("yyyy-MM-dd"))
+        Next
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            For li_Day As Integer = 1 To 3
+                lo_Form.btnPrev.PerformClick()
+            Next
+            EnterTime(lo_Helper, "09:00", "10:00", wl_TaskID)
+            lo_Form.tsmAdd.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Assert.Equal(1.0, CDbl(DayValue("tmNoOfHours", -3)))
+            Assert.False(IsDBNull(clsDataStore.Access.GetSingleValue("SELECT ftrModifiedDate FROM ForgotTimesheetRequest WHERE ftrTimesheetDate = @p0", Today.AddDays(-3).ToString("yyyy-MM-dd"))))
+            Assert.True(IsDBNull(clsDataStore.Access.GetSingleValue("SELECT ftrModifiedDate FROM ForgotTimesheetRequest WHERE ftrTimesheetDate = @p0", Today.AddDays(-4).ToString("yyyy-MM-dd"))))
             lo_Form.Close()
         End Using
     End Sub
@@ -276,6 +350,37 @@ Public Class TimesheetTests
             lo_Form.tsmAdd.PerformClick()
             Assert.Empty(lo_Helper.Messages)
             Assert.Equal("plan.odt", clsDataStore.Access.GetSingleValue("SELECT ltmdFileName FROM LinkTimesheetDetail WHERE tmdID = (SELECT MAX(tmdID) FROM TimesheetDetail)"))
+            lo_Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimeDetails_KeepsTheAttachmentsOfANewEntry()
+        Dim ls_Folder As String = IO.Path.GetDirectoryName(sl_INIPath)
+        lg_Edition = eEdition.Online_Standard
+        DMSEnable = True
+        DMSPath = ls_Folder
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Form As frmTimeSheet = OpenTimesheet()
+            lo_Helper.WhenShown(Of frmTimeDetails)(Sub(f)
+                                                                     For Each ls_Name As String In {"agenda.txt", "minutes.txt"}
+                                                                         Dim ls_File As String = IO.Path.Combine(ls_Folder, ls_Name)
+                                                                         IO.File.WriteAllText(ls_File, ls_Name)
+                                                                         lo_Helper.WhenShown(Of frmAttachmentTimesheetDetail)(Sub(a)
+                                                                                                                                  a.txtFileName.Text = ls_File
+                                                                                                                                  a.btnOK.PerformClick()
+                                                                                                                              End Sub)
+                                                                         f.tsmiAttachmentAdd.PerformClick()
+                                                                     Next
+                                                                     Pick(f.cboTask, wl_TaskID)
+                                                                     f.btnSave.PerformClick()
+                                                                 End Sub)
+            lo_Form.tsmAdd.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+            Dim ls_TmdID As String = CStr(clsDataStore.Access.GetSingleValue("SELECT MAX(tmdID) FROM TimesheetDetail"))
+            Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM AttachmentTimesheetDetail WHERE tmdID = @p0", ls_TmdID)))
+            Assert.True(IO.File.Exists(IO.Path.Combine(ls_Folder, "TimeTracker_DMS", "Task", ls_TmdID, "agenda.txt")))
+            Assert.True(IO.File.Exists(IO.Path.Combine(ls_Folder, "TimeTracker_DMS", "Task", ls_TmdID, "minutes.txt")))
             lo_Form.Close()
         End Using
     End Sub
