@@ -1,5 +1,5 @@
 ''' <summary>
-''' FTP attachments (issues 6 and 7) against a real FTP server on this machine (Debian's
+''' FTP attachments against a real FTP server on this machine (Debian's
 ''' python3-pyftpdlib), which the control panel's FTP settings point at: a day's files and an
 ''' expense's files are uploaded, listed and deleted there.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 8: leave requests and their approval, the leave lists of the managers and the organization,
+''' Leave requests and their approval, the leave lists of the managers and the organization,
 ''' the approval of forgot-timesheet requests, and the detail forms the approval and submit forms open.
 ''' </summary>
 Public Class LeaveTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The organization's masters of issue 9: work, parameters, profile rights, the employee's edit and
+''' More of the organization's masters: work, parameters, profile rights, the employee's edit and
 ''' its pickers, the holiday list's employees and weekly offs, the task's team.
 ''' </summary>
 Public Class MastersTests

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinSchedule
 
 ''' <summary>
-''' The day timesheet (issue 6): frmTimeSheet opened as the menu opens it, its entries written
+''' The day timesheet: frmTimeSheet opened as the menu opens it, its entries written
 ''' through frmTimeDetails, the day's attachments and links, its overtime reason, and the locks.
 ''' </summary>
 Public Class TimesheetTests
