@@ -162,7 +162,7 @@ Partial Public Class frmEmployee
             Else
                 ll_empReportingMngr = CLng(cboReportingManager.SelectedValue)
             End If
-            If wl_ModID = 49 Then ll_empReportingMngr = ObjectForm.gl_EmpID ' The reporting manager's new employee reports to him.
+            If wl_ModID = eModules.ReportingManager_Master_Employee Then ll_empReportingMngr = ObjectForm.gl_EmpID ' The reporting manager's new employee reports to him.
 
             ls_empJoinDate = "'" & Format(dtpJoinDate.Value.Date, "yyyy-MM-dd") & "'"
 

@@ -459,7 +459,7 @@ Partial Public Class frmTimeSheet
     Private Sub tsmiRequest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiRequest.Click, tsmiRequestQl.Click, pbLeave.Click, lblLeave.Click
         Try
             Dim lo_Leave As New frmRequestLeave
-            lo_Leave.MdiParent = ow_Main : lo_Leave.LoadRequestLeave = 3 : lo_Leave.Show()
+            lo_Leave.MdiParent = ow_Main : lo_Leave.LoadRequestLeave = eModules.My_Leave_Request : lo_Leave.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
