@@ -68,11 +68,11 @@ Partial Public Class frmTimeSheet
                 wl_StmID = Val(lo_Row("stmID") & "")
                 wl_StatusID = Val(lo_Row("tmStatus_syscID") & "")
             Next
-            ' 4 submitted, 6 approved, 5 rejected; the status replaces the lock picture.
-            lblStatus.Visible = (wl_StatusID = 4)
-            lblStatusApproved.Visible = (wl_StatusID = 6)
-            lblStatusRejected.Visible = (wl_StatusID = 5)
-            If wl_StatusID >= 4 And wl_StatusID <= 6 Then picLock.Visible = False
+            ' The status replaces the lock picture.
+            lblStatus.Visible = (wl_StatusID = eSysChild.Submitted)
+            lblStatusApproved.Visible = (wl_StatusID = eSysChild.Approved)
+            lblStatusRejected.Visible = (wl_StatusID = eSysChild.Rejected)
+            If wl_StatusID >= eSysChild.Submitted And wl_StatusID <= eSysChild.Approved Then picLock.Visible = False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
@@ -210,7 +210,7 @@ Partial Public Class frmTimeSheet
         If umvmMonth.CalendarInfo.ActiveDay.Date < wdt_BackDate And wb_CanEdit = False And lblStatusRejected.Visible = False Then
             MsgBox("Timesheet is locked for backdated entry", MsgBoxStyle.Critical, "TimeTracker")
             Return True
-        ElseIf wl_StatusID = 4 Or wl_StatusID = 6 Then
+        ElseIf wl_StatusID = eSysChild.Submitted Or wl_StatusID = eSysChild.Approved Then
             MsgBox("Timesheet is already Submitted/Approved, hence cannot be modified", MsgBoxStyle.Critical, "TimeTracker")
             Return True
         End If
