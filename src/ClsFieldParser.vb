@@ -19,7 +19,7 @@ Public Class ClsFieldParser
     End Enum
 
     Private Shared Function wf_IsSQLServer() As Boolean
-        Return lg_LicenseType = 3 Or lg_Edition = 3 Or lg_Edition = 5
+        Return lg_LicenseType = eLicenseType.Online Or lg_Edition = eEdition.Enterprise Or lg_Edition = eEdition.Premium
     End Function
 
     ''' <summary>

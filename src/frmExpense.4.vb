@@ -269,7 +269,7 @@ Partial Public Class frmExpense
         cboProject.DisplayMember = "PMName"
         cboProject.ValueMember = "PMID"
         Select Case lg_Edition
-            Case 1, 2, 6, 8
+            Case eEdition.Lite, eEdition.Standard, eEdition.MyEdition, eEdition.Basic
                 cboProject.DataSource = clsDataStore.Access.FillStatement("SELECT PMID, PMName FROM Project WHERE PMIsActive = @p0 ORDER BY PMName", True)
             Case Else
                 cboProject.DataSource = clsDataStore.Access.FillStatement("SELECT Project.PMID, PMName FROM EmployeeProject LEFT JOIN Project ON EmployeeProject.pmID = Project.PMID WHERE EmployeeProject.empID = @p0 AND PMIsActive = @p1 ORDER BY PMName", gl_EmpID, True)
@@ -288,7 +288,7 @@ Partial Public Class frmExpense
         cboTask.DisplayMember = "tsName"
         cboTask.ValueMember = "tsID"
         Select Case lg_Edition
-            Case 1, 2, 8
+            Case eEdition.Lite, eEdition.Standard, eEdition.Basic
                 cboTask.DataSource = clsDataStore.Access.FillStatement("SELECT tsID, tsName FROM Task WHERE tsIsActive = @p0 ORDER BY tsName", True)
             Case Else
                 cboTask.DataSource = clsDataStore.Access.FillStatement("SELECT Task.tsID, tsName FROM EmployeeTask LEFT JOIN Task ON EmployeeTask.tsID = Task.tsID WHERE EmployeeTask.empID = @p0 AND tsIsActive = @p1 ORDER BY tsName", gl_EmpID, True)

@@ -61,7 +61,7 @@ Partial Public Class frmMyReport
             wp_CheckRightsOnLoad()
             wp_FillMyTree()
             ' As in the other report forms, the field chooser is offered in edition 3.
-            If lg_Edition = 3 Then tsmifieldchooser.Visible = True
+            If lg_Edition = eEdition.Enterprise Then tsmifieldchooser.Visible = True
 
             ' The pickers start on this month and stay disabled until a report filtered by date
             ' is chosen (wp_ShowReport).

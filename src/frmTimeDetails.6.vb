@@ -254,12 +254,12 @@ Partial Public Class frmTimeDetails
             utcTimeDetails.Tabs("Attachment").Visible = BasCommon.DMSEnable
             utcTimeDetails.Tabs("FTP").Visible = BasCommon.FTPEnable
             Select Case lg_Edition
-                Case 1, 2, 6, 8
+                Case eEdition.Lite, eEdition.Standard, eEdition.MyEdition, eEdition.Basic
                     utcTimeDetails.Tabs("Link").Visible = False
                     utcTimeDetails.Tabs("Attachment").Visible = False
                     utcTimeDetails.Tabs("FTP").Visible = False
                     utcTimeDetails.Tabs("OT").Visible = False
-                Case 4, 5
+                Case eEdition.Professional, eEdition.Premium
                     utcTimeDetails.Tabs("Link").Visible = False
                     utcTimeDetails.Tabs("FTP").Visible = False
                     utcTimeDetails.Tabs("OT").Visible = False
