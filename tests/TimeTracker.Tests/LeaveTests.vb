@@ -38,7 +38,7 @@ Public Class LeaveTests
     ''' <summary>
     ''' Opens frmRequestLeave as the menus do.
     ''' </summary>
-    Private Shared Function OpenRequestLeave(ByVal ModID As Integer) As frmRequestLeave
+    Private Shared Function OpenRequestLeave(ByVal ModID As eModules) As frmRequestLeave
         Dim lo_Form As New frmRequestLeave
         lo_Form.LoadRequestLeave = ModID
         lo_Form.Show()
@@ -79,7 +79,7 @@ Public Class LeaveTests
         Dim ll_Casual As Long = AddLeave(ll_Asha, 10)
         SignInAs(ll_Asha)
         Using lo_Helper As New FormTestHelper
-            Dim lo_Form As frmRequestLeave = OpenRequestLeave(3)
+            Dim lo_Form As frmRequestLeave = OpenRequestLeave(eModules.My_Leave_Request)
             Request(lo_Form, 1, 2, False)
             Request(lo_Form, 3, 3, True)
             Request(lo_Form, 5, 5, False)
@@ -109,7 +109,7 @@ Public Class LeaveTests
         Insert("INSERT INTO Timesheet(tmDate, empID, lvID, lvType_syscID) VALUES(@p0, @p1, @p2, 0)", wd_Month.AddDays(20), ll_Asha, ll_Casual)
         SignInAs(ll_Asha)
         Using lo_Helper As New FormTestHelper
-            Dim lo_Form As frmRequestLeave = OpenRequestLeave(3)
+            Dim lo_Form As frmRequestLeave = OpenRequestLeave(eModules.My_Leave_Request)
             Request(lo_Form, 4, 2, False)
             Assert.Equal("To Date should not be before From Date", lo_Helper.LastMessage)
             Request(lo_Form, 1, 3, False)
@@ -135,7 +135,7 @@ Public Class LeaveTests
         AddLeave(ll_Asha, 10)
         SignInAs(ll_Asha)
         Using lo_Helper As New FormTestHelper
-            Dim lo_Request As frmRequestLeave = OpenRequestLeave(3)
+            Dim lo_Request As frmRequestLeave = OpenRequestLeave(eModules.My_Leave_Request)
             Request(lo_Request, 1, 2, False)
             Request(lo_Request, 3, 3, True)
             Request(lo_Request, 4, 4, False)
@@ -206,7 +206,7 @@ Public Class LeaveTests
             Insert("INSERT INTO RequestLeave(empID, lvID, rlFromDate, rlToDate, rlStatus_syscID) VALUES(@p0, @p1, @p2, @p2, 4)", ll_Emp, AddLeave(ll_Emp, 5), wd_Month)
         Next
         Using lo_Helper As New FormTestHelper
-            For Each lo_Case In New Object()() {New Object() {ll_Ravi, 48, "Asha"}, New Object() {ll_Priya, 38, "Bala"}, New Object() {1L, 21, "Asha Bala"}}
+            For Each lo_Case In New Object()() {New Object() {ll_Ravi, eModules.ReportingManaer_Leave_Details, "Asha"}, New Object() {ll_Priya, eModules.ProjectManager_Leave_Details, "Bala"}, New Object() {1L, eModules.Organization_Leave_Details, "Asha Bala"}}
                 SignInAs(lo_Case(0))
                 Dim lo_Form As frmRequestLeave = OpenRequestLeave(lo_Case(1))
                 Assert.Equal(lo_Case(2), String.Join(" ", Cells(lo_Form.grdReqLeave, "Employee").OrderBy(Function(s) s)))

@@ -26,7 +26,7 @@ Public Class ManagerJobsTests
 
     ''' <summary>Emil's day: hours on Coding in Apollo (or the given project), in a submitted period when StmID is above 0.</summary>
     Private Shared Sub AddDay(ByVal Day As String, ByVal Hours As Double, Optional ByVal StmID As Long = 0, Optional ByVal PMID As Long = 1)
-        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) VALUES(@p0,3,@p1,@p2,@p3)", Day, Hours, StmID, If(StmID > 0, 4, 0))
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate,empID,tmNoOfHours,stmID,tmStatus_syscID) VALUES(@p0,3,@p1,@p2,@p3)", Day, Hours, StmID, If(StmID > 0, eSysChild.Submitted, 0))
         clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID,PMID,tsID,tmdFromTime,tmdToTime,tmdNoOfHours) VALUES((SELECT MAX(tmID) FROM Timesheet),@p2,1,'09:00',@p0,@p1)", Format(9 + Hours, "00") & ":00", Hours, PMID)
     End Sub
 
@@ -36,7 +36,7 @@ Public Class ManagerJobsTests
     End Function
 
     ''' <summary>Signs the employee in as the login form does, under a main window.</summary>
-    Private Shared Sub SignIn(ByVal EmpID As Long, Optional ByVal Edition As Long = 1)
+    Private Shared Sub SignIn(ByVal EmpID As Long, Optional ByVal Edition As Long = eEdition.Lite)
         Dim ldr_Emp As DataRow = clsDataStore.Access.FillStatement("SELECT empName, profID FROM Employee WHERE empID = @p0", EmpID).Rows(0)
         gl_EmpID = EmpID : gl_ProfileID = ldr_Emp("profID") : gs_EmpName = ldr_Emp("empName")
         gdt_SQLDate = Today

@@ -30,7 +30,7 @@ Public Class OrganizationTests
     Public Sub Project_WithItsTeam_IsSavedEditedAndDeleted()
         wf_Setup(eEdition.Professional)
         Using lo_Helper As New FormTestHelper, lo_Form As New frmProject
-            lo_Form.LoadProject = 13
+            lo_Form.LoadProject = eModules.Organization_Master_Project
             lo_Form.Show()
             lo_Form.txtProjectName.Text = "Alpha"
             lo_Form.cboproManager.SelectedValue = 2L
@@ -78,7 +78,7 @@ Public Class OrganizationTests
     Public Sub Project_KeepsWholeEstimatesWrittenWithAThousandsSeparator()
         wf_Setup(eEdition.Professional)
         Using lo_Helper As New FormTestHelper, lo_Form As New frmProject
-            lo_Form.LoadProject = 13
+            lo_Form.LoadProject = eModules.Organization_Master_Project
             lo_Form.Show()
             lo_Form.txtProjectName.Text = "Alpha"
             lo_Form.cboproManager.SelectedValue = 2L
@@ -234,7 +234,7 @@ Public Class OrganizationTests
         clsDataStore.Access.InsertStatement("INSERT INTO Task(tsID, tsName, tsIsActive) VALUES (1, 'Design', 1)")
         Using lo_Helper As New FormTestHelper
             Using lo_Form As New frmProject
-                lo_Form.LoadProject = 13
+                lo_Form.LoadProject = eModules.Organization_Master_Project
                 lo_Form.Show()
                 lo_Form.txtEstimatedHours.Text = "many"
                 lo_Form.dtpStartDate.Value = #3/10/2024#
@@ -313,7 +313,7 @@ Public Class OrganizationTests
         clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvID, lvName, lvIsActive, lvNoOfDays) VALUES (1, 'Casual', 1, 10)")
         clsDataStore.Access.InsertStatement("INSERT INTO EmployeeLeave(empID, lvID, elvDays) VALUES (2, 1, 10)")
         Using lo_Helper As New FormTestHelper
-            Dim lo_Project As New frmProject With {.LoadProject = 13}
+            Dim lo_Project As New frmProject With {.LoadProject = eModules.Organization_Master_Project}
             Assert.Equal("Project cannot be deleted " & vbCrLf & "Project already used in TimeSheet", wf_DeleteFirst(lo_Helper, lo_Project, lo_Project.grdProject, lo_Project.btnDelete))
             ' Build (the list's first task) has the subtask Roof.
             Dim lo_Task As New frmTask
