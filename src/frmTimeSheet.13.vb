@@ -230,10 +230,10 @@ Partial Public Class frmTimeSheet
     ''' </summary>
     Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click, btnNext.Click, btnPreMonth.Click, btnNxtMnth.Click
         Try
-            If sender Is btnPrev Then umvmMonth.PerformAction(CType(12, MonthViewMulti.MonthViewMultiAction))
-            If sender Is btnNext Then umvmMonth.PerformAction(CType(13, MonthViewMulti.MonthViewMultiAction))
-            If sender Is btnPreMonth Then umvmMonth.PerformAction(CType(16, MonthViewMulti.MonthViewMultiAction))
-            If sender Is btnNxtMnth Then umvmMonth.PerformAction(CType(17, MonthViewMulti.MonthViewMultiAction))
+            If sender Is btnPrev Then umvmMonth.PerformAction(MonthViewMulti.MonthViewMultiAction.PreviousDay)
+            If sender Is btnNext Then umvmMonth.PerformAction(MonthViewMulti.MonthViewMultiAction.NextDay)
+            If sender Is btnPreMonth Then umvmMonth.PerformAction(MonthViewMulti.MonthViewMultiAction.PreviousMonth)
+            If sender Is btnNxtMnth Then umvmMonth.PerformAction(MonthViewMulti.MonthViewMultiAction.NextMonth)
             wp_LoadDay()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
