@@ -93,15 +93,15 @@ Public Class ReportTests
     ''' The spreadsheet's header row and data rows; the file is removed.
     ''' </summary>
     Private Shared Function wf_Sheet(ByVal FileName As String) As List(Of List(Of String))
-        Dim ll_Rows As New List(Of List(Of String))
+        Dim lo_Rows As New List(Of List(Of String))
         Using lo_Stream = IO.File.OpenRead(FileName)
             Dim lo_Sheet = New NPOI.HSSF.UserModel.HSSFWorkbook(lo_Stream).GetSheetAt(0)
             For li_Row As Integer = 0 To lo_Sheet.LastRowNum
-                ll_Rows.Add(lo_Sheet.GetRow(li_Row).Cells.Select(Function(c) c.ToString()).ToList())
+                lo_Rows.Add(lo_Sheet.GetRow(li_Row).Cells.Select(Function(c) c.ToString()).ToList())
             Next
         End Using
         IO.File.Delete(FileName)
-        Return ll_Rows
+        Return lo_Rows
     End Function
 
     ''' <summary>
@@ -124,9 +124,9 @@ Public Class ReportTests
         Dim ls_File As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
         wp_WhenSaveDialog(ls_File)
         CType(lo_Tools.Items.OfType(Of ToolStripDropDownButton)().First(Function(b) b.Text = "Export To Excel").DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Save As"), ToolStripMenuItem).PerformClick()
-        Dim ll_Sheet = wf_Sheet(ls_File)
-        Assert.Equal(Range + 1, ll_Sheet.Count)
-        Assert.DoesNotContain(Column, ll_Sheet(0))
+        Dim lo_SheetRows = wf_Sheet(ls_File)
+        Assert.Equal(Range + 1, lo_SheetRows.Count)
+        Assert.DoesNotContain(Column, lo_SheetRows(0))
         Assert.Equal({"Data has been successfully exported to Excel."}, Helper.Messages.Select(Function(m) m.Split(ChrW(10))(0).Trim()))
     End Sub
 
@@ -306,9 +306,9 @@ Public Class ReportTests
     ''' The pie charts under the container give the hours of task Design and of project Apollo.
     ''' </summary>
     Private Shared Sub wp_CheckPies(ByVal Container As Control, ByVal Design As Double, ByVal Apollo As Double)
-        Dim ll_Charts As List(Of UltraChart) = wf_All(Container).OfType(Of UltraChart)().Where(Function(c) TypeOf c.DataSource Is DataTable).ToList()
-        Assert.Equal(Design, wf_Hours(ll_Charts.First(Function(c) CType(c.DataSource, DataTable).Columns(0).ColumnName = "Task"), "Design"))
-        Assert.Equal(Apollo, wf_Hours(ll_Charts.First(Function(c) CType(c.DataSource, DataTable).Columns(0).ColumnName = "Project"), "Apollo"))
+        Dim lo_Charts As List(Of UltraChart) = wf_All(Container).OfType(Of UltraChart)().Where(Function(c) TypeOf c.DataSource Is DataTable).ToList()
+        Assert.Equal(Design, wf_Hours(lo_Charts.First(Function(c) CType(c.DataSource, DataTable).Columns(0).ColumnName = "Task"), "Design"))
+        Assert.Equal(Apollo, wf_Hours(lo_Charts.First(Function(c) CType(c.DataSource, DataTable).Columns(0).ColumnName = "Project"), "Apollo"))
     End Sub
 
     ''' <summary>
@@ -461,15 +461,15 @@ Public Class ReportTests
         TestDatabase.Create()
         lg_Edition = eEdition.Enterprise
         Using lo_Helper As New FormTestHelper, lo_Form As New frmOrganizationDashboard
-            Dim ll_Said As New List(Of String)
+            Dim lo_Said As New List(Of String)
             lo_Form.Show()
             Assert.Equal("0", lo_Form.lblTdyEmployeeCount.Text)
             Assert.Equal("0 hours", lo_Form.lblMnthProjectHours.Text)
             For Each lo_Chart As UltraChart In wf_All(lo_Form).OfType(Of UltraChart)().Where(Function(c) c.Parent Is lo_Form.utabpagetoday OrElse c.Parent Is lo_Form.utabpagethismonth OrElse c.Parent Is lo_Form.utabpagsummary)
-                AddHandler lo_Chart.InvalidDataReceived, Sub(s, e) ll_Said.Add(e.Text)
+                AddHandler lo_Chart.InvalidDataReceived, Sub(s, e) lo_Said.Add(e.Text)
                 lo_Chart.Image.Dispose()
             Next
-            Assert.Equal(Enumerable.Repeat("Chart Data Unavailable.", 5), ll_Said)
+            Assert.Equal(Enumerable.Repeat("Chart Data Unavailable.", 5), lo_Said)
             Assert.Empty(lo_Helper.Messages)
         End Using
     End Sub
