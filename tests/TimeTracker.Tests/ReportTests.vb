@@ -123,7 +123,7 @@ Public Class ReportTests
 
         Dim ls_File As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
         wp_WhenSaveDialog(ls_File)
-        CType(lo_Tools.Items.OfType(Of ToolStripDropDownButton)().First(Function(b) b.Text = "Export To Excel").DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Save As"), ToolStripMenuItem).PerformClick()
+        lo_Tools.Items.OfType(Of ToolStripDropDownButton)().First(Function(b) b.Text = "Export To Excel").DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Save As").PerformClick()
         Dim lo_SheetRows = wf_Sheet(ls_File)
         Assert.Equal(Range + 1, lo_SheetRows.Count)
         Assert.DoesNotContain(Column, lo_SheetRows(0))
