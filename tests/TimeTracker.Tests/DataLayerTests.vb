@@ -102,8 +102,8 @@ Public Class DataLayerTests
     End Sub
 
     <Theory>
-    <InlineData(1L, "IIf(")>
-    <InlineData(3L, "ISNULL(")>
+    <InlineData(CLng(eEdition.Lite), "IIf(")>
+    <InlineData(CLng(eEdition.Enterprise), "ISNULL(")>
     Public Sub FieldParser_GivesTheSameValuesInBothDialects(ByVal Edition As Long, ByVal IsNullForm As String)
         TestDatabase.Create()
         clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID,TmdFromTime,TmdNoOfHours) VALUES(1,'09:05',2)")
