@@ -21,10 +21,10 @@ Partial Public Class frmMigrateAccess2SQL
 
     Private Sub btnAccessBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccessBrowse.Click
         Try
-            Dim cn As New OpenFileDialog
-            cn.RestoreDirectory = True
-            cn.Filter = "TimeTracker DB Files (TimeTracker.mdb)|TimeTracker.mdb"
-            If cn.ShowDialog() = DialogResult.OK Then txtDBPath.Text = cn.FileName
+            Dim lo_Open As New OpenFileDialog
+            lo_Open.RestoreDirectory = True
+            lo_Open.Filter = "TimeTracker DB Files (TimeTracker.mdb)|TimeTracker.mdb"
+            If lo_Open.ShowDialog() = DialogResult.OK Then txtDBPath.Text = lo_Open.FileName
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try

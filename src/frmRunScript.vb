@@ -11,11 +11,11 @@ Public Class frmRunScript
 
     Private Sub wp_Open()
         Try
-            Dim cn As New OpenFileDialog
-            cn.Filter = "SQL Script (*.sql)|*.sql|All Files (*.*)|*.*"
-            If cn.ShowDialog() = DialogResult.OK Then
-                txtScript.Text = IO.File.ReadAllText(cn.FileName)
-                lblFile.Text = cn.FileName
+            Dim lo_Open As New OpenFileDialog
+            lo_Open.Filter = "SQL Script (*.sql)|*.sql|All Files (*.*)|*.*"
+            If lo_Open.ShowDialog() = DialogResult.OK Then
+                txtScript.Text = IO.File.ReadAllText(lo_Open.FileName)
+                lblFile.Text = lo_Open.FileName
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
