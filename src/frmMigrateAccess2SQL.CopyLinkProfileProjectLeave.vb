@@ -71,10 +71,7 @@ Partial Public Class frmMigrateAccess2SQL
         Catch ex As Exception
             ' Any error ends the loop, so rows after the failing one are not copied. The off
             ' statement is still sent here. Only the message text is shown.
-            Try
-                ow_SQL.UpdateStatement("set identity_insert LinkTimesheet off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("LinkTimesheet")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -133,10 +130,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert LinkTimesheetDetail off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("LinkTimesheetDetail")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -194,10 +188,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert OTReasonTimesheet off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("OTReasonTimesheet")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -247,10 +238,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Profile off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert Profile off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("Profile")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -358,10 +346,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert ProfileRights off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("ProfileRights")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -459,10 +444,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert Project off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert Project off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("Project")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -570,10 +552,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert RequestLeave off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("RequestLeave")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub

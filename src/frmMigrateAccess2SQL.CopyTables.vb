@@ -60,11 +60,17 @@ Partial Public Class frmMigrateAccess2SQL
                 If Identity Then ow_SQL.UpdateStatement("set identity_insert " & Table & " off")
             End If
         Catch ex As Exception
-            Try
-                If Identity Then ow_SQL.UpdateStatement("set identity_insert " & Table & " off")
-            Catch
-            End Try
+            If Identity Then wp_IdentityInsertOff(Table)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+        End Try
+    End Sub
+
+    ''' Sets identity insert off again after a failed copy. An error here is ignored, so that
+    ''' the copy's own error is the one shown.
+    Private Sub wp_IdentityInsertOff(ByVal Table As String)
+        Try
+            ow_SQL.UpdateStatement("set identity_insert " & Table & " off")
+        Catch
         End Try
     End Sub
 

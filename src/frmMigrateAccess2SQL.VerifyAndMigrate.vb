@@ -274,10 +274,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AdhocEmployee off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert AdhocEmployee off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("AdhocEmployee")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -309,10 +306,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AdhocProjectEmployee off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert AdhocProjectEmployee off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("AdhocProjectEmployee")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -350,10 +344,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentExpense off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert AttachmentExpense off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("AttachmentExpense")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -390,10 +381,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheet off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheet off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("AttachmentTimesheet")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
@@ -430,10 +418,7 @@ Partial Public Class frmMigrateAccess2SQL
                 ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheetDetail off")
             End If
         Catch ex As Exception
-            Try
-                ow_SQL.UpdateStatement("set identity_insert AttachmentTimesheetDetail off")
-            Catch
-            End Try
+            wp_IdentityInsertOff("AttachmentTimesheetDetail")
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         End Try
     End Sub
