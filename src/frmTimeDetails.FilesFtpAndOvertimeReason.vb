@@ -244,6 +244,7 @@ Partial Public Class frmTimeDetails
         Dim respStrm As Stream = Nothing
         Dim ls_FileDwnldName As FileStream = Nothing
         Dim lo_SR As StreamReader = Nothing
+        Dim ls_LocalFile As String = "C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName
 
         Try
 
@@ -262,10 +263,10 @@ Partial Public Class frmTimeDetails
 
 
                 ' If the file is already exists in the download path then open the file
-                If File.Exists("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName) Then
+                If File.Exists(ls_LocalFile) Then
 
                     'Starting the file
-                    Process.Start("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
+                    Process.Start(ls_LocalFile)
 
                 Else
                     ls_FilepathFtp = ls_FtpURL & "/TimeTracker_DMS/Task/" & wl_TmdID & _
@@ -287,7 +288,7 @@ Partial Public Class frmTimeDetails
                     respStrm = response.GetResponseStream()
 
                     ' This FileStream is use for downloading the file from DMS to Local system.
-                    ls_FileDwnldName = File.Create("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName & ".part")
+                    ls_FileDwnldName = File.Create(ls_LocalFile & ".part")
 
                     'Creating the byte array for the length of the file identified
                     Dim buffer(1024) As Byte
@@ -307,11 +308,10 @@ Partial Public Class frmTimeDetails
                     ' this Flush() method makes sure all bytes are written
                     ls_FileDwnldName.Flush()
                     ls_FileDwnldName.Close()
-                    File.Move("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName & ".part", _
-                        "C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
+                    File.Move(ls_LocalFile & ".part", ls_LocalFile)
 
                     'Starting the file
-                    Process.Start("C:\Temp\TimeTracker_DMS\Task\" & wl_TmdID & "\" & ls_ViewFileName)
+                    Process.Start(ls_LocalFile)
 
                 End If
             Else
