@@ -89,8 +89,8 @@ Public Class frmMyProfile
                         " FROM (Employee AS Emp2 " & _
                         " LEFT JOIN Employee AS Emp1 ON Emp2.empReportingMngr_empID = Emp1.empID) " & _
                         " LEFT JOIN usrChild ON usrChild.usrcID = emp2.empDesig_usrcID " & _
-                        " WHERE Emp2.empID = " & gl_EmpID
-            clsDataStore.Access.FillStatement(sSql, dtbl)
+                        " WHERE Emp2.empID = @p0"
+            dtbl = clsDataStore.Access.FillStatement(sSql, gl_EmpID)
             ' Only the first row is used.
             If dtbl.Rows.Count > 0 Then
 
