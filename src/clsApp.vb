@@ -1985,7 +1985,7 @@ Partial Public Class clsApp
                 ls_Password = Me.ws_Password
                 FTP_Request = Net.WebRequest.Create(DirPath)
                 FTP_Request.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Password)
-                FTP_Request.Method = Net.WebRequestMethods.Ftp.PrintWorkingDirectory
+                FTP_Request.Method = Net.WebRequestMethods.Ftp.ListDirectory
                 FTP_Response = FTP_Request.GetResponse
             Catch ex As Exception
                 ls_Result = False

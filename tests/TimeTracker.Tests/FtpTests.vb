@@ -122,4 +122,16 @@ Public Class FtpTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Attachment_CreatesTheMissingFoldersBelowOnesThatExist()
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Ftp As New clsApp.Attachment_S
+            ' Verify finds no ST_DMS on the server yet, and keeps the URL and user for the upload.
+            Assert.False(lo_Ftp.Verify(FTPURL, "tt", "s3cret"))
+            IO.Directory.CreateDirectory(IO.Path.Combine(ws_Root, "ST_DMS"))
+            lo_Ftp.AddFile(ws_File, clsApp.Attachment_S.eAttachmentModule.Lead, 5)
+            Assert.Equal("plan", IO.File.ReadAllText(IO.Path.Combine(ws_Root, "ST_DMS", "Enquiry", "5", "plan.txt")))
+        End Using
+    End Sub
+
 End Class
