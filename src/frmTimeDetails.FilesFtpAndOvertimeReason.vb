@@ -461,7 +461,7 @@ Partial Public Class frmTimeDetails
 
             Dim ls_Request As FtpWebRequest = CType(FtpWebRequest.Create(If(DirPath.EndsWith("/"), DirPath, DirPath & "/")), FtpWebRequest)
             ls_Request.Credentials = New NetworkCredential(ls_FTPUserId, ls_FtpPassword)
-            ls_Request.Method = "PWD"
+            ls_Request.Method = "NLST"
             ls_Response = CType(ls_Request.GetResponse(), FtpWebResponse)
 
         Catch ex As Exception
