@@ -87,6 +87,9 @@ Public Class frmINISettings
             If Not txtDBPath.Text = "" Then
                 INIReadWrite.INIWrite(sl_INIPath, "App", "Path", txtDBPath.Text)
             End If
+            If Not txtBackupPath.Text = "" Then
+                INIReadWrite.INIWrite(sl_INIPath, "App", "BackupPath", txtBackupPath.Text)
+            End If
             MsgBox("Record Saved !" & vbCrLf & "You need to restart your application before new settings will take effect.", vbInformation, "TimeTracker")
             ' Exits the whole application because the new path takes effect only on the next
             ' start.

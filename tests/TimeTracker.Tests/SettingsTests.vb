@@ -83,6 +83,22 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub INISettings_ChosenBackupFolderIsSaved()
+        Dim ls_Backup As String = IO.Path.Combine(TestDatabase.Create(), "Backup")
+        IO.Directory.CreateDirectory(ls_Backup)
+        Using lo_Helper As New FormTestHelper, lo_Form As frmINISettings = wf_OpenDbSettings(eEdition.Basic)
+            wp_AnswerDialog(ls_Backup)
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Form.btnBackup, {EventArgs.Empty})
+            Assert.Equal(ls_Backup, lo_Form.txtBackupPath.Text)
+            lo_Form.tsbVerify.PerformClick()
+            lo_Form.tsbSave.PerformClick()
+            Assert.StartsWith("Record Saved !", lo_Helper.LastMessage)
+            Assert.Equal(ls_Backup, wf_ReadIni_BackupPath())
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SqlSettings_ConnectionIsVerified_AndSettingsAreImported()
         Dim ls_Folder As String = TestDatabase.Create()
         ' The SQL Server database TT on the server ls_Folder.
