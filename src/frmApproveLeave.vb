@@ -491,7 +491,7 @@ Public Class frmApproveLeave
                     wfrm_frmLeaveRejReason.StaticID = wl_StaticID
                     wfrm_frmLeaveRejReason.SubmitLeave = odt_Approve
                     wfrm_frmLeaveRejReason.ShowDialog()
-                    If IsDBNull(odt_Approve.Rows.Item(wl_index).Item("rlStatusReason")) Or odt_Approve.Rows.Item(wl_index).Item("rlStatusReason") = "" Then
+                    If IsDBNull(odt_Approve.Rows.Item(wl_index).Item("rlStatusReason")) OrElse odt_Approve.Rows.Item(wl_index).Item("rlStatusReason") = "" Then
                         odt_Approve.Rows.Item(wl_index).Item("Reject") = False
                         grdAppLeave.Item("Reject", grdAppLeave.CurrentRow.Index).Value = False
                     End If

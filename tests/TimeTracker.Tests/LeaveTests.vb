@@ -194,6 +194,25 @@ Public Class LeaveTests
     End Sub
 
     <Fact>
+    Public Sub ApproveLeave_RejectClosedWithoutAReasonIsUnticked()
+        TestDatabase.Create()
+        Dim ll_Ravi As Long = AddEmployee("Ravi", 10, 0)
+        Dim ll_Asha As Long = AddEmployee("Asha", 8, ll_Ravi)
+        ' A request as frmRequestLeave saves it, with no status reason yet.
+        Insert("INSERT INTO RequestLeave(empID, lvID, rlFromDate, rlToDate, rlStatus_syscID) VALUES(@p0, @p1, @p2, @p2, 4)", ll_Asha, AddLeave(ll_Asha, 5), wd_Month)
+        SignInAs(ll_Ravi)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Approve As New frmApproveLeave
+            lo_Approve.Show()
+            lo_Helper.WhenShown(Of frmLeaveRejectReason)(Sub(f) f.btnClose.PerformClick())
+            ClickCell(lo_Approve.grdAppLeave, 0, "Reject")
+            Assert.Empty(lo_Helper.Messages)
+            Assert.False(CBool(lo_Approve.grdAppLeave.Item("Reject", 0).Value))
+            lo_Approve.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RequestLeave_ListsTheTeamsTheProjectsAndEveryonesRequestsReadOnly()
         TestDatabase.Create()
         Dim ll_Ravi As Long = AddEmployee("Ravi", 10, 0)
