@@ -213,6 +213,28 @@ Public Class LeaveTests
     End Sub
 
     <Fact>
+    Public Sub ApproveLeave_ApproveAllAfterNewTicksEveryRowOfTheNewList()
+        TestDatabase.Create()
+        Dim ll_Ravi As Long = AddEmployee("Ravi", 10, 0)
+        Dim ll_Asha As Long = AddEmployee("Asha", 8, ll_Ravi)
+        Dim ll_Casual As Long = AddLeave(ll_Asha, 5)
+        Dim ls_Sql As String = "INSERT INTO RequestLeave(empID, lvID, rlFromDate, rlToDate, rlStatus_syscID) VALUES(@p0, @p1, @p2, @p2, 4)"
+        Insert(ls_Sql, ll_Asha, ll_Casual, wd_Month)
+        SignInAs(ll_Ravi)
+        Using lo_Helper As New FormTestHelper
+            Dim lo_Approve As New frmApproveLeave
+            lo_Approve.Show()
+            ' A second request comes in while the form is open.
+            Insert(ls_Sql, ll_Asha, ll_Casual, wd_Month.AddDays(2))
+            lo_Approve.btnNew.PerformClick()
+            lo_Approve.chkAppAll.Checked = True
+            Assert.Equal(New String() {"True", "True"}, Cells(lo_Approve.grdAppLeave, "Approve"))
+            Assert.Empty(lo_Helper.Messages)
+            lo_Approve.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RequestLeave_ListsTheTeamsTheProjectsAndEveryonesRequestsReadOnly()
         TestDatabase.Create()
         Dim ll_Ravi As Long = AddEmployee("Ravi", 10, 0)
