@@ -221,6 +221,9 @@ Public Class frmSubmitExpense
                                                & "seStatusDate = '" & Format(gdt_SQLDate, "yyyy-MM-dd") & "' " _
                                                & "WHERE seID = " & wl_SEID
             lc_Tran.UpdateStatement(ls_Query)
+            ' The submission's expenses are released first, so those outside the edited range are
+            ' open again; the ones in the range are linked anew below.
+            lc_Tran.UpdateStatement("UPDATE Expense SET seID = 0, expStatus_SyscID = 0 WHERE seID = @p0", wl_SEID)
             For Each dr In ldt_Data.Rows
                 lc_CB = New ClsConditionBuilder
                 ls_Query = "UPDATE Expense SET seID = " & wl_SEID & ", expStatus_SyscID = " & 4 & ""

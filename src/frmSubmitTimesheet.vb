@@ -567,6 +567,9 @@ Public Class frmSubmitTimesheet
                      " stmStatusDate = '" & Format(ObjectForm.gdt_SQLDate, "yyyy-MM-dd") & "'" & _
                      " WHERE stmID = " & wl_StmID
             oAccessTrans.UpdateStatement(ls_SQL)
+            ' The submission's days are released first, so those outside the edited range are open
+            ' again; the ones in the range are linked anew below.
+            oAccessTrans.UpdateStatement("UPDATE Timesheet SET stmID = 0, tmStatus_SyscID = 0 WHERE stmID = @p0", wl_StmID)
 
             ' As in wp_Add, only rows that existed before the transaction are relinked to the
             ' resubmitted header.
@@ -1294,6 +1297,8 @@ Public Class frmSubmitTimesheet
                          " seLastRejectReason = '" & ws_LastRejectReason & "'" & _
                          " WHERE seID = " & wl_SEID
             OAccessTrans.UpdateStatement(ls_SQL)
+            ' As wp_Edit does for the days, the expenses outside the edited range are released.
+            OAccessTrans.UpdateStatement("UPDATE Expense SET seID = 0, expStatus_SyscID = 0 WHERE seID = @p0", wl_SEID)
 
             For Each dtRow In oDataTable.Rows
                 oCBExpID = New ClsConditionBuilder

@@ -169,6 +169,40 @@ Public Class ExpenseTests
     End Sub
 
     <Fact>
+    Public Sub RejectedSubmission_ShortenedOnEdit_ReleasesTheExpensesItNoLongerCovers()
+        wf_Setup()
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitExpense(seID, seDate, empID, seFromDate, seToDate, seStatus_syscID) VALUES (1, '2024-03-14', 3, '2024-03-01', '2024-03-14', 5)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID, seID, expStatus_syscID) VALUES ('2024-03-04', 20, 3, 1, 5), ('2024-03-12', 30, 3, 1, 5)")
+        Using lo_Helper As New FormTestHelper, lo_Submit As New frmSubmitExpense
+            lo_Submit.Show()
+            wp_Raise(lo_Submit.grdSubExpense, "OnCellClick", 1, 0)
+            lo_Submit.dtpToDate.Value = #3/7/2024#
+            lo_Submit.btnSave.PerformClick()
+            Assert.Equal("Record Saved!", lo_Helper.LastMessage)
+        End Using
+        Assert.Equal(#3/7/2024#, CDate(wf_Value("SELECT seToDate FROM SubmitExpense")))
+        Assert.Equal("1 4,0 0", String.Join(",", clsDataStore.Access.FillStatement("SELECT seID || ' ' || expStatus_syscID FROM Expense ORDER BY expDate").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub RejectedTimesheetWithExpenses_ShortenedOnEdit_ReleasesTheDaysAndExpensesItNoLongerCovers()
+        wf_Setup()
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmID, stmDate, empID, stmFromDate, stmToDate, stmExpense, stmStatus_syscID) VALUES (1, '2024-03-14', 3, '2024-03-01', '2024-03-14', '1', 5)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, stmID, tmStatus_syscID) VALUES ('2024-03-04', 3, 1, 5), ('2024-03-12', 3, 1, 5)")
+        clsDataStore.Access.InsertStatement("INSERT INTO SubmitExpense(seID, seDate, empID, seFromDate, seToDate, seStatus_syscID) VALUES (1, '2024-03-14', 3, '2024-03-01', '2024-03-14', 5)")
+        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID, seID, expStatus_syscID) VALUES ('2024-03-04', 20, 3, 1, 5), ('2024-03-12', 30, 3, 1, 5)")
+        Using lo_Helper As New FormTestHelper, lo_Submit As New frmSubmitTimesheet
+            lo_Submit.Show()
+            wp_Raise(lo_Submit.grdSubTms, "OnCellClick", 1, 0)
+            lo_Submit.dtpToDate.Value = #3/7/2024#
+            lo_Submit.btnSave.PerformClick()
+            Assert.Empty(lo_Helper.Messages)
+        End Using
+        Assert.Equal("1 4,0 0", String.Join(",", clsDataStore.Access.FillStatement("SELECT stmID || ' ' || tmStatus_syscID FROM Timesheet ORDER BY tmDate").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+        Assert.Equal("1 4,0 0", String.Join(",", clsDataStore.Access.FillStatement("SELECT seID || ' ' || expStatus_syscID FROM Expense ORDER BY expDate").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+    End Sub
+
+    <Fact>
     Public Sub ManagerAndOrganizationViews_ListTheirExpenses_AndOnlyShowThem()
         wf_Setup()
         clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID, pmID) VALUES ('2024-03-04', 20, 3, 1), ('2024-03-05', 7, 2, 0)")
