@@ -70,9 +70,9 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             ' Any error ends the loop, so rows after the failing one are not copied. The off
-            ' statement is still sent here. Only the message text is shown.
+            ' statement is still sent here. The error goes on to wp_Migrate, which rolls back.
             wp_IdentityInsertOff("LinkTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -131,7 +131,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("LinkTimesheetDetail")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -189,7 +189,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("OTReasonTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -239,7 +239,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("Profile")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -347,7 +347,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("ProfileRights")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -445,7 +445,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("Project")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -553,7 +553,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("RequestLeave")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region

@@ -61,7 +61,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             If Identity Then wp_IdentityInsertOff(Table)
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 

@@ -232,8 +232,7 @@ Partial Public Class frmMigrateAccess2SQL
     ''' <summary>
     ''' Each table step follows this pattern: read every Access row, empty the SQL Server table,
     ''' switch IDENTITY_INSERT on so the original IDs are kept, insert row by row, then switch it
-    ''' off. Errors are shown here and not rethrown, so wp_Migrate goes on to the next table and
-    ''' still commits.
+    ''' off. An error is passed on to wp_Migrate, which rolls back the whole migration and shows it.
     ''' </summary>
     Private Sub wp_AdhocEmployee()
         Try
@@ -275,7 +274,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AdhocEmployee")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -307,7 +306,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AdhocProjectEmployee")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -345,7 +344,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentExpense")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -382,7 +381,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -419,7 +418,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentTimesheetDetail")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 

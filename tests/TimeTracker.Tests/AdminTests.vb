@@ -336,6 +336,32 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub Migration_UndoesItWholeWhenARowCannotBeCopied()
+        Dim ls_Folder As String = TestDatabase.Create()
+        Dim ls_Server As String = NewFolder()
+        clsDataStore.Access.InsertStatement("INSERT INTO AdhocEmployee(ateReportingMngr_EmpID, empID) VALUES(1, 1)")
+        clsDataStore.Access.InsertStatement("INSERT INTO AdhocEmployee(ateReportingMngr_EmpID, empID) VALUES(1, 2)")
+        ' The SQL Server database is a copy of the Access one; then a leave type is added, and a null
+        ' empID the copy cannot take.
+        IO.File.Copy(ls_Folder & "/TimeTracker.mdb", ls_Server & "/TimeTrackerSQL.sqldb")
+        Dim ll_Leave As Long = RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "Leave")
+        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvName, lvIsActive) VALUES('Casual', 1)")
+        clsDataStore.Access.UpdateStatement("UPDATE AdhocEmployee SET empID = NULL WHERE empID = 2")
+        Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(-1)
+            ClickTool("mnuSysadminMigrateAccesstoSQL")
+            Dim lo_Form As frmMigrateAccess2SQL = objfrmMigrateAccess2SQL
+            lo_Form.txtServerName.Text = ls_Server
+            lo_Form.txtdatabasename.Text = "TimeTrackerSQL"
+            lo_Form.btnVerify.PerformClick()
+            lo_Form.btnMigrate.PerformClick()
+            lo_Form.Close()
+            Assert.Equal(New String() {"Conversion from type 'DBNull' to type 'Long' is not valid."}, lo_Helper.Messages.Skip(1).ToArray())
+        End Using
+        Assert.Equal(2L, RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "AdhocEmployee"))
+        Assert.Equal(ll_Leave, RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "Leave"))
+    End Sub
+
+    <Fact>
     Public Sub Help_OpensTheSiteOrShowsWhyItCannot()
         TestDatabase.Create()
         ' What the shell says of a web page here: nothing when a browser opens it.
