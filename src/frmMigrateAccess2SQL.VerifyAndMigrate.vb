@@ -120,6 +120,10 @@ Partial Public Class frmMigrateAccess2SQL
     ''' </summary>
     Private Sub wp_Migrate()
         Me.Cursor = Cursors.WaitCursor
+        ' The DoEvents calls below let clicks through, so these buttons stay off until the run ends.
+        btnMigrate.Enabled = False
+        btnVerify.Enabled = False
+        btnClose.Enabled = False
         Try
             With ow_SQL
                 .DatabaseType = Transaction.dbType.SQLServer
@@ -224,6 +228,9 @@ Partial Public Class frmMigrateAccess2SQL
             ow_Access.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
+            btnMigrate.Enabled = True
+            btnVerify.Enabled = True
+            btnClose.Enabled = True
             Me.Cursor = Cursors.Arrow
         End Try
         Me.Cursor = Cursors.Arrow

@@ -362,6 +362,34 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub Migration_TakesNoVerifyMigrateOrCloseWhileItRuns()
+        Dim ls_Folder As String = TestDatabase.Create()
+        Dim ls_Server As String = NewFolder()
+        IO.File.Copy(ls_Folder & "/TimeTracker.mdb", ls_Server & "/TimeTrackerSQL.sqldb")
+        clsDataStore.Access.InsertStatement("INSERT INTO Leave(lvName, lvIsActive) VALUES('Casual', 1)")
+        Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(-1)
+            ClickTool("mnuSysadminMigrateAccesstoSQL")
+            Dim lo_Form As frmMigrateAccess2SQL = objfrmMigrateAccess2SQL
+            lo_Form.txtServerName.Text = ls_Server
+            lo_Form.txtdatabasename.Text = "TimeTrackerSQL"
+            lo_Form.btnVerify.PerformClick()
+            ' Clicks that wait till the migration lets the form handle its messages. Mono's
+            ' PerformClick of a tool button clicks it even when it is off, as no mouse click does.
+            lo_Form.BeginInvoke(Sub()
+                                    lo_Form.btnVerify.PerformClick()
+                                    lo_Form.btnMigrate.PerformClick()
+                                    If lo_Form.btnClose.Enabled Then lo_Form.btnClose.PerformClick()
+                                End Sub)
+            lo_Form.btnMigrate.PerformClick()
+            Assert.Same(lo_Form, objfrmMigrateAccess2SQL)
+            Assert.True(lo_Form.btnMigrate.Enabled And lo_Form.btnVerify.Enabled And lo_Form.btnClose.Enabled)
+            lo_Form.Close()
+            Assert.Equal(New String() {"Data sucessfully Migrated"}, lo_Helper.Messages.Skip(1).ToArray())
+        End Using
+        Assert.Equal(RowCount(ClsDataStore2.Transaction.dbType.Access, ls_Folder & "/TimeTracker.mdb", "Leave"), RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "Leave"))
+    End Sub
+
+    <Fact>
     Public Sub Help_OpensTheSiteOrShowsWhyItCannot()
         TestDatabase.Create()
         ' What the shell says of a web page here: nothing when a browser opens it.
