@@ -462,6 +462,7 @@ Partial Public Class frmMigrateAccess2SQL
         Dim ml_lvID As Long
         Dim ml_rlReportingMngr_empid As Long
         Dim ml_rlStatus_syscID As Long
+        Dim ml_rlType_syscID As Long
         Dim ms_str As String
         Dim ms_rlAppliedDate As String
         Dim ms_rlFromDate As String
@@ -515,6 +516,7 @@ Partial Public Class frmMigrateAccess2SQL
                     End If
 
                     ml_rlStatus_syscID = CLng(dt_DT.Rows(i)("rlStatus_syscID"))
+                    ml_rlType_syscID = CLng(dt_DT.Rows(i)("rlType_syscID"))
                     ' Text columns become empty strings when null, the same as in
                     ' wp_LinkTimesheet.
                     ms_rlStatusReason = CStr(dt_DT.Rows(i)("rlStatusReason") & "")
@@ -537,10 +539,10 @@ Partial Public Class frmMigrateAccess2SQL
 
 
                     ms_str = "INSERT INTO RequestLeave(rlID,empID,rlAppliedDate,lvID, " & _
-                                "rlFromDate,rlToDate,rlStatus_syscID,rlStatusReason , " & _
+                                "rlFromDate,rlToDate,rlType_syscID,rlStatus_syscID,rlStatusReason , " & _
                                 "rlNotes,rlReportingMngr_empid,rlStatusdate,rlLastRejectReason) " & _
                                 "VALUES(" & ml_ID & "," & ml_empID & "," & ms_rlAppliedDate & "," & ml_lvID & _
-                                ", " & ms_rlFromDate & "," & ms_rlToDate & "," & ml_rlStatus_syscID & ",'" & _
+                                ", " & ms_rlFromDate & "," & ms_rlToDate & "," & ml_rlType_syscID & "," & ml_rlStatus_syscID & ",'" & _
                                 ms_rlStatusReason & "', '" & ms_rlNotes & "'," & ml_rlReportingMngr_empid & _
                                 "," & ms_rlStatusdate & ",'" & ms_rlLastRejectReason & "')"
 

@@ -390,6 +390,25 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub Migration_KeepsAHalfDayLeaveRequestHalfADay()
+        Dim ls_Folder As String = TestDatabase.Create()
+        Dim ls_Server As String = NewFolder()
+        IO.File.Copy(ls_Folder & "/TimeTracker.mdb", ls_Server & "/TimeTrackerSQL.sqldb")
+        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID, lvID, rlType_syscID) VALUES(1, 1, @p0)", CLng(eSysChild.HalfDay))
+        Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(-1)
+            ClickTool("mnuSysadminMigrateAccesstoSQL")
+            Dim lo_Form As frmMigrateAccess2SQL = objfrmMigrateAccess2SQL
+            lo_Form.txtServerName.Text = ls_Server
+            lo_Form.txtdatabasename.Text = "TimeTrackerSQL"
+            lo_Form.btnVerify.PerformClick()
+            lo_Form.btnMigrate.PerformClick()
+            lo_Form.Close()
+            Assert.Equal(New String() {"Data sucessfully Migrated"}, lo_Helper.Messages.Skip(1).ToArray())
+        End Using
+        Assert.Equal(1L, RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "RequestLeave WHERE rlType_syscID = " & CLng(eSysChild.HalfDay)))
+    End Sub
+
+    <Fact>
     Public Sub Help_OpensTheSiteOrShowsWhyItCannot()
         TestDatabase.Create()
         ' What the shell says of a web page here: nothing when a browser opens it.
