@@ -70,9 +70,9 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             ' Any error ends the loop, so rows after the failing one are not copied. The off
-            ' statement is still sent here. Only the message text is shown.
+            ' statement is still sent here. The error goes on to wp_Migrate, which rolls back.
             wp_IdentityInsertOff("LinkTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -131,7 +131,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("LinkTimesheetDetail")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -189,7 +189,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("OTReasonTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -239,7 +239,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("Profile")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -347,7 +347,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("ProfileRights")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -445,7 +445,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("Project")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region
@@ -462,6 +462,7 @@ Partial Public Class frmMigrateAccess2SQL
         Dim ml_lvID As Long
         Dim ml_rlReportingMngr_empid As Long
         Dim ml_rlStatus_syscID As Long
+        Dim ml_rlType_syscID As Long
         Dim ms_str As String
         Dim ms_rlAppliedDate As String
         Dim ms_rlFromDate As String
@@ -515,6 +516,7 @@ Partial Public Class frmMigrateAccess2SQL
                     End If
 
                     ml_rlStatus_syscID = CLng(dt_DT.Rows(i)("rlStatus_syscID"))
+                    ml_rlType_syscID = CLng(dt_DT.Rows(i)("rlType_syscID"))
                     ' Text columns become empty strings when null, the same as in
                     ' wp_LinkTimesheet.
                     ms_rlStatusReason = CStr(dt_DT.Rows(i)("rlStatusReason") & "")
@@ -537,10 +539,10 @@ Partial Public Class frmMigrateAccess2SQL
 
 
                     ms_str = "INSERT INTO RequestLeave(rlID,empID,rlAppliedDate,lvID, " & _
-                                "rlFromDate,rlToDate,rlStatus_syscID,rlStatusReason , " & _
+                                "rlFromDate,rlToDate,rlType_syscID,rlStatus_syscID,rlStatusReason , " & _
                                 "rlNotes,rlReportingMngr_empid,rlStatusdate,rlLastRejectReason) " & _
                                 "VALUES(" & ml_ID & "," & ml_empID & "," & ms_rlAppliedDate & "," & ml_lvID & _
-                                ", " & ms_rlFromDate & "," & ms_rlToDate & "," & ml_rlStatus_syscID & ",'" & _
+                                ", " & ms_rlFromDate & "," & ms_rlToDate & "," & ml_rlType_syscID & "," & ml_rlStatus_syscID & ",'" & _
                                 ms_rlStatusReason & "', '" & ms_rlNotes & "'," & ml_rlReportingMngr_empid & _
                                 "," & ms_rlStatusdate & ",'" & ms_rlLastRejectReason & "')"
 
@@ -553,7 +555,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("RequestLeave")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 #End Region

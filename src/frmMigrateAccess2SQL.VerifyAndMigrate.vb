@@ -120,6 +120,10 @@ Partial Public Class frmMigrateAccess2SQL
     ''' </summary>
     Private Sub wp_Migrate()
         Me.Cursor = Cursors.WaitCursor
+        ' The DoEvents calls below let clicks through, so these buttons stay off until the run ends.
+        btnMigrate.Enabled = False
+        btnVerify.Enabled = False
+        btnClose.Enabled = False
         Try
             With ow_SQL
                 .DatabaseType = Transaction.dbType.SQLServer
@@ -224,6 +228,9 @@ Partial Public Class frmMigrateAccess2SQL
             ow_Access.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
         Finally
+            btnMigrate.Enabled = True
+            btnVerify.Enabled = True
+            btnClose.Enabled = True
             Me.Cursor = Cursors.Arrow
         End Try
         Me.Cursor = Cursors.Arrow
@@ -232,8 +239,7 @@ Partial Public Class frmMigrateAccess2SQL
     ''' <summary>
     ''' Each table step follows this pattern: read every Access row, empty the SQL Server table,
     ''' switch IDENTITY_INSERT on so the original IDs are kept, insert row by row, then switch it
-    ''' off. Errors are shown here and not rethrown, so wp_Migrate goes on to the next table and
-    ''' still commits.
+    ''' off. An error is passed on to wp_Migrate, which rolls back the whole migration and shows it.
     ''' </summary>
     Private Sub wp_AdhocEmployee()
         Try
@@ -275,7 +281,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AdhocEmployee")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -307,7 +313,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AdhocProjectEmployee")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -345,7 +351,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentExpense")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -382,7 +388,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentTimesheet")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
@@ -419,7 +425,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
         Catch ex As Exception
             wp_IdentityInsertOff("AttachmentTimesheetDetail")
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "TimeTracker")
+            Throw
         End Try
     End Sub
 
