@@ -1287,11 +1287,6 @@ Public Class frmSubmitTimesheet
             oCBExpID.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID)
             ls_SQL = oCBExpID.GetQuery
             wl_SEID = IIf(IsDBNull(OAccessTrans.GetSingleValue(ls_SQL)), 0, OAccessTrans.GetSingleValue(ls_SQL))
-            ' A timesheet first submitted without its expenses has no expense submission to resubmit.
-            If wl_SEID = 0 Then
-                wp_AddExpense()
-                Exit Sub
-            End If
 
             ls_SQL = "UPDATE SubmitExpense SET" & _
                          " seDate = '" & ls_SubDate & "'," & _

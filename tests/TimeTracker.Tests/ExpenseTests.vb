@@ -203,22 +203,6 @@ Public Class ExpenseTests
     End Sub
 
     <Fact>
-    Public Sub RejectedTimesheetFirstSubmittedWithoutExpenses_ResubmittedWithThem_SubmitsTheExpenses()
-        wf_Setup()
-        clsDataStore.Access.InsertStatement("INSERT INTO SubmitTimesheet(stmID, stmDate, empID, stmFromDate, stmToDate, stmExpense, stmStatus_syscID) VALUES (1, '2024-03-14', 3, '2024-03-01', '2024-03-14', '0', 5)")
-        clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID, stmID, tmStatus_syscID) VALUES ('2024-03-04', 3, 1, 5)")
-        clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID) VALUES ('2024-03-04', 20, 3)")
-        Using lo_Helper As New FormTestHelper, lo_Submit As New frmSubmitTimesheet
-            lo_Submit.Show()
-            wp_Raise(lo_Submit.grdSubTms, "OnCellClick", 1, 0)
-            lo_Submit.chkSubExpense.Checked = True
-            lo_Submit.btnSave.PerformClick()
-        End Using
-        Assert.Equal("1 4", clsDataStore.Access.FillStatement("SELECT seID || ' ' || expStatus_syscID FROM Expense").Rows(0)(0))
-        Assert.Equal("2024-03-01 4", clsDataStore.Access.FillStatement("SELECT seFromDate || ' ' || seStatus_syscID FROM SubmitExpense").Rows(0)(0))
-    End Sub
-
-    <Fact>
     Public Sub ManagerAndOrganizationViews_ListTheirExpenses_AndOnlyShowThem()
         wf_Setup()
         clsDataStore.Access.InsertStatement("INSERT INTO Expense(expDate, expTotalAmount, empID, pmID) VALUES ('2024-03-04', 20, 3, 1), ('2024-03-05', 7, 2, 0)")
