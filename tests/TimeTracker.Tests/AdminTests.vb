@@ -299,6 +299,7 @@ Public Class AdminTests
         Next
         clsDataStore.Access.InsertStatement("INSERT INTO TimesheetDetail(tmID, tmdFromTime, tmdToTime) VALUES(1, '09:00', '17:30')")
         clsDataStore.Access.InsertStatement("INSERT INTO Timesheet(tmDate, empID) VALUES(@p0, 1)", New Date(2024, 3, 5))
+        clsDataStore.Access.UpdateStatement("UPDATE RequestLeave SET rlType_syscID = @p0", CLng(eSysChild.HalfDay))
         Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(-1)
             ClickTool("mnuSysadminCreateDatabase")
             Dim lo_Create As frmCreateDatabase = Application.OpenForms.OfType(Of frmCreateDatabase).Single()
@@ -332,6 +333,7 @@ Public Class AdminTests
         Next
         ' The program now runs on the new database, with the copied values.
         Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM TimesheetDetail WHERE tmdFromTime = '09:00' AND tmdToTime = '17:30'")))
+        Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM RequestLeave WHERE rlType_syscID = @p0", CLng(eSysChild.HalfDay))))
         Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM Timesheet WHERE tmDate = '2024-03-05'")))
     End Sub
 
@@ -387,25 +389,6 @@ Public Class AdminTests
             Assert.Equal(New String() {"Data sucessfully Migrated"}, lo_Helper.Messages.Skip(1).ToArray())
         End Using
         Assert.Equal(RowCount(ClsDataStore2.Transaction.dbType.Access, ls_Folder & "/TimeTracker.mdb", "Leave"), RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "Leave"))
-    End Sub
-
-    <Fact>
-    Public Sub Migration_KeepsAHalfDayLeaveRequestHalfADay()
-        Dim ls_Folder As String = TestDatabase.Create()
-        Dim ls_Server As String = NewFolder()
-        IO.File.Copy(ls_Folder & "/TimeTracker.mdb", ls_Server & "/TimeTrackerSQL.sqldb")
-        clsDataStore.Access.InsertStatement("INSERT INTO RequestLeave(empID, lvID, rlType_syscID) VALUES(1, 1, @p0)", CLng(eSysChild.HalfDay))
-        Using lo_Helper As New FormTestHelper, lo_Main As frmMainEnterprise = MainWindow(-1)
-            ClickTool("mnuSysadminMigrateAccesstoSQL")
-            Dim lo_Form As frmMigrateAccess2SQL = objfrmMigrateAccess2SQL
-            lo_Form.txtServerName.Text = ls_Server
-            lo_Form.txtdatabasename.Text = "TimeTrackerSQL"
-            lo_Form.btnVerify.PerformClick()
-            lo_Form.btnMigrate.PerformClick()
-            lo_Form.Close()
-            Assert.Equal(New String() {"Data sucessfully Migrated"}, lo_Helper.Messages.Skip(1).ToArray())
-        End Using
-        Assert.Equal(1L, RowCount(ClsDataStore2.Transaction.dbType.SQLServer, ls_Server, "RequestLeave WHERE rlType_syscID = " & CLng(eSysChild.HalfDay)))
     End Sub
 
     <Fact>
